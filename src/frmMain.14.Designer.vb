@@ -1,0 +1,54 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabControl設計条件 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage設計条件1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage設計条件2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage設計限界 As System.Windows.Forms.TabPage
+    Friend WithEvents TabControl形状 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage形状寸法 As System.Windows.Forms.TabPage
+    Friend WithEvents TabControl荷重 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage土圧 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage残留水圧 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage引き波波圧 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage地盤反力 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage負の揚圧力 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage動水圧 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage前壁摩擦力他 As System.Windows.Forms.TabPage
+    Friend WithEvents TabControl吊筋 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage吊筋 As System.Windows.Forms.TabPage
+    Friend WithEvents TabControl鉄筋設計 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage前壁陸側 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage前壁海側 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage底版上側 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage底版下側 As System.Windows.Forms.TabPage
+    Friend WithEvents TabControl模式図 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage荷重模式図1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage荷重模式図2 As System.Windows.Forms.TabPage
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ファイルFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 新規作成NToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 開くOToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 上書き保存SToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 名前を付けて保存AToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 帳票印刷PToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItem_RecentFile01 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_RecentFile02 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_RecentFile03 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_RecentFile04 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 終了XToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents データ入力IToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 計算CToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ヘルプHToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_RecentFile05 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents 設計条件ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 形状ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 荷重ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 検討位置ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 吊筋ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 鉄筋設計ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtかぶりフーチング上 As System.Windows.Forms.TextBox
+    Friend WithEvents txtかぶり底版上 As System.Windows.Forms.TextBox
+    Friend WithEvents txtかぶり前壁外 As System.Windows.Forms.TextBox
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxWlim As System.Windows.Forms.GroupBox
+    Friend WithEvents txtWlim1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtWlim0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents txt上載荷重引き波時 As System.Windows.Forms.TextBox
+    Friend WithEvents txt上載荷重地震時 As System.Windows.Forms.TextBox
+    Friend WithEvents txt上載荷重常時 As System.Windows.Forms.TextBox
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents txtSTnm1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents txtFyk1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents txtSTnm0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox15 As System.Windows.Forms.GroupBox
+    Friend WithEvents Txtr裏込土飽和C As System.Windows.Forms.TextBox
+    Friend WithEvents Txtr裏込土飽和B As System.Windows.Forms.TextBox
+    Friend WithEvents Txtr裏込土飽和A As System.Windows.Forms.TextBox
+    Friend WithEvents Txtr裏込土水中C As System.Windows.Forms.TextBox
+    Friend WithEvents Txtr裏込土水中B As System.Windows.Forms.TextBox
+    Friend WithEvents Txtr裏込土水中A As System.Windows.Forms.TextBox
+    Friend WithEvents Txtr裏込土湿潤C As System.Windows.Forms.TextBox
+    Friend WithEvents Txtr裏込土湿潤B As System.Windows.Forms.TextBox
+    Friend WithEvents Txtr裏込土湿潤A As System.Windows.Forms.TextBox
+    Friend WithEvents txtr海水 As System.Windows.Forms.TextBox
+    Friend WithEvents txtr無筋コンクリ As System.Windows.Forms.TextBox
+    Friend WithEvents txtr鉄筋コンクリ As System.Windows.Forms.TextBox
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+End Class

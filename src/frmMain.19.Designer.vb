@@ -1,0 +1,54 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox23 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtEFai2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtEFai1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtEFai0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label103 As System.Windows.Forms.Label
+    Friend WithEvents Label104 As System.Windows.Forms.Label
+    Friend WithEvents Label105 As System.Windows.Forms.Label
+    Friend WithEvents Label107 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox21 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox22 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioSwGb1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioSwGb0 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label100 As System.Windows.Forms.Label
+    Friend WithEvents Label101 As System.Windows.Forms.Label
+    Friend WithEvents Label102 As System.Windows.Forms.Label
+    Friend WithEvents Label95 As System.Windows.Forms.Label
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents Label97 As System.Windows.Forms.Label
+    Friend WithEvents Label98 As System.Windows.Forms.Label
+    Friend WithEvents Label99 As System.Windows.Forms.Label
+    Friend WithEvents txtGbC使用性 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGbC断面地震 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGbC断面常時 As System.Windows.Forms.TextBox
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Friend WithEvents txtGbB使用性 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGbB断面常時 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGbA使用性 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGbA断面地震 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGbA断面常時 As System.Windows.Forms.TextBox
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents Label90 As System.Windows.Forms.Label
+    Friend WithEvents Label91 As System.Windows.Forms.Label
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents Label93 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox20 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtGiA使用性 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGiA断面地震 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGiA断面常時 As System.Windows.Forms.TextBox
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox19 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtGfDf使用性 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGfDf断面地震 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGfDf断面常時 As System.Windows.Forms.TextBox
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents txtGfDv使用性 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGfDv断面地震 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGfDv断面常時 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGfDs使用性 As System.Windows.Forms.TextBox
+End Class
