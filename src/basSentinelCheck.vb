@@ -357,4 +357,11 @@ Rt300:
 
     End Sub
 
+    'プロテクタなし(SP_MODE = -1)のときは保存できない
+    Sub Sp_Pro_Menu_Check()
+        frmMain.上書き保存SToolStripMenuItem.Enabled = (SP_MODE <> -1)
+        frmMain.名前を付けて保存AToolStripMenuItem.Enabled = (SP_MODE <> -1)
+        frmMain.ToolStripButton3.Enabled = (SP_MODE <> -1)
+    End Sub
+
 End Module
