@@ -685,3 +685,20 @@ Public Class CPrnGraph
 
    End Function
 End Class
+
+' 作図ライブラリの線種・色・位置の指定（mdlFigure40/41）
+' AEC_COLOR は PolylineD の線幅と LineYaD の矢印種類に、AEC_ARROW は MeasureW/MeasureH/TextG の位置種類に渡る
+Public Enum AEC_PEN
+    SOLID = 0
+End Enum
+Public Enum AEC_COLOR
+    Black = 1
+    Red = 2
+    Blue = 3
+End Enum
+Public Enum AEC_ARROW
+    RightArrow = 2
+    FilledArrowR = 3
+    FilledArrow = 4
+    LeftArrow = 6
+End Enum

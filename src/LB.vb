@@ -6,6 +6,10 @@ Partial Module mdl構造体LB
         ''' </summary>
         Public 設計手法 As Integer
         Public 検討パターン As Integer
+        ' 形状種類 2 = 前壁傾斜
+        Public Enum enm形状
+            ek形状_傾斜型 = 2
+        End Enum
         Public 揚圧力考慮 As Boolean
         Public DsSw As Integer
         Public 潮位() As Double
@@ -450,7 +454,7 @@ Partial Module mdl構造体LB
     ''' Bit flags combined with Or; edf全部 sets all 16 bits and each other member is a single
     ''' distinct bit.
     ''' </summary>
-    Public Enum enmDrawFlag As Integer
+    Public Enum enmDrawFlag As Long
         edf全部 = 65535
         edf本体 = 1
         edf寸法 = 2
@@ -468,6 +472,23 @@ Partial Module mdl構造体LB
         edf有効高 = 8192
         edf有効高2 = 16384
         edf有効高3 = 32768
+        BLOCK_CRS_ONLY = &H10000L
+        BLOCK_D_ONLY = &H20000L
+        BLOCK_MSN = &H40000L
+        BLOCK_NO_DIM_L = &H80000L
+        eBFr = &H100000L
+        eBLo = &H200000L
+        ec基礎_設計荷重_一般図_前壁_要素名_荷重 = &H400000L
+        edimH = &H800000L
+        eflgShowBeta = &H1000000L
+        ekd破線表示 = &H2000000L
+        ekd縮尺表示 = &H4000000L
+        ekd露線表示 = &H8000000L
+        etkFlag = &H10000000L
+        etk奥行Dim = &H20000000L
+        FlgShowEndKaku = &H40000000L
+        FlgShowFuku = &H80000000L
+        FlgShowJikuKaku = &H100000000L
     End Enum
 
     Public Enum enm位置 As Integer

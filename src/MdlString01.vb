@@ -8,7 +8,7 @@ Module MdlString01
     'num      : 項目
     'using_   : 書式
     '
-    Public Function Format2(ByRef num As Object, ByVal using_ As String) As String
+    Public Function Format2(ByRef num As Object, Optional ByVal using_ As String = "###0.000") As String
 
         ' Output is always exactly Len(using_) characters: the text is left-padded with spaces,
         ' and a longer result keeps only its rightmost characters.

@@ -82,7 +82,7 @@ Module basSentinelCheck
             ' With no key file the block is skipped, PErr is set to 12 and the setup warning is
             ' shown.
             If Len(fl_a) Then
-                Using sr As New IO.StreamReader("AECPRO.KEY")
+                Using sr As New System.IO.StreamReader("AECPRO.KEY")
                     For i = 0 To 11
                         ' Only the first 12 characters are read, so the file must hold at least
                         ' 12.

@@ -693,5 +693,10 @@ GetValue_Err:
         GoTo GetValue_End
     End Sub
 
+    ' 実行時エラーの内容を表示する
+    Private Sub ErrMsgBox()
+        MsgBox("エラー番号 " & Err.Number & vbCrLf & Err.Description, MsgBoxStyle.Exclamation)
+    End Sub
+
 
 End Class

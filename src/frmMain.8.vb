@@ -87,7 +87,7 @@ Partial Public Class frmMain
         End If
         fn = fn & ".BMP"
 
-        If IO.File.Exists(mdl変数.APPPATH & "\Material\" & fn) = True Then
+        If System.IO.File.Exists(mdl変数.APPPATH & "\Material\" & fn) = True Then
 
             Dim cImage03_HP As Image = Image.FromFile(mdl変数.APPPATH & "\Material\" & fn)
             Me.Pic吊筋.BackgroundImage = cImage03_HP

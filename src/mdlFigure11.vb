@@ -350,7 +350,7 @@ Module mdlFigure11
             yBottom = 0
 
             yA = LB.荷重土圧2(LB.据付高(), Target荷重) + LB.荷重残留水圧2(LB.据付高(), enm荷重.ekj常時)
-            yE = yA : yTemp = LB.DsLv() - LB.据付高()
+            yE = yA : yTemp = LB.DsLv - LB.据付高()
             dblPm(0).x = yA : dblPm(0).y = yBottom
             dblPm(1).x = yE : dblPm(1).y = yTemp
             PrnGraph.PolylineD(dblPm, 2)

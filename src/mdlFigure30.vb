@@ -53,17 +53,17 @@ Module mdlFigure30
             Next i
             P(0).x = 0 : P(0).y = 200
             P(1).x = 1000 : P(1).y = 200
-            strings = Format2(LB.Values(LEnum.enm寸法.esz全巾), LB.fmt寸法)
+            strings = Format2(LB.寸法(LEnum.enm寸法.esz全巾), LB.fmt寸法)
             Graph.MeasureW(P(0), P(1), -200, strings, 4, 0.0000000001, 70)
             ' Each half dimension shows the full width divided by two, so 3000 gives 1500 on both
             ' sides. The drawn split at x=500 is fixed.
             P(0).x = 500 : P(0).y = 200
             P(1).x = 1000 : P(1).y = 200
-            strings = Format2(LB.Values(LEnum.enm寸法.esz全巾) / 2, LB.fmt寸法)
+            strings = Format2(LB.寸法(LEnum.enm寸法.esz全巾) / 2, LB.fmt寸法)
             Graph.MeasureW(P(0), P(1), -100, strings, 4, 0.0000000001, 70)
             P(0).x = 0 : P(0).y = 200
             P(1).x = 500 : P(1).y = 200
-            strings = Format2(LB.Values(LEnum.enm寸法.esz全巾) / 2, LB.fmt寸法)
+            strings = Format2(LB.寸法(LEnum.enm寸法.esz全巾) / 2, LB.fmt寸法)
             Graph.MeasureW(P(0), P(1), -100, strings, 4, 0.0000000001, 70)
         Else
             ' This closed outline is a strip from y=300 to 400 with two buttresses, at x=200–300
@@ -100,21 +100,21 @@ Module mdlFigure30
             Next i
             P(0).x = 0 : P(0).y = 300
             P(1).x = 1000 : P(1).y = 300
-            strings = Format2(LB.Values(LEnum.enm寸法.esz全巾), LB.fmt寸法)
+            strings = Format2(LB.寸法(LEnum.enm寸法.esz全巾), LB.fmt寸法)
             Graph.MeasureW(P(0), P(1), -200, strings, 4, 0.0000000001, 70)
             ' The a and L dimensions end at the buttress centrelines, x=250 and x=750. The drawn
             ' lengths stay 250/500/250 whatever values the labels show.
             P(0).x = 0 : P(0).y = 300
             P(1).x = 250 : P(1).y = 300
-            strings = "a=" & Format$(LB.Values(LEnum.enm寸法.esz張出長), LB.fmt寸法)
+            strings = "a=" & Format$(LB.寸法(LEnum.enm寸法.esz張出長), LB.fmt寸法)
             Graph.MeasureW(P(0), P(1), -100, strings, 4, 0.0000000001, 70)
             P(0).x = 250 : P(0).y = 300
             P(1).x = 750 : P(1).y = 300
-            strings = "L=" & Format$(LB.Values(LEnum.enm寸法.esz扶壁間長), LB.fmt寸法)
+            strings = "L=" & Format$(LB.寸法(LEnum.enm寸法.esz扶壁間長), LB.fmt寸法)
             Graph.MeasureW(P(0), P(1), -100, strings, 4, 0.0000000001, 70)
             P(0).x = 750 : P(0).y = 300
             P(1).x = 1000 : P(1).y = 300
-            strings = "a=" & Format$(LB.Values(LEnum.enm寸法.esz張出長), LB.fmt寸法)
+            strings = "a=" & Format$(LB.寸法(LEnum.enm寸法.esz張出長), LB.fmt寸法)
             Graph.MeasureW(P(0), P(1), -100, strings, 4, 0.0000000001, 70)
         End If
 

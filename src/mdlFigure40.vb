@@ -9,7 +9,7 @@ Module mdlFigure40
 
     '			フーチングの配置と寸法
 
-    Public Sub figureF41(ByVal fno As Integer, ByVal P0 As AECLicense2.CPoint, ByVal G_Width As Double, ByVal G_Height As Double, ByVal DataRect As AECLicense2.CRect, ByVal Tp As Integer)
+    Public Sub figureF41(ByVal fno As Integer, ByVal P0 As CPoint, ByVal G_Width As Double, ByVal G_Height As Double, ByVal DataRect As CRect, ByVal Tp As Integer)
 
         ' This is the footing layout sketch. Tp = 0 labels the corners p4, p5 and p6; any other
         ' value labels them p1, p2 and p3. LB.形状種類 = 0 gives a sloped top rising from 700 to 850,
@@ -18,12 +18,12 @@ Module mdlFigure40
 
         ' All eleven points are created up front because the drawing reuses the same objects and
         ' overwrites only the coordinates it needs.
-        Dim Pt(10) As AECLicense2.CPoint
+        Dim Pt(10) As CPoint
         For I = 0 To (Pt.Length - 1)
-            Pt(I) = New AECLicense2.CPoint
+            Pt(I) = New CPoint
         Next
 
-        Dim FIG1 As New AECLicense2.CPrnGraph
+        Dim FIG1 As New CPrnGraph
         FIG1.SetFileNo(fno)
         FIG1.SetFrame(P0, G_Width, G_Height)
         FIG1.SetDataRect(DataRect.left, DataRect.top, DataRect.rihght, DataRect.bottom)
@@ -41,7 +41,7 @@ Module mdlFigure40
             Pt(3).x = 0
             Pt(3).y = 500
 
-            FIG1.PolylineD(Pt, 4, True, AEC_PEN.SOLID, AECLicense2.AEC_COLOR.Black)
+            FIG1.PolylineD(Pt, 4, True, AEC_PEN.SOLID, AEC_COLOR.Black)
         Else
 
             Pt(0).x = 0
@@ -54,7 +54,7 @@ Module mdlFigure40
             Pt(3).y = 500
 
 
-            FIG1.PolylineD(Pt, 4, True, AEC_PEN.SOLID, AECLicense2.AEC_COLOR.Black)
+            FIG1.PolylineD(Pt, 4, True, AEC_PEN.SOLID, AEC_COLOR.Black)
         End If
         Pt(0).x = 0
         Pt(0).y = 500
@@ -66,7 +66,7 @@ Module mdlFigure40
         Pt(3).x = 0
         Pt(3).y = 200
 
-        FIG1.PolylineD(Pt, 4, True, AEC_PEN.SOLID, AECLicense2.AEC_COLOR.Red)
+        FIG1.PolylineD(Pt, 4, True, AEC_PEN.SOLID, AEC_COLOR.Red)
 
         ' The reference line runs 20 units above the red bottom edge (0,200)-(1000,300), so the
         ' hatch lines stop just inside the footing.
@@ -82,7 +82,7 @@ Module mdlFigure40
             Pt(2).x = I
             ' Only Pt(2).x is set here; Pt(2).y is left to 直線補間 on the line Pt(0)-Pt(1).
             Call Math01.直線補間(Pt(0), Pt(1), Pt(2))
-            FIG1.LineYaD(Pt(2), Pt(3), AECLicense2.AEC_COLOR.Red)
+            FIG1.LineYaD(Pt(2), Pt(3), AEC_COLOR.Red)
         Next
 
         Pt(0).x = 0
@@ -131,7 +131,7 @@ Module mdlFigure40
             Pt(0).y = 300
             Pt(1).x = 800
             Pt(1).y = 480
-            FIG1.LineYaD(Pt(0), Pt(1), AECLicense2.AEC_COLOR.Red)
+            FIG1.LineYaD(Pt(0), Pt(1), AEC_COLOR.Red)
 
             ' h is measured on the right edge, so its top must match the shape drawn above: 850
             ' for the sloped top, 800 for the flat one.
@@ -172,19 +172,19 @@ Module mdlFigure40
 
 
     End Sub
-    Public Sub figureF42(ByVal fno As Integer, ByVal P0 As AECLicense2.CPoint, ByVal G_Width As Double, ByVal G_Height As Double, ByVal DataRect As AECLicense2.CRect)
+    Public Sub figureF42(ByVal fno As Integer, ByVal P0 As CPoint, ByVal G_Width As Double, ByVal G_Height As Double, ByVal DataRect As CRect)
         '杭頭固定度係数
 
         Dim I As Integer
         ' This is the pile-head fixity sketch. h runs from the same start point as d down to y =
         ' 100, so it spans d and d' together.
         Dim moji As String
-        Dim Pt(10) As AECLicense2.CPoint
+        Dim Pt(10) As CPoint
         For I = 0 To (Pt.Length - 1)
-            Pt(I) = New AECLicense2.CPoint
+            Pt(I) = New CPoint
         Next
 
-        Dim FIG1 As New AECLicense2.CPrnGraph
+        Dim FIG1 As New CPrnGraph
         FIG1.SetFileNo(fno)
         FIG1.SetFrame(P0, G_Width, G_Height)
         FIG1.SetDataRect(DataRect.left, DataRect.top, DataRect.rihght, DataRect.bottom)

@@ -14,34 +14,34 @@ Module mdlFigure41
     ''' This draws the ground reaction diagram for load case Draw荷重土圧, labelled P1 to P3 at all
     ''' three nodes.
     ''' </summary>
-    Public Sub fcngLoad1(ByVal fno As Integer, ByVal P0 As AECLicense2.CPoint, ByVal G_Width As Double, ByVal G_Height As Double, ByVal DataRect As AECLicense2.CRect, ByVal Draw荷重土圧 As LEnum.enm荷重)
+    Public Sub fcngLoad1(ByVal fno As Integer, ByVal P0 As CPoint, ByVal G_Width As Double, ByVal G_Height As Double, ByVal DataRect As CRect, ByVal Draw荷重土圧 As LEnum.enm荷重)
         Dim I As Integer
         Dim moji As String
-        Dim FIG1 As New AECLicense2.CPrnGraph
+        Dim FIG1 As New CPrnGraph
         FIG1.SetFileNo(fno)
         FIG1.SetFrame(P0, G_Width, G_Height)
         FIG1.SetDataRect(DataRect.left, DataRect.top, DataRect.rihght, DataRect.bottom)
 
         FIG1.Drawframe(False)
 
-        Dim Pt(10) As AECLicense2.CPoint
+        Dim Pt(10) As CPoint
         For I = 0 To (Pt.Length - 1)
-            Pt(I) = New AECLicense2.CPoint
+            Pt(I) = New CPoint
         Next
 
         '                ２分割３節点
 
         Dim DX(4) As Double
         For I = 0 To 2
-            DX(I) = LB.get_compフーチング位置(I)
+            DX(I) = LB.compフーチング位置(I)
         Next
-        ' DX(4) holds LB.get_荷重地盤反力(2, ...) and is used below as an x position and as a width
+        ' DX(4) holds LB.荷重地盤反力(2, ...) and is used below as an x position and as a width
         ' label.
-        DX(4) = LB.get_荷重地盤反力(2, Draw荷重土圧) 'ks
+        DX(4) = LB.荷重地盤反力(2, Draw荷重土圧) 'ks
 
 
         '地盤反力
-        If LB.get_荷重地盤反力(1, Draw荷重土圧) > (10 ^ (-10)) Then
+        If LB.荷重地盤反力(1, Draw荷重土圧) > (10 ^ (-10)) Then
             Pt(0).x = DX(0)
             Pt(0).y = 0
             Pt(1).x = DX(2)
@@ -50,7 +50,7 @@ Module mdlFigure41
             Pt(2).y = LB.地盤反力(DX(2), Draw荷重土圧)
             Pt(3).x = DX(0)
             Pt(3).y = LB.地盤反力(DX(0), Draw荷重土圧)
-            FIG1.PolylineD(Pt, 4, True, 0, AECLicense2.AEC_COLOR.Blue)
+            FIG1.PolylineD(Pt, 4, True, 0, AEC_COLOR.Blue)
         Else
             Pt(0).x = DX(0)
             Pt(0).y = 0
@@ -58,7 +58,7 @@ Module mdlFigure41
             Pt(1).y = 0
             Pt(2).x = DX(0)
             Pt(2).y = LB.地盤反力(DX(0), Draw荷重土圧)
-            FIG1.PolylineD(Pt, 3, True, 0, AECLicense2.AEC_COLOR.Blue)
+            FIG1.PolylineD(Pt, 3, True, 0, AEC_COLOR.Blue)
             moji = (Format2(DX(4), "#0.000"))
             FIG1.MeasureW(Pt(0), Pt(1), 50, moji, AEC_ARROW.FilledArrowR, 10 ^ (-10), 70)
         End If
@@ -83,23 +83,23 @@ Module mdlFigure41
     ''' This draws the self-weight diagram over DX(0)-DX(1) only, labelled q1 and q2. SetFrame and
     ''' SetDataRect come after the DataRect change so that the adjusted range is the one drawn.
     ''' </summary>
-    Public Sub fcngLoad2(ByVal fno As Integer, ByVal P0 As AECLicense2.CPoint, ByVal G_Width As Double, ByVal G_Height As Double, ByVal DataRect As AECLicense2.CRect, ByVal Draw荷重土圧 As LEnum.enm荷重)
+    Public Sub fcngLoad2(ByVal fno As Integer, ByVal P0 As CPoint, ByVal G_Width As Double, ByVal G_Height As Double, ByVal DataRect As CRect, ByVal Draw荷重土圧 As LEnum.enm荷重)
         Dim I As Integer
         Dim moji As String
-        Dim FIG1 As New AECLicense2.CPrnGraph
+        Dim FIG1 As New CPrnGraph
         FIG1.SetFileNo(fno)
 
 
-        Dim Pt(10) As AECLicense2.CPoint
+        Dim Pt(10) As CPoint
         For I = 0 To (Pt.Length - 1)
-            Pt(I) = New AECLicense2.CPoint
+            Pt(I) = New CPoint
         Next
 
         '                ２分割３節点
 
         Dim DX(4) As Double
         For I = 0 To 2
-            DX(I) = LB.get_compフーチング位置(I)
+            DX(I) = LB.compフーチング位置(I)
         Next
         ' With top 10 and self-weight 3 at DX(1), top becomes 5, halved because 5 > 3. With
         ' self-weight 8, top becomes 10 - 8 = 2. In both cases bottom becomes 0. When the
@@ -132,7 +132,7 @@ Module mdlFigure41
         Pt(2).y = LB.フーチング自重(DX(1))
         Pt(3).x = DX(0)
         Pt(3).y = LB.フーチング自重(DX(0))
-        FIG1.PolylineD(Pt, 4, True, 0, AECLicense2.AEC_COLOR.Blue)
+        FIG1.PolylineD(Pt, 4, True, 0, AEC_COLOR.Blue)
 
         For I = 0 To 1
             Pt(0).x = DX(I)
@@ -152,29 +152,29 @@ Module mdlFigure41
     ''' at DX(2). Plotted heights use the absolute value so the shape stays on one side of the axis,
     ''' while the labels Y1 and Y2 keep the sign of LB.揚圧力.
     ''' </summary>
-    Public Sub fcngLoad3(ByVal fno As Integer, ByVal P0 As AECLicense2.CPoint, ByVal G_Width As Double, ByVal G_Height As Double, ByVal DataRect As AECLicense2.CRect, ByVal Draw荷重土圧 As LEnum.enm荷重)
+    Public Sub fcngLoad3(ByVal fno As Integer, ByVal P0 As CPoint, ByVal G_Width As Double, ByVal G_Height As Double, ByVal DataRect As CRect, ByVal Draw荷重土圧 As LEnum.enm荷重)
         Dim I As Integer
         Dim moji As String
-        Dim FIG1 As New AECLicense2.CPrnGraph
+        Dim FIG1 As New CPrnGraph
         FIG1.SetFileNo(fno)
         FIG1.SetFrame(P0, G_Width, G_Height)
         FIG1.SetDataRect(DataRect.left, DataRect.top, DataRect.rihght, DataRect.bottom)
 
         FIG1.Drawframe(False)
 
-        Dim Pt(10) As AECLicense2.CPoint
+        Dim Pt(10) As CPoint
         For I = 0 To (Pt.Length - 1)
-            Pt(I) = New AECLicense2.CPoint
+            Pt(I) = New CPoint
         Next
 
         '                ２分割３節点
 
         Dim DX(4) As Double
         For I = 0 To 2
-            DX(I) = LB.get_compフーチング位置(I)
+            DX(I) = LB.compフーチング位置(I)
         Next
 
-        DX(4) = LB.get_荷重揚圧力(LEnum.eap揚圧力.eap距離)
+        DX(4) = LB.荷重揚圧力(LEnum.eap揚圧力.eap距離)
 
         '揚圧力
         Pt(0).x = DX(4)
@@ -182,8 +182,8 @@ Module mdlFigure41
         Pt(1).x = DX(2)
         Pt(1).y = 0
         Pt(2).x = DX(4)
-        Pt(2).y = System.Math.Abs(LB.get_荷重揚圧力(LEnum.eap揚圧力.eap強度))
-        FIG1.PolylineD(Pt, 3, True, 0, AECLicense2.AEC_COLOR.Blue)
+        Pt(2).y = System.Math.Abs(LB.荷重揚圧力(LEnum.eap揚圧力.eap強度))
+        FIG1.PolylineD(Pt, 3, True, 0, AEC_COLOR.Blue)
 
         For I = 0 To 1
             Pt(0).x = DX(I)
@@ -209,28 +209,28 @@ Module mdlFigure41
     ''' This is the same as fcngLoad3 but uses the G values. The Pu labels negate LB.揚圧力G, so -2.5
     ''' prints as 2.500.
     ''' </summary>
-    Public Sub fcngLoad3_G(ByVal fno As Integer, ByVal P0 As AECLicense2.CPoint, ByVal G_Width As Double, ByVal G_Height As Double, ByVal DataRect As AECLicense2.CRect, ByVal Draw荷重土圧 As LEnum.enm荷重)
+    Public Sub fcngLoad3_G(ByVal fno As Integer, ByVal P0 As CPoint, ByVal G_Width As Double, ByVal G_Height As Double, ByVal DataRect As CRect, ByVal Draw荷重土圧 As LEnum.enm荷重)
         Dim I As Integer
         Dim moji As String
-        Dim FIG1 As New AECLicense2.CPrnGraph
+        Dim FIG1 As New CPrnGraph
         FIG1.SetFileNo(fno)
         FIG1.SetFrame(P0, G_Width, G_Height)
         FIG1.SetDataRect(DataRect.left, DataRect.top, DataRect.rihght, DataRect.bottom)
         FIG1.Drawframe(False)
 
-        Dim Pt(10) As AECLicense2.CPoint
+        Dim Pt(10) As CPoint
         For I = 0 To (Pt.Length - 1)
-            Pt(I) = New AECLicense2.CPoint
+            Pt(I) = New CPoint
         Next
 
         '                ２分割３節点
 
         Dim DX(4) As Double
         For I = 0 To 2
-            DX(I) = LB.get_compフーチング位置(I)
+            DX(I) = LB.compフーチング位置(I)
         Next
 
-        DX(4) = LB.get_荷重揚圧力G(LEnum.eap揚圧力.eap距離)
+        DX(4) = LB.荷重揚圧力G(LEnum.eap揚圧力.eap距離)
 
 
         '揚圧力
@@ -239,8 +239,8 @@ Module mdlFigure41
         Pt(1).x = DX(2)
         Pt(1).y = 0
         Pt(2).x = DX(4)
-        Pt(2).y = System.Math.Abs(LB.get_荷重揚圧力G(LEnum.eap揚圧力.eap強度))
-        FIG1.PolylineD(Pt, 3, True, 0, AECLicense2.AEC_COLOR.Blue)
+        Pt(2).y = System.Math.Abs(LB.荷重揚圧力G(LEnum.eap揚圧力.eap強度))
+        FIG1.PolylineD(Pt, 3, True, 0, AEC_COLOR.Blue)
 
         For I = 0 To 1
             Pt(0).x = DX(I)
@@ -268,19 +268,19 @@ Module mdlFigure41
     ''' <summary>
     ''' This draws the combined load at DX(0) and DX(1), labelled P4 and P5 (I + 4).
     ''' </summary>
-    Public Sub fcngLoad4(ByVal fno As Integer, ByVal P0 As AECLicense2.CPoint, ByVal G_Width As Double, ByVal G_Height As Double, ByVal DataRect As AECLicense2.CRect, ByVal Draw荷重土圧 As LEnum.enm荷重)
+    Public Sub fcngLoad4(ByVal fno As Integer, ByVal P0 As CPoint, ByVal G_Width As Double, ByVal G_Height As Double, ByVal DataRect As CRect, ByVal Draw荷重土圧 As LEnum.enm荷重)
         Dim I As Integer
         Dim moji As String
-        Dim FIG1 As New AECLicense2.CPrnGraph
+        Dim FIG1 As New CPrnGraph
         FIG1.SetFileNo(fno)
         FIG1.SetFrame(P0, G_Width, G_Height)
         FIG1.SetDataRect(DataRect.left, DataRect.top, DataRect.rihght, DataRect.bottom)
 
         FIG1.Drawframe(False)
 
-        Dim Pt(10) As AECLicense2.CPoint
+        Dim Pt(10) As CPoint
         For I = 0 To (Pt.Length - 1)
-            Pt(I) = New AECLicense2.CPoint
+            Pt(I) = New CPoint
         Next
 
         '                ２分割３節点
@@ -288,7 +288,7 @@ Module mdlFigure41
         Dim DX(4) As Double
 
         For I = 0 To 2
-            DX(I) = LB.get_compフーチング位置(I)
+            DX(I) = LB.compフーチング位置(I)
         Next
 
         Pt(0).x = DX(0)
@@ -299,7 +299,7 @@ Module mdlFigure41
         Pt(2).y = LB.フーチング合成荷重(DX(1), Draw荷重土圧)
         Pt(3).x = DX(0)
         Pt(3).y = LB.フーチング合成荷重(DX(0), Draw荷重土圧)
-        FIG1.PolylineD(Pt, 4, True, 0, AECLicense2.AEC_COLOR.Blue)
+        FIG1.PolylineD(Pt, 4, True, 0, AEC_COLOR.Blue)
 
         For I = 0 To 1
             Pt(0).x = DX(I)
@@ -333,15 +333,15 @@ Module mdlFigure41
     ''' This plots -Kjc.D1 at Kjc.DX(0) and Kjc.DX(1), while the labels D1 and D2 print D1 as
     ''' stored.
     ''' </summary>
-    Public Sub fcngLoad2G(ByVal fno As Integer, ByVal P0 As AECLicense2.CPoint, ByVal G_Width As Double, ByVal G_Height As Double, ByVal DataRect As AECLicense2.CRect, ByVal Draw荷重土圧 As LEnum.enm荷重)
+    Public Sub fcngLoad2G(ByVal fno As Integer, ByVal P0 As CPoint, ByVal G_Width As Double, ByVal G_Height As Double, ByVal DataRect As CRect, ByVal Draw荷重土圧 As LEnum.enm荷重)
         Dim I As Integer
         Dim moji As String
-        Dim FIG1 As New AECLicense2.CPrnGraph
+        Dim FIG1 As New CPrnGraph
         FIG1.SetFileNo(fno)
 
-        Dim Pt(10) As AECLicense2.CPoint
+        Dim Pt(10) As CPoint
         For I = 0 To (Pt.Length - 1)
-            Pt(I) = New AECLicense2.CPoint
+            Pt(I) = New CPoint
         Next
 
         '                ２分割３節点
@@ -376,7 +376,7 @@ Module mdlFigure41
         Pt(2).y = -(Kjc.D1(1))
         Pt(3).x = DX(0)
         Pt(3).y = -(Kjc.D1(0))
-        FIG1.PolylineD(Pt, 4, True, 0, AECLicense2.AEC_COLOR.Blue)
+        FIG1.PolylineD(Pt, 4, True, 0, AEC_COLOR.Blue)
 
         For I = 0 To 1
             Pt(0).x = DX(I)
@@ -396,33 +396,33 @@ Module mdlFigure41
     ''' <summary>
     ''' This works like fcngLoad1 but uses text size 60 and dimension offset 30.
     ''' </summary>
-    Public Sub fcngLoad1G(ByVal fno As Integer, ByVal P0 As AECLicense2.CPoint, ByVal G_Width As Double, ByVal G_Height As Double, ByVal DataRect As AECLicense2.CRect, ByVal Draw荷重土圧 As LEnum.enm荷重)
+    Public Sub fcngLoad1G(ByVal fno As Integer, ByVal P0 As CPoint, ByVal G_Width As Double, ByVal G_Height As Double, ByVal DataRect As CRect, ByVal Draw荷重土圧 As LEnum.enm荷重)
         Dim I As Integer
         Dim moji As String
-        Dim FIG1 As New AECLicense2.CPrnGraph
+        Dim FIG1 As New CPrnGraph
         FIG1.SetFileNo(fno)
         FIG1.SetFrame(P0, G_Width, G_Height)
         FIG1.SetDataRect(DataRect.left, DataRect.top, DataRect.rihght, DataRect.bottom)
 
         FIG1.Drawframe(False)
 
-        Dim Pt(10) As AECLicense2.CPoint
+        Dim Pt(10) As CPoint
         For I = 0 To (Pt.Length - 1)
-            Pt(I) = New AECLicense2.CPoint
+            Pt(I) = New CPoint
         Next
 
         '                ２分割３節点
 
         Dim DX(4) As Double
         For I = 0 To 2
-            DX(I) = LB.get_compフーチング位置(I)
+            DX(I) = LB.compフーチング位置(I)
         Next
 
-        DX(4) = LB.get_荷重地盤反力(2, Draw荷重土圧) 'ks
+        DX(4) = LB.荷重地盤反力(2, Draw荷重土圧) 'ks
 
 
         '地盤反力
-        If LB.get_荷重地盤反力(1, Draw荷重土圧) > (10 ^ (-10)) Then
+        If LB.荷重地盤反力(1, Draw荷重土圧) > (10 ^ (-10)) Then
             Pt(0).x = DX(0)
             Pt(0).y = 0
             Pt(1).x = DX(2)
@@ -431,7 +431,7 @@ Module mdlFigure41
             Pt(2).y = LB.地盤反力(DX(2), Draw荷重土圧)
             Pt(3).x = DX(0)
             Pt(3).y = LB.地盤反力(DX(0), Draw荷重土圧)
-            FIG1.PolylineD(Pt, 4, True, 0, AECLicense2.AEC_COLOR.Blue)
+            FIG1.PolylineD(Pt, 4, True, 0, AEC_COLOR.Blue)
         Else
             Pt(0).x = DX(0)
             Pt(0).y = 0
@@ -439,7 +439,7 @@ Module mdlFigure41
             Pt(1).y = 0
             Pt(2).x = DX(0)
             Pt(2).y = LB.地盤反力(DX(0), Draw荷重土圧)
-            FIG1.PolylineD(Pt, 3, True, 0, AECLicense2.AEC_COLOR.Blue)
+            FIG1.PolylineD(Pt, 3, True, 0, AEC_COLOR.Blue)
             moji = (Format2(DX(4), "#0.000"))
             FIG1.MeasureW(Pt(0), Pt(1), 30, moji, AEC_ARROW.FilledArrowR, 10 ^ (-10), 70)
         End If
@@ -474,20 +474,20 @@ Module mdlFigure41
     ''' labelled; otherwise a third is labelled at Kjc.DX(2), while the outline still covers only
     ''' DX(0)-DX(1).
     ''' </summary>
-    Public Sub fcngLoad4G(ByVal fno As Integer, ByVal P0 As AECLicense2.CPoint, ByVal G_Width As Double, ByVal G_Height As Double, ByVal DataRect As AECLicense2.CRect, ByVal Draw荷重土圧 As LEnum.enm荷重, ByVal Ptn As Integer, ByVal Sptn As Integer)
+    Public Sub fcngLoad4G(ByVal fno As Integer, ByVal P0 As CPoint, ByVal G_Width As Double, ByVal G_Height As Double, ByVal DataRect As CRect, ByVal Draw荷重土圧 As LEnum.enm荷重, ByVal Ptn As Integer, ByVal Sptn As Integer)
         Dim I As Integer
         Dim BFig As Double
         Dim moji As String
-        Dim FIG1 As New AECLicense2.CPrnGraph
+        Dim FIG1 As New CPrnGraph
         FIG1.SetFileNo(fno)
         FIG1.SetFrame(P0, G_Width, G_Height)
         FIG1.SetDataRect(DataRect.left, DataRect.top, DataRect.rihght, DataRect.bottom)
 
         FIG1.Drawframe(False)
 
-        Dim Pt(10) As AECLicense2.CPoint
+        Dim Pt(10) As CPoint
         For I = 0 To (Pt.Length - 1)
-            Pt(I) = New AECLicense2.CPoint
+            Pt(I) = New CPoint
         Next
 
         '                ２分割３節点
@@ -507,7 +507,7 @@ Module mdlFigure41
         Pt(2).y = IIf(Sptn = 0, Kjc.Pe(1, Ptn), Kjc.Ps(1, Ptn))
         Pt(3).x = DX(0)
         Pt(3).y = IIf(Sptn = 0, Kjc.Pe(0, Ptn), Kjc.Ps(0, Ptn))
-        FIG1.PolylineD(Pt, 4, True, 0, AECLicense2.AEC_COLOR.Blue)
+        FIG1.PolylineD(Pt, 4, True, 0, AEC_COLOR.Blue)
 
         ' The loop bound is evaluated once, when the loop starts.
         For I = 0 To IIf(LB.FcgSsw = 0, 1, 2)

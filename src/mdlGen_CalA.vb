@@ -380,10 +380,10 @@ Module mdlGen_CalA
                 ' Loads are taken at a height measured from the bottom. The section position is
                 ' raised by the installation height and the base slab thickness.
                 y = LB.mvar検討前壁(x).Iti + LB.据付高() + LB(LEnum.enm寸法.esz底版厚)
-                Kja.D2(x) = LB.get_荷重土圧2(y, LEnum.enm荷重.ekj常時)
-                Kja.D3(x) = LB.get_荷重土圧2(y, LEnum.enm荷重.ekj地震時)   ' 2007/11/16
-                Kja.Z1(x) = LB.get_荷重残留水圧2(y, LEnum.enm荷重.ekj常時)
-                Kja.Z2(x) = LB.get_荷重残留水圧2(y, LEnum.enm荷重.ekj地震時)   ' 2007/11/16
+                Kja.D2(x) = LB.荷重土圧2(y, LEnum.enm荷重.ekj常時)
+                Kja.D3(x) = LB.荷重土圧2(y, LEnum.enm荷重.ekj地震時)   ' 2007/11/16
+                Kja.Z1(x) = LB.荷重残留水圧2(y, LEnum.enm荷重.ekj常時)
+                Kja.Z2(x) = LB.荷重残留水圧2(y, LEnum.enm荷重.ekj地震時)   ' 2007/11/16
                 LB.DousuiK(y, Kja.DsY(x), Kja.Ds(x))
 
                 '   主働土圧 + 静水圧
@@ -411,9 +411,9 @@ Module mdlGen_CalA
 
                 If LB.形状種類 = 2 Then
                     ' System.Math.Cos takes radians, so this angle value must be in radians.
-                    Kja.Pe(x, 0) = Kja.Pe(x, 0) * Cos(LB.get_寸法2(LEnum.enm寸法2.est前壁傾斜角2))
-                    Kja.Pe(x, 1) = Kja.Pe(x, 1) * Cos(LB.get_寸法2(LEnum.enm寸法2.est前壁傾斜角2))
-                    Kja.Ps(x, 0) = Kja.Ps(x, 0) * Cos(LB.get_寸法2(LEnum.enm寸法2.est前壁傾斜角2))
+                    Kja.Pe(x, 0) = Kja.Pe(x, 0) * Cos(LB.寸法2(LEnum.enm寸法2.est前壁傾斜角2))
+                    Kja.Pe(x, 1) = Kja.Pe(x, 1) * Cos(LB.寸法2(LEnum.enm寸法2.est前壁傾斜角2))
+                    Kja.Ps(x, 0) = Kja.Ps(x, 0) * Cos(LB.寸法2(LEnum.enm寸法2.est前壁傾斜角2))
                     If Marume_Sw = 1 Then
                         Kja.Pe(x, 0) = funMarume(Kja.Pe(x, 0), 0.001)
                         Kja.Pe(x, 1) = funMarume(Kja.Pe(x, 1), 0.001)
@@ -582,7 +582,7 @@ Module mdlGen_CalA
 
                 ' Sections whose value is exactly 1E-10 are skipped. The marker is compared by
                 ' exact equality.
-                If LB.get_検討前壁(x) <> 1E-10 Then             '2017/10/31 追加
+                If LB.検討前壁(x) <> 1E-10 Then             '2017/10/31 追加
 
                     For s = 0 To 1  '負曲げ・正曲げ
 
@@ -615,7 +615,7 @@ Module mdlGen_CalA
                                     ' cm; for example, 32 mm gives 1.6 cm.
                                     Kja.dA(x, s, kk) = LB.かぶり(1) + 1.0
                                 Else
-                                    Kja.dA(x, s, kk) = LB.かぶり(1) + get_鉄筋径(TK, LEnum.eti鉄筋Info.実径) * 0.05
+                                    Kja.dA(x, s, kk) = LB.かぶり(1) + 鉄筋径(TK, LEnum.eti鉄筋Info.実径) * 0.05
                                 End If
                             Else
                                 Kja.dA(x, s, kk) = LB.有効かぶり(1)                                            '2010/08/11
@@ -625,7 +625,7 @@ Module mdlGen_CalA
                                 If TK <= Kaburi_Max Then    '2018/01/03
                                     Kja.dA(x, s, kk) = LB.かぶり(0) + 1.0
                                 Else
-                                    Kja.dA(x, s, kk) = LB.かぶり(0) + get_鉄筋径(TK, LEnum.eti鉄筋Info.実径) * 0.05
+                                    Kja.dA(x, s, kk) = LB.かぶり(0) + 鉄筋径(TK, LEnum.eti鉄筋Info.実径) * 0.05
                                 End If
                             Else
                                 Kja.dA(x, s, kk) = LB.有効かぶり(0)                                            '2010/08/11
@@ -637,7 +637,7 @@ Module mdlGen_CalA
                         Kja.dB(x, s, kk) = Kja.h(x, s, kk) - Kja.dA(x, s, kk)       '.dB=hk-dd(cm)
 
                         '２）片面配筋
-                        Kja.Tas(x, s, kk) = funAs(get_鉄筋径(Kja.Tk1(x, kk), LEnum.eti鉄筋Info.実径), get_鉄筋径(Kja.Tk2(x, kk), LEnum.eti鉄筋Info.実径), Kja.Tpt(x, kk))  ' As = 面積
+                        Kja.Tas(x, s, kk) = funAs(鉄筋径(Kja.Tk1(x, kk), LEnum.eti鉄筋Info.実径), 鉄筋径(Kja.Tk2(x, kk), LEnum.eti鉄筋Info.実径), Kja.Tpt(x, kk))  ' As = 面積
                         If Marume_Sw = 1 Then Kja.Tas(x, s, kk) = funMarume(Kja.Tas(x, s, kk), 0.01)
                         Kja.pw(x, s, kk) = funPw(Kja.Tas(x, s, kk), Kja.B(x, s, kk), Kja.dB(x, s, kk))   ' Pw = 鉄筋比
                         If Marume_Sw = 1 Then Kja.pw(x, s, kk) = funMarume(Kja.pw(x, s, kk), 0.000001)
@@ -695,7 +695,7 @@ Module mdlGen_CalA
 
             For x = 0 To 3  '検討前壁（４ヶ所）
 
-                If LB.get_検討前壁(x) <> 1E-10 Then             '2017/10/31 追加
+                If LB.検討前壁(x) <> 1E-10 Then             '2017/10/31 追加
 
                     Kja.K1(x, 0, KK) = 1.0#
                     If KK = 0 Then
@@ -710,13 +710,13 @@ Module mdlGen_CalA
                     ' Tk2 = 0 means no secondary bar. Otherwise the smaller of the two diameters
                     ' is used as φ.
                     If Kja.Tk2(x, KK) <> 0 Then
-                        If get_鉄筋径(Kja.Tk1(x, KK), LEnum.eti鉄筋Info.実径) < get_鉄筋径(Kja.Tk2(x, KK), LEnum.eti鉄筋Info.実径) Then
-                            Kja.Fi(x, 0, KK) = get_鉄筋径(Kja.Tk1(x, KK), LEnum.eti鉄筋Info.実径)      '.fi = φ
+                        If 鉄筋径(Kja.Tk1(x, KK), LEnum.eti鉄筋Info.実径) < 鉄筋径(Kja.Tk2(x, KK), LEnum.eti鉄筋Info.実径) Then
+                            Kja.Fi(x, 0, KK) = 鉄筋径(Kja.Tk1(x, KK), LEnum.eti鉄筋Info.実径)      '.fi = φ
                         Else
-                            Kja.Fi(x, 0, KK) = get_鉄筋径(Kja.Tk2(x, KK), LEnum.eti鉄筋Info.実径)      '.fi = φ
+                            Kja.Fi(x, 0, KK) = 鉄筋径(Kja.Tk2(x, KK), LEnum.eti鉄筋Info.実径)      '.fi = φ
                         End If
                     Else
-                        Kja.Fi(x, 0, KK) = get_鉄筋径(Kja.Tk1(x, KK), LEnum.eti鉄筋Info.実径)
+                        Kja.Fi(x, 0, KK) = 鉄筋径(Kja.Tk1(x, KK), LEnum.eti鉄筋Info.実径)
                     End If
                     Kja.Kk(x, 0, KK) = funK(Zr.Nn, Kja.pw(x, 0, KK))                '.K = K     (-)
                     If Marume_Sw = 1 Then Kja.Kk(x, 0, KK) = funMarume(Kja.Kk(x, 0, KK), 0.000001)
@@ -860,7 +860,7 @@ Module mdlGen_CalA
             For x = 0 To 3  '前壁の検討断面(４断面)
 
 
-                If LB.get_検討前壁(x) <> 1E-10 Then             '2017/10/31 追加
+                If LB.検討前壁(x) <> 1E-10 Then             '2017/10/31 追加
 
                     For T = 0 To 1  ' スターラップ無し、有り
 

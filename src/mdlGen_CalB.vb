@@ -91,16 +91,16 @@ Module mdlGen_CalB
         ' Uplift enters only the normal column; the seismic column stays 0.
         If LB.揚圧力考慮G = True Then
             If LB.検討底版 = 0 Then
-                Kjb.Pu(0, 0) = -LB.揚圧力G(LB.get_comp底版位置(1))
+                Kjb.Pu(0, 0) = -LB.揚圧力G(LB.comp底版位置(1))
                 Kjb.Pu(0, 1) = 0
-                Kjb.Pu(1, 0) = -LB.揚圧力G(LB.get_comp底版位置(3))
+                Kjb.Pu(1, 0) = -LB.揚圧力G(LB.comp底版位置(3))
                 Kjb.Pu(1, 1) = 0
             Else
-                Kjb.Pu(0, 0) = -LB.揚圧力G(LB.get_comp底版位置(1))
+                Kjb.Pu(0, 0) = -LB.揚圧力G(LB.comp底版位置(1))
                 Kjb.Pu(0, 1) = 0
-                Kjb.Pu(1, 0) = -LB.揚圧力G(LB.get_comp底版位置(2))
+                Kjb.Pu(1, 0) = -LB.揚圧力G(LB.comp底版位置(2))
                 Kjb.Pu(1, 1) = 0
-                Kjb.Pu(2, 0) = -LB.揚圧力G(LB.get_comp底版位置(3))
+                Kjb.Pu(2, 0) = -LB.揚圧力G(LB.comp底版位置(3))
                 Kjb.Pu(2, 1) = 0
             End If
         End If
@@ -126,14 +126,14 @@ Module mdlGen_CalB
                     im = 3
                 End If
                 If i <> 3 Then
-                    Din(i) = LB.get_comp底版位置(i + 1)
+                    Din(i) = LB.comp底版位置(i + 1)
                     ' Din and Dout are offset by one. For i < 3, Din(i) and Dout(i + 1) hold the
                     ' same slab position. For i = 3 they hold the normal and seismic reaction
                     ' points, which can differ.
-                    Dout(i + 1) = LB.get_comp底版位置(i + 1)
+                    Dout(i + 1) = LB.comp底版位置(i + 1)
                 Else                            ' i = 3
-                    Din(i) = LB.get_荷重地盤反力(2, ekj常時)
-                    Dout(i + 1) = LB.get_荷重地盤反力(2, ekj地震時)
+                    Din(i) = LB.荷重地盤反力(2, ekj常時)
+                    Dout(i + 1) = LB.荷重地盤反力(2, ekj地震時)
                 End If
 
                 '   地盤反力
@@ -161,7 +161,7 @@ Module mdlGen_CalB
                 ' There is no water head when the normal tide is at or below the installation
                 ' elevation. Otherwise the head is 高さ(etsRWLto盤上) plus the slab thickness, e.g.
                 ' 2.0 + 0.8 = 2.8.
-                If LB.潮位(etd潮位.常時) <= LB.get_形状標高(ehk据付高) Then
+                If LB.潮位(etd潮位.常時) <= LB.形状標高(ehk据付高) Then
                     Kjb.wF(im, 1) = 0
                 Else
                     Kjb.wF(im, 1) = LB.高さ(etsRWLto盤上) + LB(enm寸法.esz底版厚)
@@ -184,9 +184,9 @@ Module mdlGen_CalB
                     ' 0 at x = 0 and -20 at x = 4 give -5 at x = 1. This must run before the
                     ' factored sums, which read row 3.
                     For k = 0 To 1
-                        Ten(0).X = LB.get_comp底版位置(1)
+                        Ten(0).X = LB.comp底版位置(1)
                         Ten(0).Y = Kjb.Dv(0, k)
-                        Ten(1).X = LB.get_comp底版位置(3)
+                        Ten(1).X = LB.comp底版位置(3)
                         ' Index 検討底版 + 1 is the row of position 3: row 1 with two positions, row 2
                         ' with three.
                         Ten(1).Y = Kjb.Dv(LB.検討底版 + 1, k)
@@ -201,9 +201,9 @@ Module mdlGen_CalB
                 End If
                 If im = 3 Then
                     For k = 0 To 1
-                        Ten(0).X = LB.get_comp底版位置(1)
+                        Ten(0).X = LB.comp底版位置(1)
                         Ten(0).Y = Kjb.Df(0, k)
-                        Ten(1).X = LB.get_comp底版位置(3)
+                        Ten(1).X = LB.comp底版位置(3)
                         Ten(1).Y = Kjb.Df(LB.検討底版 + 1, k)
                         If k = 0 Then
                             Ten(2).X = Din(i)
@@ -218,9 +218,9 @@ Module mdlGen_CalB
                 ' row.
                 If im = 3 Then
                     k = 0
-                    Ten(0).X = LB.get_comp底版位置(1)
+                    Ten(0).X = LB.comp底版位置(1)
                     Ten(0).Y = Kjb.Pu(0, k)
-                    Ten(1).X = LB.get_comp底版位置(3)
+                    Ten(1).X = LB.comp底版位置(3)
                     Ten(1).Y = Kjb.Pu(LB.検討底版 + 1, k)
                     If k = 0 Then
                         Ten(2).X = Din(i)
@@ -467,7 +467,7 @@ Module mdlGen_CalB
                                     If dmax <= Kaburi_Max Then
                                         Kjb.dA(ikA, j, k) = LB.かぶり(3) + 1.0#             ' 手計算のべ-スの位置と合わすため加算
                                     Else
-                                        Kjb.dA(ikA, j, k) = LB.かぶり(3) + (get_鉄筋径(dmax, eti鉄筋Info.実径) * 0.05)
+                                        Kjb.dA(ikA, j, k) = LB.かぶり(3) + (鉄筋径(dmax, eti鉄筋Info.実径) * 0.05)
                                     End If
                                 Else
                                     Kjb.dA(ikA, j, k) = LB.有効かぶり(3)
@@ -477,7 +477,7 @@ Module mdlGen_CalB
                                     If dmax <= Kaburi_Max Then
                                         Kjb.dA(ikA, j, k) = LB.かぶり(2) + 1.0#             ' 手計算のべ-スの位置と合わすため加算
                                     Else
-                                        Kjb.dA(ikA, j, k) = LB.かぶり(2) + (get_鉄筋径(dmax, eti鉄筋Info.実径) * 0.05)
+                                        Kjb.dA(ikA, j, k) = LB.かぶり(2) + (鉄筋径(dmax, eti鉄筋Info.実径) * 0.05)
                                     End If
                                 Else
                                     Kjb.dA(ikA, j, k) = LB.有効かぶり(2)
@@ -489,7 +489,7 @@ Module mdlGen_CalB
                                     If dmax <= Kaburi_Max Then
                                         Kjb.dA(ikA, j, k) = LB.かぶり(2) + 1.0#             ' 手計算のべ-スの位置と合わすため加算
                                     Else
-                                        Kjb.dA(ikA, j, k) = LB.かぶり(2) + (get_鉄筋径(dmax, eti鉄筋Info.実径) * 0.05)
+                                        Kjb.dA(ikA, j, k) = LB.かぶり(2) + (鉄筋径(dmax, eti鉄筋Info.実径) * 0.05)
                                     End If
                                 Else
                                     Kjb.dA(ikA, j, k) = LB.有効かぶり(2)
@@ -499,7 +499,7 @@ Module mdlGen_CalB
                                     If dmax <= Kaburi_Max Then
                                         Kjb.dA(ikA, j, k) = LB.かぶり(3) + 1.0#             ' 手計算のべ-スの位置と合わすため加算
                                     Else
-                                        Kjb.dA(ikA, j, k) = LB.かぶり(3) + (get_鉄筋径(dmax, eti鉄筋Info.実径) * 0.05)
+                                        Kjb.dA(ikA, j, k) = LB.かぶり(3) + (鉄筋径(dmax, eti鉄筋Info.実径) * 0.05)
                                     End If
                                 Else
                                     Kjb.dA(ikA, j, k) = LB.有効かぶり(3)
@@ -512,8 +512,8 @@ Module mdlGen_CalB
                         ' checks also read.
                         Kjb.dB(ikA, j, k) = Kjb.h(ikA, j, k) - Kjb.dA(ikA, j, k)
                         '
-                        Kjb.Tas(ikA, j, k) = funAs(get_鉄筋径(Kjb.Tk1(ikA, k), eti鉄筋Info.実径), _
-                                                   get_鉄筋径(Kjb.Tk2(ikA, k), eti鉄筋Info.実径), _
+                        Kjb.Tas(ikA, j, k) = funAs(鉄筋径(Kjb.Tk1(ikA, k), eti鉄筋Info.実径), _
+                                                   鉄筋径(Kjb.Tk2(ikA, k), eti鉄筋Info.実径), _
                                                    Kjb.Tpt(ikA, k))
 
                         If Marume_Sw = 1 Then
@@ -621,13 +621,13 @@ Module mdlGen_CalB
                     ' Fi is the smaller actual diameter when a second bar is set; otherwise it is
                     ' the first bar's diameter.
                     If Kjb.Tk2(ikA, j) <> 0.0 Then
-                        If get_鉄筋径(Kjb.Tk1(ikA, j), eti鉄筋Info.実径) < get_鉄筋径(Kjb.Tk2(ikA, j), eti鉄筋Info.実径) Then
-                            Kjb.Fi(ikA, 0, j) = get_鉄筋径(Kjb.Tk1(ikA, j), eti鉄筋Info.実径)
+                        If 鉄筋径(Kjb.Tk1(ikA, j), eti鉄筋Info.実径) < 鉄筋径(Kjb.Tk2(ikA, j), eti鉄筋Info.実径) Then
+                            Kjb.Fi(ikA, 0, j) = 鉄筋径(Kjb.Tk1(ikA, j), eti鉄筋Info.実径)
                         Else
-                            Kjb.Fi(ikA, 0, j) = get_鉄筋径(Kjb.Tk2(ikA, j), eti鉄筋Info.実径)
+                            Kjb.Fi(ikA, 0, j) = 鉄筋径(Kjb.Tk2(ikA, j), eti鉄筋Info.実径)
                         End If
                     Else
-                        Kjb.Fi(ikA, 0, j) = get_鉄筋径(Kjb.Tk1(ikA, j), eti鉄筋Info.実径)
+                        Kjb.Fi(ikA, 0, j) = 鉄筋径(Kjb.Tk1(ikA, j), eti鉄筋Info.実径)
                     End If
 
                     Kjb.Kk(ikA, 0, j) = funK(Zr.Nn, Kjb.pw(ikA, 0, j))
@@ -1002,11 +1002,11 @@ Module mdlGen_CalB
     ''' </summary>
     Public Function GetNDH(ByVal DH As Double, ByVal n As Integer) As Double
         If n = CountDosou() Or n = 3 Then
-            GetNDH = LB.get_形状標高(ehk据付高) + LB(enm寸法.esz底版厚)
+            GetNDH = LB.形状標高(ehk据付高) + LB(enm寸法.esz底版厚)
         ElseIf n = 1 Then
-            GetNDH = LB.get_形状標高(ehk裏込土境界線1)          ''一段目のとき
+            GetNDH = LB.形状標高(ehk裏込土境界線1)          ''一段目のとき
         ElseIf n = 2 Then
-            GetNDH = LB.get_形状標高(ehk裏込土境界線2)          '二段目のとき
+            GetNDH = LB.形状標高(ehk裏込土境界線2)          '二段目のとき
         End If
     End Function
 
@@ -1020,7 +1020,7 @@ Module mdlGen_CalB
         ' reinforced-concrete weight. The function returns Tan times the slab thickness.
         If LB.設計手法 = enc設計手法.長期 Or LB.GnTei = False Then
             Tan = LB.盤重
-            If LB.潮位(etd潮位.常時) <= LB.get_形状標高(ehk据付高) Then
+            If LB.潮位(etd潮位.常時) <= LB.形状標高(ehk据付高) Then
                 Tan = LB.単重(ekj_土質.etd鉄筋コンクリート)
             End If
         Else

@@ -58,13 +58,13 @@ Module mdlGeneral1
         pic.SetFrame(p, figuHeight, figuWidth)
         ' Uses the body view's rect, so the elevations share its data range.
         pic.SetDataRect(rect.left, rect.top, rect.rihght, rect.bottom)
-        pic.GraphFrameAdjust()
+        pic.GraphFrameAdjust(LEnum.enm調整種類.eat左下, 0)
 
         Call mdlGnrl02.Gnrl標高(graph, pic)
 
         Dim l As LEnum.enm荷重
         '### 位置修正 ### 2011/02/07
-        mdl変数.LB.get_Target荷重(荷重No)        '対象となる荷重を取得する
+        l = mdl変数.LB.Target荷重(荷重No)        '対象となる荷重を取得する
 
         ' Pattern 0 maps to 常時, 1 to 地震時 and any other value to 引波時.
         l = CInt(IIf(LB.検討パターン = 0, LEnum.enm荷重.ekj常時, _

@@ -229,16 +229,16 @@ Module mdlPrnSub01
         ' The side view extent uses the larger of total width and depth. For example, width 3.0
         ' and depth 4.5 give 4.5.
         Dim MaxB As Double
-        If LB.LBDATA(LEnum.enm寸法.esz全巾) > LB.LBDATA(LEnum.enm寸法.esz全奥行) Then
-            MaxB = LB.LBDATA(LEnum.enm寸法.esz全巾)
+        If LB.寸法(LEnum.enm寸法.esz全巾) > LB.寸法(LEnum.enm寸法.esz全奥行) Then
+            MaxB = LB.寸法(LEnum.enm寸法.esz全巾)
         Else
-            MaxB = LB.LBDATA(LEnum.enm寸法.esz全奥行)
+            MaxB = LB.寸法(LEnum.enm寸法.esz全奥行)
         End If
 
         Dim R As New CRect
 
         ' R is passed only to the side view. The front and top views take no extent.
-        R.f(0, LB.LBDATA(LEnum.enm寸法.esz全高さ), MaxB, 0)
+        R.f(0, LB.寸法(LEnum.enm寸法.esz全高さ), MaxB, 0)
 
         Call mdlFigure01.BlockSide(Fno, Ptxt, 1500, 1800, R, LEnum.enm調整種類.eat左下, mdl構造体LB.enmDrawFlag.eBLo Or mdl構造体LB.enmDrawFlag.eBFr Or mdl構造体LB.enmDrawFlag.edimH)
 

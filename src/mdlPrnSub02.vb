@@ -110,7 +110,7 @@ Module mdlPrnSub02
                     ' marker 0.0000000001. Every per-section loop in this module repeats this
                     ' same test, so the marker has to be stored with that literal. Any other
                     ' value, however small, lets the section through.
-                    If .get_検討前壁(n) <> 0.0000000001 Then
+                    If .検討前壁(n) <> 0.0000000001 Then
                         PrintLine(i, "$0  LB_204.PFM")
                         ' Right$ keeps the last character, which is the single digit n + 1,
                         ' because n runs only from 0 to 3.
@@ -121,7 +121,7 @@ Module mdlPrnSub02
                         For j = 0 To (If(k = 1, .土圧荷重層数(1), .土圧荷重層数(0)) - 1)
                             GH1 = .土圧標高(j, LT)
                             GH2 = .土圧標高(j + 1, LT)
-                            HW = .get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf標高)
+                            HW = .comp検討前壁(n, mdltypedef.enm検討前壁.ekf標高)
                             ' The top bound is inclusive and the bottom exclusive. With
                             ' descending layer heights, a section lying exactly on a boundary
                             ' matches only the layer whose top it is, so it is printed once.
@@ -156,7 +156,7 @@ Module mdlPrnSub02
                     PrintLine(i, "$0  LB_205E.PFM")
                     '前壁を検討対象にしてる時
                     For n = 0 To 3
-                        If .get_検討前壁(n) <> 0.0000000001 Then
+                        If .検討前壁(n) <> 0.0000000001 Then
                             PrintLine(i, "$0  LB_206E.PFM        LB_206E.PZK")
                             ' Mid$ on "12345" gives the digit n + 1. n stops at 3, so the
                             ' fifth character is never reached.
@@ -164,8 +164,8 @@ Module mdlPrnSub02
                             PrintLine(i, "002 " & Format$(.DsKh, "0.00"))
                             PrintLine(i, "003 " & Format2(.単重(2), "#0.00"))
                             PrintLine(i, "004 " & Format2(.DsHH, "#0.000"))
-                            PrintLine(i, "005 " & Format2(.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf動水圧y), "#0.000"))
-                            PrintLine(i, "006 " & Format2(.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf動水圧強度), "##0.000"))
+                            PrintLine(i, "005 " & Format2(.comp検討前壁(n, mdltypedef.enm検討前壁.ekf動水圧y), "#0.000"))
+                            PrintLine(i, "006 " & Format2(.comp検討前壁(n, mdltypedef.enm検討前壁.ekf動水圧強度), "##0.000"))
                         End If
                     Next n
                     ' The formula figure is written once, after the loop, even though every
@@ -188,13 +188,13 @@ Module mdlPrnSub02
                     End If
                     '前壁を検討対象にしてる時
                     For n = 0 To 3
-                        If .get_検討前壁(n) <> 0.0000000001 Then
-                            HW = .get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf標高)
+                        If .検討前壁(n) <> 0.0000000001 Then
+                            HW = .comp検討前壁(n, mdltypedef.enm検討前壁.ekf標高)
                             P(0) = .荷重土圧2(HW, LT)
                             P(1) = .荷重残留水圧2(HW, LT)
                             ' The resultant comes from 合成常時 on pass 0 and from 合成非常時 on pass
                             ' 1. The same choice recurs in every per-section block.
-                            P(2) = .get_comp検討前壁(n, If(k = 0, mdltypedef.enm検討前壁.ekf合成常時, mdltypedef.enm検討前壁.ekf合成非常時))
+                            P(2) = .comp検討前壁(n, If(k = 0, mdltypedef.enm検討前壁.ekf合成常時, mdltypedef.enm検討前壁.ekf合成非常時))
 
                             ' DousuiK is called for every section, even when DsSw is not 1.
                             ' Field 008 prints P(3) after the call in both layouts.
@@ -221,11 +221,11 @@ Module mdlPrnSub02
                     PrintLine(i, "$0  LB_205b.PFM")
                     '前壁を検討対象にしてる時
                     For n = 0 To 3
-                        If .get_検討前壁(n) <> 0.0000000001 Then
-                            HW = .get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf標高)
+                        If .検討前壁(n) <> 0.0000000001 Then
+                            HW = .comp検討前壁(n, mdltypedef.enm検討前壁.ekf標高)
                             P(0) = .荷重土圧2(HW, LT)
                             P(1) = .荷重引波圧2(HW)
-                            P(2) = .get_comp検討前壁(n, If(k = 0, mdltypedef.enm検討前壁.ekf合成常時, mdltypedef.enm検討前壁.ekf合成非常時))
+                            P(2) = .comp検討前壁(n, If(k = 0, mdltypedef.enm検討前壁.ekf合成常時, mdltypedef.enm検討前壁.ekf合成非常時))
                             PrintLine(i, "$0  LB_206b.PFM")
                             PrintLine(i, "001 Ｐ" & MaruNum(n + 1))
                             PrintLine(i, "002 ＰE" & Mid("12345", n + 1, 1))
@@ -239,14 +239,14 @@ Module mdlPrnSub02
                     PrintLine(i, "$0  LB_205c.PFM")
                     '前壁を検討対象にしてる時
                     For n = 0 To 3
-                        If .get_検討前壁(n) <> 0.0000000001 Then
-                            HW = .get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf標高)
+                        If .検討前壁(n) <> 0.0000000001 Then
+                            HW = .comp検討前壁(n, mdltypedef.enm検討前壁.ekf標高)
                             P(0) = .荷重土圧2(HW, LT)
                             P(1) = .荷重引波圧2(HW)
                             ' This layout has no ＰE or Ｐω label lines, so the fields shift:
                             ' 002 holds 荷重土圧2, 003 荷重残留水圧2, 004 荷重引波圧2 and 005 the resultant.
                             P(4) = .荷重残留水圧2(HW, LT)
-                            P(2) = .get_comp検討前壁(n, If(k = 0, mdltypedef.enm検討前壁.ekf合成常時, mdltypedef.enm検討前壁.ekf合成非常時))
+                            P(2) = .comp検討前壁(n, If(k = 0, mdltypedef.enm検討前壁.ekf合成常時, mdltypedef.enm検討前壁.ekf合成非常時))
                             PrintLine(i, "$0  LB_206c.PFM")
                             PrintLine(i, "001 Ｐ" & MaruNum(n + 1))
                             PrintLine(i, "002 " & Format2(P(0), .fmt荷重))
@@ -262,14 +262,14 @@ Module mdlPrnSub02
                     ' 0015 Ｐ'1＝　171.182   ΘA'1＝　  0.277     ΘA1＝　  0.277
                     PrintLine(i, "$0  LB_207.PFM")
                     For n = 0 To 3
-                        If .get_検討前壁(n) <> 0.0000000001 Then
-                            HW = .get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf標高)
-                            P(0) = .get_comp検討前壁(n, If(k = 0, mdltypedef.enm検討前壁.ekf合成常時, mdltypedef.enm検討前壁.ekf合成非常時))
+                        If .検討前壁(n) <> 0.0000000001 Then
+                            HW = .comp検討前壁(n, mdltypedef.enm検討前壁.ekf標高)
+                            P(0) = .comp検討前壁(n, If(k = 0, mdltypedef.enm検討前壁.ekf合成常時, mdltypedef.enm検討前壁.ekf合成非常時))
                             ' Radians are converted to degrees for printing; for example, 0.5
                             ' rad gives about 28.648.
-                            dum(0) = .get_寸法2(LEnum.enm寸法2.est前壁傾斜角2) * 180.0# / Math.PI
-                            dum(1) = .get_寸法2(LEnum.enm寸法2.est前壁傾斜角) * 180.0# / Math.PI
-                            P(1) = .get_comp検討前壁(n, If(k = 0, mdltypedef.enm検討前壁.ekf前面水位, mdltypedef.enm検討前壁.ekf前面常時水位))
+                            dum(0) = .寸法2(LEnum.enm寸法2.est前壁傾斜角2) * 180.0# / Math.PI
+                            dum(1) = .寸法2(LEnum.enm寸法2.est前壁傾斜角) * 180.0# / Math.PI
+                            P(1) = .comp検討前壁(n, If(k = 0, mdltypedef.enm検討前壁.ekf前面水位, mdltypedef.enm検討前壁.ekf前面常時水位))
                             PrintLine(i, "$0  LB_208.PFM")
                             PrintLine(i, "001 Ｐ" & MaruNum(n + 1))
                             PrintLine(i, "002 " & Format2(P(0), .fmt荷重))
@@ -291,9 +291,9 @@ Module mdlPrnSub02
 
             For n = 0 To 3
                 '前壁を検討対象にしてる時
-                If LB.get_検討前壁(n) <> 0.0000000001 Then
-                    P(0) = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf合成常時)
-                    P(1) = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf合成非常時)
+                If LB.検討前壁(n) <> 0.0000000001 Then
+                    P(0) = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf合成常時)
+                    P(1) = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf合成非常時)
                     If LB.検討パターン = 2 Then
                         P(3) = P(1)
                     Else
@@ -363,13 +363,13 @@ Module mdlPrnSub02
             PrintLine(i, "$H  LB_220.PFM")
             For n = 0 To 3
                 '前壁を検討対象にしてる時
-                If LB.get_検討前壁(n) <> 0.0000000001 Then
+                If LB.検討前壁(n) <> 0.0000000001 Then
                     PrintLine(i, "$0  LB_221.PFM")
                     PrintLine(i, "001 断面" & Mid$("①②③④⑤", n + 1, 1))
-                    PrintLine(i, "002 " & Format2(LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf荷重), LB.fmt荷重))
-                    PrintLine(i, "003 " & Format2(LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf長さ), LB.fmt寸法))
-                    PrintLine(i, "004 " & Format2(LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfモーメント), LB.fmt荷重))
-                    PrintLine(i, "005 " & Format2(LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfせん断力), LB.fmt荷重))
+                    PrintLine(i, "002 " & Format2(LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf荷重), LB.fmt荷重))
+                    PrintLine(i, "003 " & Format2(LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf長さ), LB.fmt寸法))
+                    PrintLine(i, "004 " & Format2(LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfモーメント), LB.fmt荷重))
+                    PrintLine(i, "005 " & Format2(LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfせん断力), LB.fmt荷重))
                 End If
             Next n
             PrintLine(i, "$H")
@@ -378,16 +378,16 @@ Module mdlPrnSub02
             PrintLine(i, "$H  LB_220B.PFM")
             For n = 0 To 3
                 '前壁を検討対象にしてる時
-                If LB.get_検討前壁(n) <> 0.0000000001 Then
+                If LB.検討前壁(n) <> 0.0000000001 Then
                     PrintLine(i, "$0  LB_221B.PFM")
                     PrintLine(i, "001 断面" & Mid$("①②③④⑤", n + 1, 1))
-                    PrintLine(i, "002 " & Format2(LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf荷重), LB.fmt荷重))
-                    PrintLine(i, "003 " & Format2(LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf張出長), LB.fmt寸法))
-                    PrintLine(i, "004 " & Format2(LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf扶壁間隔), LB.fmt寸法))
-                    PrintLine(i, "005 " & Format2(LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfモーメント), LB.fmt荷重))
-                    PrintLine(i, "006 " & Format2(LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfせん断力), LB.fmt荷重))
-                    PrintLine(i, "007 " & Format2(LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfモーメント海), LB.fmt荷重))
-                    PrintLine(i, "008 " & Format2(LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfせん断力海), LB.fmt荷重))
+                    PrintLine(i, "002 " & Format2(LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf荷重), LB.fmt荷重))
+                    PrintLine(i, "003 " & Format2(LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf張出長), LB.fmt寸法))
+                    PrintLine(i, "004 " & Format2(LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf扶壁間隔), LB.fmt寸法))
+                    PrintLine(i, "005 " & Format2(LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfモーメント), LB.fmt荷重))
+                    PrintLine(i, "006 " & Format2(LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfせん断力), LB.fmt荷重))
+                    PrintLine(i, "007 " & Format2(LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfモーメント海), LB.fmt荷重))
+                    PrintLine(i, "008 " & Format2(LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfせん断力海), LB.fmt荷重))
                 End If
             Next n
             PrintLine(i, "$H")
@@ -415,19 +415,19 @@ Module mdlPrnSub02
         ' The layout letter follows the highest examined section: D if index 3 is examined,
         ' else C for 2, else B for 1, else A. Lower sections do not matter, so with only
         ' sections 0 and 2 examined the layout is C.
-        If LB.get_検討前壁(3) <> 0.0000000001 Then
+        If LB.検討前壁(3) <> 0.0000000001 Then
             If SW_TAU0 = 1 Then
                 PrintLine(i, "$1  LB_240D.PFM")
             Else
                 PrintLine(i, "$1  LB_241D.PFM")
             End If
-        ElseIf LB.get_検討前壁(2) <> 0.0000000001 Then
+        ElseIf LB.検討前壁(2) <> 0.0000000001 Then
             If SW_TAU0 = 1 Then
                 PrintLine(i, "$1  LB_240C.PFM")
             Else
                 PrintLine(i, "$1  LB_241C.PFM")
             End If
-        ElseIf LB.get_検討前壁(1) <> 0.0000000001 Then
+        ElseIf LB.検討前壁(1) <> 0.0000000001 Then
             If SW_TAU0 = 1 Then
                 PrintLine(i, "$1  LB_240B.PFM")
             Else
@@ -457,31 +457,31 @@ Module mdlPrnSub02
 
         For n = 0 To 3
             '前壁を検討対象にしてる時
-            If LB.get_検討前壁(n) <> 0.0000000001 Then
-                PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfモーメント)
+            If LB.検討前壁(n) <> 0.0000000001 Then
+                PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfモーメント)
                 ' Field numbers are n * 20 plus 11 to 27. Section 0 uses 011–027 and section 3
                 ' uses 071–087; the 17 offsets fit inside the 20-wide block, so no two
                 ' sections share a number.
                 s = Format$(n * 20 + 11, "000 ") & Format2(PE, "#####.000  ")
                 PrintLine(i, s)
 
-                PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfせん断力)
+                PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfせん断力)
                 s = Format$(n * 20 + 12, "000 ") & Format2(PE, "#####.000  ")
                 PrintLine(i, s)
 
-                PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf単位巾)
+                PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf単位巾)
                 s = Format$(n * 20 + 13, "000 ") & Format2(PE, "   ######  ")
                 PrintLine(i, s)
 
-                PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf版厚)
+                PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf版厚)
                 s = Format$(n * 20 + 14, "000 ") & Format2(PE, "   ####.0  ")
                 PrintLine(i, s)
 
-                PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfかぶり)
+                PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfかぶり)
                 s = Format$(n * 20 + 15, "000 ") & Format2(PE, "   ####.0  ")
                 PrintLine(i, s)
 
-                PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf有効高)
+                PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf有効高)
                 s = Format$(n * 20 + 16, "000 ") & Format2(PE, "   ####.0  ")
                 PrintLine(i, s)
 
@@ -499,9 +499,9 @@ Module mdlPrnSub02
                 ' A second size is printed only when the two types differ and the smaller one
                 ' is at least 1. A type below 1 counts as no second bar.
                 If j = k Or k < 1 Then
-                    s = get_鉄筋径(j, LEnum.eti鉄筋Info.呼称) & "  "
+                    s = 鉄筋径(j, LEnum.eti鉄筋Info.呼称) & "  "
                 Else
-                    s = get_鉄筋径(j, LEnum.eti鉄筋Info.呼称) & "  " & get_鉄筋径(k, LEnum.eti鉄筋Info.呼称) & "  "
+                    s = 鉄筋径(j, LEnum.eti鉄筋Info.呼称) & "  " & 鉄筋径(k, LEnum.eti鉄筋Info.呼称) & "  "
                 End If
                 s = Format$(n * 20 + 17, "000 ") & s
                 PrintLine(i, s)
@@ -509,40 +509,40 @@ Module mdlPrnSub02
                 s = Format$(n * 20 + 18, "000 ") & Format2(LB.前壁鉄筋ピッチ(n), "    ####0  ")
                 PrintLine(i, s)
 
-                PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf断面積)
+                PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf断面積)
                 s = Format$(n * 20 + 19, "000 ") & Format2(PE, "   ###.00  ")
                 PrintLine(i, s)
 
-                PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf鉄筋比)
+                PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf鉄筋比)
                 s = Format$(n * 20 + 20, "000 ") & Format2(PE, " #0.00000  ")
                 PrintLine(i, s)
 
-                PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf中立軸比)
+                PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf中立軸比)
                 s = Format$(n * 20 + 21, "000 ") & Format2(PE, " #0.00000  ")
                 PrintLine(i, s)
 
-                PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfj)
+                PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfj)
                 s = Format$(n * 20 + 22, "000 ") & Format2(PE, " #0.00000  ")
                 PrintLine(i, s)
 
-                PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfσs)
+                PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfσs)
                 s = Format$(n * 20 + 23, "000 ") & Format2(PE, "   ###0.0  ")
                 PrintLine(i, s)
 
-                PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfσc)
+                PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfσc)
                 s = Format$(n * 20 + 24, "000 ") & Format2(PE, "   ###0.0  ")
                 PrintLine(i, s)
 
-                PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfτc)
+                PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfτc)
                 s = Format$(n * 20 + 25, "000 ") & Format2(PE, "   ##0.00  ")
                 PrintLine(i, s)
 
                 If SW_TAU0 = 1 Then
-                    PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf周長)
+                    PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf周長)
                     s = Format$(n * 20 + 26, "000 ") & Format2(PE, "   ###.00  ")
                     PrintLine(i, s)
 
-                    PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfτ0)
+                    PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfτ0)
                     s = Format$(n * 20 + 27, "000 ") & Format2(PE, "   ##0.00  ")
                     PrintLine(i, s)
                 End If
@@ -554,7 +554,7 @@ Module mdlPrnSub02
         If LB.NFhk = 1 Then
             ' The layout letter follows the same highest-examined-section rule as the 陸側
             ' table.
-            If LB.get_検討前壁(3) <> 0.0000000001 Then
+            If LB.検討前壁(3) <> 0.0000000001 Then
 
                 If SW_TAU0 = 1 Then
                     PrintLine(i, "$1  LB_240D.PFM")
@@ -562,13 +562,13 @@ Module mdlPrnSub02
                     PrintLine(i, "$1  LB_241D.PFM")
                 End If
 
-            ElseIf LB.get_検討前壁(2) <> 0.0000000001 Then
+            ElseIf LB.検討前壁(2) <> 0.0000000001 Then
                 If SW_TAU0 = 1 Then
                     PrintLine(i, "$1  LB_240C.PFM")
                 Else
                     PrintLine(i, "$1  LB_241C.PFM")
                 End If
-            ElseIf LB.get_検討前壁(1) <> 0.0000000001 Then
+            ElseIf LB.検討前壁(1) <> 0.0000000001 Then
                 If SW_TAU0 = 1 Then
                     PrintLine(i, "$1  LB_240B.PFM")
                 Else
@@ -591,28 +591,28 @@ Module mdlPrnSub02
             End If
             For n = 0 To 3
                 '前壁を検討対象にしてる時
-                If LB.get_検討前壁(n) <> 0.0000000001 Then
-                    PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfモーメント海)
+                If LB.検討前壁(n) <> 0.0000000001 Then
+                    PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfモーメント海)
                     s = Format$(n * 20 + 11, "000 ") & Format2(PE, "#####.000  ")
                     PrintLine(i, s)
 
-                    PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfせん断力海)
+                    PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfせん断力海)
                     s = Format$(n * 20 + 12, "000 ") & Format2(PE, "#####.000  ")
                     PrintLine(i, s)
 
-                    PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf単位巾海)
+                    PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf単位巾海)
                     s = Format$(n * 20 + 13, "000 ") & Format2(PE, "   ######  ")
                     PrintLine(i, s)
 
-                    PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf版厚海)
+                    PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf版厚海)
                     s = Format$(n * 20 + 14, "000 ") & Format2(PE, "   ####.0  ")
                     PrintLine(i, s)
 
-                    PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfかぶり海)
+                    PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfかぶり海)
                     s = Format$(n * 20 + 15, "000 ") & Format2(PE, "   ####.0  ")
                     PrintLine(i, s)
 
-                    PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf有効高海)
+                    PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf有効高海)
                     s = Format$(n * 20 + 16, "000 ") & Format2(PE, "   ####.0  ")
                     PrintLine(i, s)
 
@@ -625,9 +625,9 @@ Module mdlPrnSub02
                     End If
 
                     If j = k Or k < 1 Then
-                        s = get_鉄筋径(j, LEnum.eti鉄筋Info.呼称) & "  "
+                        s = 鉄筋径(j, LEnum.eti鉄筋Info.呼称) & "  "
                     Else
-                        s = get_鉄筋径(j, LEnum.eti鉄筋Info.呼称) & "  " & get_鉄筋径(k, LEnum.eti鉄筋Info.呼称) & "  "
+                        s = 鉄筋径(j, LEnum.eti鉄筋Info.呼称) & "  " & 鉄筋径(k, LEnum.eti鉄筋Info.呼称) & "  "
                     End If
                     s = Format$(n * 20 + 17, "000 ") & s
                     PrintLine(i, s)
@@ -635,40 +635,40 @@ Module mdlPrnSub02
                     s = Format$(n * 20 + 18, "000 ") & Format2(LB.前壁鉄筋ピッチ海側(n), "####0  ")
                     PrintLine(i, s)
 
-                    PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf断面積海)
+                    PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf断面積海)
                     s = Format$(n * 20 + 19, "000 ") & Format2(PE, "   ###.00  ")
                     PrintLine(i, s)
 
-                    PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf鉄筋比海)
+                    PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf鉄筋比海)
                     s = Format$(n * 20 + 20, "000 ") & Format2(PE, " #0.00000  ")
                     PrintLine(i, s)
 
-                    PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf中立軸比海)
+                    PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf中立軸比海)
                     s = Format$(n * 20 + 21, "000 ") & Format2(PE, " #0.00000  ")
                     PrintLine(i, s)
 
-                    PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfj海)
+                    PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfj海)
                     s = Format$(n * 20 + 22, "000 ") & Format2(PE, " #0.00000  ")
                     PrintLine(i, s)
 
-                    PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfσs海)
+                    PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfσs海)
                     s = Format$(n * 20 + 23, "000 ") & Format2(PE, "   ###0.0  ")
                     PrintLine(i, s)
 
-                    PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfσc海)
+                    PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfσc海)
                     s = Format$(n * 20 + 24, "000 ") & Format2(PE, "   ###0.0  ")
                     PrintLine(i, s)
 
-                    PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfτc海)
+                    PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfτc海)
                     s = Format$(n * 20 + 25, "000 ") & Format2(PE, "   ##0.00  ")
                     PrintLine(i, s)
 
                     If SW_TAU0 = 1 Then
-                        PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf周長海)
+                        PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf周長海)
                         s = Format$(n * 20 + 26, "000 ") & Format2(PE, "   ###.00  ")
                         PrintLine(i, s)
 
-                        PE = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekfτ0海)
+                        PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekfτ0海)
                         s = Format$(n * 20 + 27, "000 ") & Format2(PE, "   ##0.00  ")
                         PrintLine(i, s)
                     End If
@@ -699,7 +699,7 @@ Module mdlPrnSub02
         Dim i1, i2 As Integer
 
         ' The wall angle is converted to degrees once, and every pass prints this same value.
-        dum2 = LB.get_寸法2(LEnum.enm寸法2.est前壁傾斜角2) * 180.0# / Math.PI
+        dum2 = LB.寸法2(LEnum.enm寸法2.est前壁傾斜角2) * 180.0# / Math.PI
         i = FreeFile()
         FileOpen(i, APPPATH & "\Print\PRINT02G.PDT", OpenMode.Output)
         PrintLine(i, "前壁の設計")
@@ -765,7 +765,7 @@ Module mdlPrnSub02
             '前壁を検討対象にしてる時
             For n = 0 To 3
 
-                If LB.get_検討前壁(n) <> 0.0000000001 Then
+                If LB.検討前壁(n) <> 0.0000000001 Then
                     PrintLine(i, "$0  LG_204.PFM")
                     ' Str puts a leading space before a positive number, and Right$(…, 1)
                     ' drops it, leaving just the digit.
@@ -773,7 +773,7 @@ Module mdlPrnSub02
                     For j = 0 To IIf(k = 1, LB.土圧荷重層数(1), LB.土圧荷重層数(0)) - 1
                         GH1 = LB.土圧標高(j, LT)
                         GH2 = LB.土圧標高(j + 1, LT)
-                        HW = LB.get_comp検討前壁(n, mdltypedef.enm検討前壁.ekf標高)
+                        HW = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf標高)
                         If GH1 >= HW And HW > GH2 Then
                             P(0) = LB.荷重土圧2(GH1, LT)
                             PH(0) = LB.荷重土圧2(GH2 + 0.0001, LT)
@@ -794,7 +794,7 @@ Module mdlPrnSub02
                 PrintLine(i, "$0  LG_205E.PFM")
                 '前壁を検討対象にしてる時
                 For n = 0 To 3
-                    If LB.get_検討前壁(n) <> 0.0000000001 Then
+                    If LB.検討前壁(n) <> 0.0000000001 Then
                         PrintLine(i, "$0  LG_206E.PFM        LG_206E.PZK")
                         PrintLine(i, "001  Pdw" & Mid$("12345", n + 1, 1))
                         PrintLine(i, "002 " & Format$(LB.DsKh, "0.00"))
@@ -818,7 +818,7 @@ Module mdlPrnSub02
                 PrintLine(i, "00  終局限界状態")
                 '前壁を検討対象にしてる時
                 For n = 0 To 3
-                    If LB.get_検討前壁(n) <> 0.0000000001 Then
+                    If LB.検討前壁(n) <> 0.0000000001 Then
                         If k = 1 And LB.DsSw = 1 Then
                             PrintLine(i, "$0  LG_206D.PFM")
                         Else
@@ -846,7 +846,7 @@ Module mdlPrnSub02
                     ' 0015 Ｐ'1＝　171.182   ΘA'1＝　  0.277     ΘA1＝　  0.277
                     PrintLine(i, "$0  LG_207.PFM")
                     For n = 0 To 3
-                        If LB.get_検討前壁(n) <> 0.0000000001 Then
+                        If LB.検討前壁(n) <> 0.0000000001 Then
                             PrintLine(i, "$0  LG_208.PFM")
                             PrintLine(i, "01  P" & MaruNum(n + 1))
                             PrintLine(i, "02  " & Format2(Kja.Pe2(n, k), "##0.000"))
@@ -863,7 +863,7 @@ Module mdlPrnSub02
                     PrintLine(i, "00  使用限界状態")
                     '前壁を検討対象にしてる時
                     For n = 0 To 3
-                        If LB.get_検討前壁(n) <> 0.0000000001 Then
+                        If LB.検討前壁(n) <> 0.0000000001 Then
                             PrintLine(i, "$0  LG_206A.PFM")
                             PrintLine(i, "01  P" & MaruNum(n + 1))
                             PrintLine(i, "02  " & Format2(LB.GfD(1, k), "0.00"))
@@ -877,7 +877,7 @@ Module mdlPrnSub02
                         ' 0015 Ｐ'1＝　171.182   ΘA'1＝　  0.277     ΘA1＝　  0.277
                         PrintLine(i, "$0  LG_207.PFM")
                         For n = 0 To 3
-                            If LB.get_検討前壁(n) <> 0.0000000001 Then
+                            If LB.検討前壁(n) <> 0.0000000001 Then
                                 PrintLine(i, "$0  LG_208.PFM")
                                 PrintLine(i, "01  P" & MaruNum(n + 1))
                                 PrintLine(i, "02  " & Format2(Kja.Ps2(n, k), "##0.000"))
@@ -944,7 +944,7 @@ Module mdlPrnSub02
                     PrintLine(i, "$0  LG_223D.PFM")
                 End If
                 For n = 0 To 3
-                    If LB.get_検討前壁(n) <> 0.0000000001 Then
+                    If LB.検討前壁(n) <> 0.0000000001 Then
                         If LB.SdGsw = 0 Then
                             PrintLine(i, "$0  LG_223B.PFM")
                         Else
@@ -974,7 +974,7 @@ Module mdlPrnSub02
                 PrintLine(i, "$0  LG_223D.PFM")
             End If
             For n = 0 To 3
-                If LB.get_検討前壁(n) <> 0.0000000001 Then
+                If LB.検討前壁(n) <> 0.0000000001 Then
                     If LB.SdGsw = 0 Then
                         PrintLine(i, "$0  LG_223B.PFM")
                     Else
@@ -1010,7 +1010,7 @@ Module mdlPrnSub02
                 PrintLine(i, "01  陸側")
                 PrintLine(i, "02  海側")
                 For n = 0 To 3
-                    If LB.get_検討前壁(n) <> 0.0000000001 Then
+                    If LB.検討前壁(n) <> 0.0000000001 Then
                         If LB.SdGsw = 0 Then
                             PrintLine(i, "$0  LG_224C.PFM")
                         Else
@@ -1043,7 +1043,7 @@ Module mdlPrnSub02
             PrintLine(i, "01  陸側")
             PrintLine(i, "02  海側")
             For n = 0 To 3
-                If LB.get_検討前壁(n) <> 0.0000000001 Then
+                If LB.検討前壁(n) <> 0.0000000001 Then
 
                     If LB.SdGsw = 0 Then
                         PrintLine(i, "$0  LG_224C.PFM")
@@ -1148,11 +1148,11 @@ Module mdlPrnSub02
 
             ' Both 常時 and 地震時 are printed for every side, whatever 検討パターン is.
             For k = 0 To 1
-                If LB.get_検討前壁(3) <> 0.0000000001 Then
+                If LB.検討前壁(3) <> 0.0000000001 Then
                     PrintLine(i, "$0  LG_241D.PFM")
-                ElseIf LB.get_検討前壁(2) <> 0.0000000001 Then
+                ElseIf LB.検討前壁(2) <> 0.0000000001 Then
                     PrintLine(i, "$0  LG_241C.PFM")
-                ElseIf LB.get_検討前壁(1) <> 0.0000000001 Then
+                ElseIf LB.検討前壁(1) <> 0.0000000001 Then
                     PrintLine(i, "$0  LG_241B.PFM")
                 Else
                     PrintLine(i, "$0  LG_241A.PFM")
@@ -1163,7 +1163,7 @@ Module mdlPrnSub02
                     PrintLine(i, "99  地震時")
                 End If
                 For j = 0 To 3
-                    If LB.get_検討前壁(j) <> 0.0000000001 Then
+                    If LB.検討前壁(j) <> 0.0000000001 Then
                         PE = Kja.Me_(j, k, n)
                         ' Field numbers here have two digits: j * 20 + 0 to 17, so section 3
                         ' reaches at most 77.
@@ -1198,9 +1198,9 @@ Module mdlPrnSub02
                         End If
 
                         If i1 = i2 Or i2 < 1 Then
-                            s = "      " & get_鉄筋径(i1, LEnum.eti鉄筋Info.呼称)
+                            s = "      " & 鉄筋径(i1, LEnum.eti鉄筋Info.呼称)
                         Else
-                            s = " " & get_鉄筋径(i1, LEnum.eti鉄筋Info.呼称) & "  " & get_鉄筋径(i2, LEnum.eti鉄筋Info.呼称)
+                            s = " " & 鉄筋径(i1, LEnum.eti鉄筋Info.呼称) & "  " & 鉄筋径(i2, LEnum.eti鉄筋Info.呼称)
                         End If
                         ' Ver4.00 60行目ここまで
                         s = Format$(j * 20 + 5, "00  ") & s
@@ -1252,11 +1252,11 @@ Module mdlPrnSub02
 
                 PrintLine(i, "$0  LG_246.PFM")
                 For k = 0 To 1
-                    If LB.get_検討前壁(3) <> 0.0000000001 Then
+                    If LB.検討前壁(3) <> 0.0000000001 Then
                         PrintLine(i, "$0  LG_245D.PFM")
-                    ElseIf LB.get_検討前壁(2) <> 0.0000000001 Then
+                    ElseIf LB.検討前壁(2) <> 0.0000000001 Then
                         PrintLine(i, "$0  LG_245C.PFM")
-                    ElseIf LB.get_検討前壁(1) <> 0.0000000001 Then
+                    ElseIf LB.検討前壁(1) <> 0.0000000001 Then
                         PrintLine(i, "$0  LG_245B.PFM")
                     Else
                         PrintLine(i, "$0  LG_245A.PFM")
@@ -1267,7 +1267,7 @@ Module mdlPrnSub02
                         PrintLine(i, "99  地震時")
                     End If
                     For j = 0 To 3
-                        If LB.get_検討前壁(j) <> 0.0000000001 Then
+                        If LB.検討前壁(j) <> 0.0000000001 Then
                             ' The section labels use fields 95 + j, which are 95 to 98, and
                             ' stay clear of the 0 to 77 value fields.
                             s = Format$(95 + j, "00  ") & Mid$("①②③④⑤", j + 1, 1)
@@ -1319,19 +1319,19 @@ Module mdlPrnSub02
             ' the highest examined section, and the "2" variant is used when 示方Sw or K2007Sw
             ' is set.
             PrintLine(i, "$1  LG_242.PFM")
-            If LB.get_検討前壁(3) <> 0.0000000001 Then
+            If LB.検討前壁(3) <> 0.0000000001 Then
                 If LB.示方Sw = 0 And LB.K2007Sw = 0 Then
                     PrintLine(i, "$0  LG_243D.PFM")
                 Else
                     PrintLine(i, "$0  LG_243D2.PFM")
                 End If
-            ElseIf LB.get_検討前壁(2) <> 0.0000000001 Then
+            ElseIf LB.検討前壁(2) <> 0.0000000001 Then
                 If LB.示方Sw = 0 And LB.K2007Sw = 0 Then
                     PrintLine(i, "$0  LG_243C.PFM")
                 Else
                     PrintLine(i, "$0  LG_243C2.PFM")
                 End If
-            ElseIf LB.get_検討前壁(1) <> 0.0000000001 Then
+            ElseIf LB.検討前壁(1) <> 0.0000000001 Then
                 If LB.示方Sw = 0 And LB.K2007Sw = 0 Then
                     PrintLine(i, "$0  LG_243B.PFM")
                 Else
@@ -1345,7 +1345,7 @@ Module mdlPrnSub02
                 End If
             End If
             For j = 0 To 3
-                If LB.get_検討前壁(j) <> 0.0000000001 Then
+                If LB.検討前壁(j) <> 0.0000000001 Then
                     PE = Kja.Ms(j, 0, n)
                     s = Format$(j * 20 + 0, "00  ") & Format2(PE, "####0.000  ")
                     PrintLine(i, s)
@@ -1433,17 +1433,17 @@ Module mdlPrnSub02
                 End If
                 PKG(1, 0) = LB.GbC(1, 0)
 
-                If LB.get_検討前壁(3) <> 0.0000000001 Then
+                If LB.検討前壁(3) <> 0.0000000001 Then
                     PrintLine(i, "$0  LG_247D.PFM")
-                ElseIf LB.get_検討前壁(2) <> 0.0000000001 Then
+                ElseIf LB.検討前壁(2) <> 0.0000000001 Then
                     PrintLine(i, "$0  LG_247C.PFM")
-                ElseIf LB.get_検討前壁(1) <> 0.0000000001 Then
+                ElseIf LB.検討前壁(1) <> 0.0000000001 Then
                     PrintLine(i, "$0  LG_247B.PFM")
                 Else
                     PrintLine(i, "$0  LG_247A.PFM")
                 End If
                 For j = 0 To 3
-                    If LB.get_検討前壁(j) <> 0.0000000001 Then
+                    If LB.検討前壁(j) <> 0.0000000001 Then
                         s = Format$(95 + j, "00  ") & Mid$("①②③④⑤", j + 1, 1)
                         PrintLine(i, s)
                         PE = Kja.Vs(j, 0, n)
@@ -1490,17 +1490,17 @@ Module mdlPrnSub02
             If LB.示方Sw = 1 And LB.C0(n) > 0.0001 Then
                 'LG_243I.PFM 示方
                 PrintLine(i, "$0  LG_243.PFM")
-                If LB.get_検討前壁(3) <> 0.0000000001 Then
+                If LB.検討前壁(3) <> 0.0000000001 Then
                     PrintLine(i, "$0  LG_243I4.PFM")
-                ElseIf LB.get_検討前壁(2) <> 0.0000000001 Then
+                ElseIf LB.検討前壁(2) <> 0.0000000001 Then
                     PrintLine(i, "$0  LG_243I3.PFM")
-                ElseIf LB.get_検討前壁(1) <> 0.0000000001 Then
+                ElseIf LB.検討前壁(1) <> 0.0000000001 Then
                     PrintLine(i, "$0  LG_243I2.PFM")
                 Else
                     PrintLine(i, "$0  LG_243I1.PFM")
                 End If
                 For j = 0 To 3
-                    If LB.get_検討前壁(j) <> 0.0000000001 Then
+                    If LB.検討前壁(j) <> 0.0000000001 Then
                         PE = LB.T_
                         s = Format$(j * 20 + 0, "00  ") & Format2(PE, "      ###  ")
                         PrintLine(i, s)
@@ -1581,11 +1581,11 @@ Module mdlPrnSub02
             If LB.K2007Sw = 1 Then
                 'LG_253.PFM 指針(土木学会2007)
                 PrintLine(i, "$0  LG_253.PFM")
-                If LB.get_検討前壁(3) <> 0.0000000001 Then
+                If LB.検討前壁(3) <> 0.0000000001 Then
                     PrintLine(i, "$0  LG_253I4.PFM")
-                ElseIf LB.get_検討前壁(2) <> 0.0000000001 Then
+                ElseIf LB.検討前壁(2) <> 0.0000000001 Then
                     PrintLine(i, "$0  LG_253I3.PFM")
-                ElseIf LB.get_検討前壁(1) <> 0.0000000001 Then
+                ElseIf LB.検討前壁(1) <> 0.0000000001 Then
                     PrintLine(i, "$0  LG_253I2.PFM")
                 Else
                     PrintLine(i, "$0  LG_253I1.PFM")
@@ -1600,7 +1600,7 @@ Module mdlPrnSub02
                 smm0(3) = "断 面 ④"
 
                 For j = 0 To 3
-                    If LB.get_検討前壁(j) <> 0.0000000001 Then
+                    If LB.検討前壁(j) <> 0.0000000001 Then
                         PrintLine(i, Format$(j * 20 + 9, "00  ") & smm0(j))
                         PE = Kja.Ms(j, 0, n)
                         s = Format$(j * 20 + 0, "00  ") & Format2(PE, "####0.000  ")

@@ -43,7 +43,7 @@ Partial Module mdlPrnSub03
 
         Call PrintLine(ZOfst, "底版の設計")
         ' The date line is built from the data file name without its extension.
-        Call PrintLine(ZOfst, mdlCalTool.DateTimeforPrn2(IO.Path.GetFileNameWithoutExtension(DATAFILE)))
+        Call PrintLine(ZOfst, mdlCalTool.DateTimeforPrn2(System.IO.Path.GetFileNameWithoutExtension(DATAFILE)))
         '---------------------------------------------------------------------------------------------------------
         Call PrintLine(ZOfst, "$M0 底版の設計")             '＝＝＝＝＝＝＝＝＝＝＝＝＝＝＝＝＝＝＝＝＝＝＝＝＝★
         Call PrintLine(ZOfst, "$1  1行.pfm")
@@ -435,7 +435,7 @@ Partial Module mdlPrnSub03
                 Call PrintLine(ZOfst, repmm)
             End If                    '常/地震 IF End
             Ofst.x = 200
-            M = LB.get_形状標高(enm標高.ehk盛土高) - LB.据付高()
+            M = LB.形状標高(enm標高.ehk盛土高) - LB.据付高()
             C_G = 0
             wRect.f(0#, M, LB(enm寸法.esz全奥行), C_G)
             ' BlockSide returns the drawn width. Moving Ofst.x by 1000 − HW lines the following

@@ -17,7 +17,7 @@ Partial Module mdlPrnSub03
         ' call.
         FileOpen(fno_txt, APPPATH & "\Print\PRINT03.PDT", OpenMode.Output)
         PrintLine(fno_txt, "底版の設計")
-        PrintLine(fno_txt, DateTimeforPrn2(IO.Path.GetFileNameWithoutExtension(DATAFILE)))
+        PrintLine(fno_txt, DateTimeforPrn2(System.IO.Path.GetFileNameWithoutExtension(DATAFILE)))
         pt = New CPoint
         rect = New CRect
         Dim cnt_wak As Integer
@@ -221,7 +221,7 @@ Partial Module mdlPrnSub03
             d1 = LB.形状標高(LEnum.enm標高.ehk盛土高) - LB.据付高()
             Dim L_MAX As Double
             Dim Ha As Double = 0
-            rect.SetRect(0, d1, LB(LEnum.enm寸法.esz全奥行), Ha)
+            rect.f(0, d1, LB(LEnum.enm寸法.esz全奥行), Ha)
             L_MAX = BlockSide(fno_pzk, pt, 1000, 1000, rect, LEnum.enm調整種類.eat右下, CType(4357, mdl構造体LB.enmDrawFlag))
             ' BlockSide returns the drawn width. Shifting pt.x by the unused part of the 1000
             ' width makes the load diagrams below start at the same offset. Example: L_MAX = 800
@@ -232,14 +232,14 @@ Partial Module mdlPrnSub03
             ' diagram uses the same range with the top and bottom swapped.
             qmax = LB.荷重地盤max()
             pt.y += 1700
-            rect.SetRect(0, 0, LB(LEnum.enm寸法.esz全奥行), qmax)
+            rect.f(0, 0, LB(LEnum.enm寸法.esz全奥行), qmax)
             diskLoad1(fno_pzk, pt, L_MAX, 700, rect, q3)
             pt.y += 1000
-            rect.SetRect(0, qmax, LB(LEnum.enm寸法.esz全奥行), 0)
+            rect.f(0, qmax, LB(LEnum.enm寸法.esz全奥行), 0)
             diskLoad2(fno_pzk, pt, L_MAX, 700, rect, q3)
             If LB.検討パターン = 2 AndAlso LB.揚圧力考慮 AndAlso q3 <> LEnum.enm荷重.ekj常時 Then
                 pt.y += 1000
-                rect.SetRect(0, 0, LB(LEnum.enm寸法.esz全奥行), qmax)
+                rect.f(0, 0, LB(LEnum.enm寸法.esz全奥行), qmax)
                 diskLoad3(fno_pzk, pt, L_MAX, 700, rect, q3)
                 ' After the uplift diagram the step is pulled back by 200, so the last diagram
                 ' sits 800 below it instead of 1000.
@@ -255,7 +255,7 @@ Partial Module mdlPrnSub03
             ' The last diagram's range is shifted down by the magnitude of the surcharge at full
             ' depth.
             weit = Math.Abs(LB.底版上載荷重2007(LB.検討底版 + 1, LB(LEnum.enm寸法.esz全奥行), q3))
-            rect.SetRect(0, 0 - weit, LB(LEnum.enm寸法.esz全奥行), qmax - weit)
+            rect.f(0, 0 - weit, LB(LEnum.enm寸法.esz全奥行), qmax - weit)
             diskLoad4(fno_pzk, pt, L_MAX, 700, rect, q3)
             ' The drawing file is closed on every pass, because the next pass opens a new one.
             FileClose(fno_pzk)
@@ -324,7 +324,7 @@ Partial Module mdlPrnSub03
             End If
         End If
         fno_pzk = CreatePzkFile("LB_315.pzk", "底版の設計 曲げモーメント及びせん断図", 40, 18)
-        pt.x = 200 : pt.y = 100 : rect.SetRect(0, 1000, 1000, 0)
+        pt.x = 200 : pt.y = 100 : rect.f(0, 1000, 1000, 0)
         '
         'メイン図 曲げモーメント図
         figureF31(fno_pzk, pt, 1200, 1200, rect)
@@ -370,7 +370,7 @@ Partial Module mdlPrnSub03
             PrintLine(fno_txt, "$1  LB_331.PFM      LB_330.PZK")
         End If
         fno_pzk = CreatePzkFile("LB_330.PZK", "底版の設計 応力度計算（凡例）", 40, 15)
-        pt.x = 100 : pt.y = 300 : rect.SetRect(0, 1000, 2000, 0)
+        pt.x = 100 : pt.y = 300 : rect.f(0, 1000, 2000, 0)
         figureF32(fno_pzk, pt, 4000, 1200, rect)
         pt.x = 600 : pt.y = 3300
         SymbolSqrt(fno_pzk, pt, 800, 120)

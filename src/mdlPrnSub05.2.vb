@@ -89,7 +89,7 @@ Partial Module mdlPrnSub05
                         Pmax = LB.荷重土圧Max(LEnum.enm荷重.ekj引波時) + LB.荷重残留水圧Max() + LB.荷重引波圧Max()
                     End If
             End Select
-            CurRect.SetRect(0, Ytop, Pmax, Ybtm)
+            CurRect.f(0, Ytop, Pmax, Ybtm)
             Faces = New CFaceList
             If i = 0 Then
                 Call mdlFigure51.CenterLoad(nfile, Faces, CurPoint, 2500, 1500, CurRect, LEnum.enm荷重番号.eno常時, 1)
@@ -284,7 +284,7 @@ Partial Module mdlPrnSub05
                 nfile = mdlPrnSub90.CreatePzkFile("LB_525.PZK", "扶壁の設計 扶壁の有効高さ", 45, 15)
                 CurPoint.X = 600
                 CurPoint.Y = 700
-                CurRect.SetRect(0, LB(LEnum.enm寸法.esz全高さ), LB(LEnum.enm寸法.esz全奥行), 0)
+                CurRect.f(0, LB(LEnum.enm寸法.esz全高さ), LB(LEnum.enm寸法.esz全奥行), 0)
 
                 ' The flags are combined by addition, so each must be a distinct bit for the sum
                 ' to act as Or.
@@ -329,7 +329,7 @@ Partial Module mdlPrnSub05
                 nfile = mdlPrnSub90.CreatePzkFile("LB_529.PZK", "扶壁の設計 扶壁の有効高さ", 45, 49)
                 CurPoint.X = 600
                 CurPoint.Y = 700
-                CurRect.SetRect(0, LB(LEnum.enm寸法.esz全高さ), LB(LEnum.enm寸法.esz全奥行), 0)
+                CurRect.f(0, LB(LEnum.enm寸法.esz全高さ), LB(LEnum.enm寸法.esz全奥行), 0)
 
                 FceBlock = mdl構造体LB.enmDrawFlag.BLOCK_MSN + mdl構造体LB.enmDrawFlag.BLOCK_CRS_ONLY
                 Call mdlFigure01.BlockSide(nfile, CurPoint, 1500, 1500, CurRect, LEnum.enm調整種類.eat左下, FceBlock)
@@ -370,7 +370,7 @@ Partial Module mdlPrnSub05
             nfile = mdlPrnSub90.CreatePzkFile("LB_527.PZK", "扶壁の設計 扶壁の有効高さ", 45, 15)
             CurPoint.X = 600
             CurPoint.Y = 700
-            CurRect.SetRect(0, LB(LEnum.enm寸法.esz全高さ), LB(LEnum.enm寸法.esz全奥行), 0)
+            CurRect.f(0, LB(LEnum.enm寸法.esz全高さ), LB(LEnum.enm寸法.esz全奥行), 0)
 
             FceBlock = mdl構造体LB.enmDrawFlag.BLOCK_MSN + mdl構造体LB.enmDrawFlag.BLOCK_D_ONLY
             Call mdlFigure01.BlockSide(nfile, CurPoint, 1500, 1500, CurRect, LEnum.enm調整種類.eat左下, FceBlock)
@@ -400,7 +400,7 @@ Partial Module mdlPrnSub05
                 nfile = mdlPrnSub90.CreatePzkFile("LB_526.PZK", "扶壁の設計 応力度計算（凡例）", 40, 20)
                 CurPoint.X = 300
                 CurPoint.Y = 200
-                CurRect.SetRect(0, 1000, 1500, 0)
+                CurRect.f(0, 1000, 1500, 0)
                 Call mdlFigure50.figureF53(nfile, CurPoint, 1500, 1200, CurRect)
                 FileClose(nfile)
                 For j = 0 To LB.検討扶壁数 - 1
@@ -443,7 +443,7 @@ Partial Module mdlPrnSub05
                 nfile = mdlPrnSub90.CreatePzkFile("LB_526.PZK", "扶壁の設計 応力度計算（凡例）", 40, 20)
                 CurPoint.X = 300
                 CurPoint.Y = 200
-                CurRect.SetRect(0, 1000, 1500, 0)
+                CurRect.f(0, 1000, 1500, 0)
                 Call mdlFigure50.figureF54(nfile, CurPoint, 1500, 1200, CurRect)
                 FileClose(nfile)
                 For j = 0 To LB.検討扶壁数 - 1

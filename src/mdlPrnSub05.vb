@@ -75,7 +75,7 @@ Partial Module mdlPrnSub05
             Select Case LB.検討パターン
                 Case enm地震波検討.ek_常時
                     ' The peak pressure is the maximum earth pressure plus the residual water
-                    ' pressure. The seismic case adds dsP when DsSw = 1. The wave case adds the
+                    ' pressure. The seismic case adds dsP1 when DsSw = 1. The wave case adds the
                     ' wave pressure, and it includes residual water only when 残留水圧考慮 is set.
                     pMAX = LB.荷重土圧Max(enm荷重.ekj常時) + LB.荷重残留水圧Max()
 
@@ -83,9 +83,9 @@ Partial Module mdlPrnSub05
                     pMAX = LB.荷重土圧Max(enm荷重.ekj地震時) + LB.荷重残留水圧Max()
                     If mdl変数.LB.DsSw = 1 Then
                         'Ds算出 (湛水位)
-                        Dim dsK As Double, dsP As Double
-                        Call LB.DousuiK(LB.据付高(), dsK, dsP)
-                        pMAX = pMAX + dsP
+                        Dim dsK As Double, dsP1 As Double
+                        Call LB.DousuiK(LB.据付高(), dsK, dsP1)
+                        pMAX = pMAX + dsP1
                     Else
                     End If
 
@@ -151,7 +151,7 @@ Partial Module mdlPrnSub05
                 Mx += oFaceList.Moment(k)
 
                 'First Fukuheki
-                If LB.検討扶壁(1) + LB.据付高() + LB.数値(enm寸法.esz底版厚) > oFaceList.H0(k + 1) _
+                If LB.検討扶壁(1) + LB.据付高() + LB.寸法(enm寸法.esz底版厚) > oFaceList.H0(k + 1) _
                 AndAlso Not flgFuku01 _
                 AndAlso LB.検討扶壁(1) > 0.0000000001 Then
                     Dim s01 As Double, ss As Double, d1 As Double, a02 As Double, b02 As Double
@@ -160,7 +160,7 @@ Partial Module mdlPrnSub05
                         '地震時
                         If mdl変数.LB.DsSw = 1 Then
                             '地震・液状化検討時
-                            ss = LB.据付高() + LB.数値(enm寸法.esz底版厚) + LB.検討扶壁(1)
+                            ss = LB.据付高() + LB.寸法(enm寸法.esz底版厚) + LB.検討扶壁(1)
                             Call LB.Dousui(ss, s01, a02, a2, b02, b2, 1)
                             If s01 > 0.001 Then
                                 '図表が変更になる 条件がクリアされた時に表示
@@ -232,7 +232,7 @@ Partial Module mdlPrnSub05
 
                 ' Section B follows the same rule as C, using buttress level 0 and flag flgFuku02.
                 ' It sits after the C block so the moment it sees is already taken about B.
-                If LB.検討扶壁(0) + LB.据付高() + LB.数値(enm寸法.esz底版厚) > oFaceList.H0(k + 1) _
+                If LB.検討扶壁(0) + LB.据付高() + LB.寸法(enm寸法.esz底版厚) > oFaceList.H0(k + 1) _
                 AndAlso Not flgFuku02 _
                 AndAlso LB.検討扶壁(0) > 0.0000000001 Then
                     Dim s01 As Double, ss As Double, d1 As Double, a02 As Double, b02 As Double
@@ -243,7 +243,7 @@ Partial Module mdlPrnSub05
                         '地震時
                         If mdl変数.LB.DsSw = 1 Then
                             '地震・液状化検討時
-                            ss = LB.据付高() + LB.数値(enm寸法.esz底版厚) + LB.検討扶壁(0)
+                            ss = LB.据付高() + LB.寸法(enm寸法.esz底版厚) + LB.検討扶壁(0)
                             Call LB.Dousui(ss, s01, a02, a2, b02, b2, 1)
 
                             If s01 > 0.001 Then
@@ -298,7 +298,7 @@ Partial Module mdlPrnSub05
                     If LB.FGaiSw = 0 Then
                         a02 = d1 + LB.検討扶壁(0)
                     Else
-                        a02 = d1 + LB.検討扶壁(0) + LB.数値(enm寸法.esz底版厚)
+                        a02 = d1 + LB.検討扶壁(0) + LB.寸法(enm寸法.esz底版厚)
                     End If
                     PrintLine(fn, "005 " & Format2(a02))
 
@@ -321,7 +321,7 @@ Partial Module mdlPrnSub05
                             ' Section A's level is the slab top when FGaiSw = 0, and 据付高
                             ' otherwise.
                             If LB.FGaiSw = 0 Then
-                                s01 = LB.据付高() + LB.数値(enm寸法.esz底版厚)
+                                s01 = LB.据付高() + LB.寸法(enm寸法.esz底版厚)
                             Else
                                 s01 = LB.据付高()
                             End If
@@ -436,7 +436,7 @@ Partial Module mdlPrnSub05
                 PT.x = 600
                 PT.y = 700
 
-                pRect.f(0, LB.数値(enm寸法.esz全高さ), LB.数値(enm寸法.esz全奥行), 0)
+                pRect.f(0, LB.寸法(enm寸法.esz全高さ), LB.寸法(enm寸法.esz全奥行), 0)
                 drF = enmDrawFlag.eflgShowBeta Or enmDrawFlag.FlgShowFuku
                 Call BlockSide(wID, PT, 1500, 1500, pRect, enm調整種類.eat左下,
                    drF)
@@ -445,16 +445,16 @@ Partial Module mdlPrnSub05
 
                 ' The angle is stored in radians and printed in degrees, so 0.5236 prints as
                 ' 30.000.
-                Dm = LB.数値(enm寸法.eszC扶壁背角) * 180 / Math.PI
+                Dm = LB.寸法(enm寸法.eszC扶壁背角) * 180 / Math.PI
 
                 SZ = "002 " & Format2(Dm, "#0.000")
                 PrintLine(fn, SZ)
-                Dm = LB.数値(enm寸法.esz前壁厚)
+                Dm = LB.寸法(enm寸法.esz前壁厚)
                 SZ = "003 " & Format(Dm, "0.000")
                 PrintLine(fn, SZ)
                 ' This is the wall thickness measured along the sloped back. For example, 0.30 /
                 ' cos 30° gives 0.346.
-                Dm = LB.数値(enm寸法.esz前壁厚) / Math.Cos(LB.数値(enm寸法.eszC扶壁背角))
+                Dm = LB.寸法(enm寸法.esz前壁厚) / Math.Cos(LB.寸法(enm寸法.eszC扶壁背角))
                 If Marume_Sw = 1 Then Dm = funMarume(Dm, 0.001, 0)
 
                 SZ = "004 " & Format(Dm, "0.000")
@@ -491,7 +491,7 @@ Partial Module mdlPrnSub05
                 PT.x = 600
                 PT.y = 700
 
-                pRect.f(0, LB.数値(enm寸法.esz全高さ), LB.数値(enm寸法.esz全奥行), 0)
+                pRect.f(0, LB.寸法(enm寸法.esz全高さ), LB.寸法(enm寸法.esz全奥行), 0)
                 drF = enmDrawFlag.FlgShowJikuKaku Or enmDrawFlag.FlgShowFuku
                 Call BlockSide(wID, PT, 1500, 1500, pRect, enm調整種類.eat左下,
                    drF)
@@ -506,7 +506,7 @@ Partial Module mdlPrnSub05
 
                 FileClose(wID)
 
-                Dm = LB.数値(enm寸法.eszC扶壁背角) * 180 / Math.PI
+                Dm = LB.寸法(enm寸法.eszC扶壁背角) * 180 / Math.PI
                 SZ = "002 " & Format2(Dm, "#0.000°")
                 PrintLine(fn, SZ)
 
@@ -528,7 +528,7 @@ Partial Module mdlPrnSub05
             wID = CreatePzkFile("LB_527.PZK", "扶壁の設計 扶壁の有効高さ", 45, 26)
             PT.x = 600
             PT.y = 700
-            pRect.f(0, LB.数値(enm寸法.esz全高さ), LB.数値(enm寸法.esz全奥行), 0)
+            pRect.f(0, LB.寸法(enm寸法.esz全高さ), LB.寸法(enm寸法.esz全奥行), 0)
             drF = enmDrawFlag.FlgShowEndKaku Or enmDrawFlag.FlgShowFuku
             Call BlockSide(wID, PT, 1500, 1500, pRect, enm調整種類.eat左下,
                drF)
@@ -586,7 +586,7 @@ Partial Module mdlPrnSub05
                 PrintLine(fn, "$0  LB_526B.PFM     LB_526.PZK")
                 ' The span is scaled by 100 before printing, as the other dimension items in this
                 ' report are.
-                Dm = LB.数値(enm寸法.esz扶壁間長) * 100
+                Dm = LB.寸法(enm寸法.esz扶壁間長) * 100
                 PrintLine(fn, "002 " & Format2(Dm, "##0.0"))
                 '図面出力の処理
                 wID = CreatePzkFile("LB_526.PZK", "扶壁の設計 応力度計算（凡例）", 40, 20)
@@ -705,7 +705,7 @@ Partial Module mdlPrnSub05
 
         Dm = LB.許容応力度(4)
         PrintLine(fn, "012 " & Format2(Dm, "   ###0.0"))
-        Dm = LB.数値(enm寸法.esz前壁厚2) * 100
+        Dm = LB.寸法(enm寸法.esz前壁厚2) * 100
         PrintLine(fn, "014 " & Format2(Dm, "   ###0.0"))
 
         ' Each buttress uses a block of 20 item codes, starting at 11 + 20k. Codes 26 to 29 hold
@@ -765,7 +765,7 @@ Partial Module mdlPrnSub05
             PrintLine(fn, Format(24 + 20 * k, "000 ") & Format2(Dm, "##0.00"))
             ' Sign yields -1, 0 or 1, so Mid picks ＞, ＝ or ＜ at position 1, 2 or 3. For example, a
             ' wall of 30 (前壁厚 × 100) with a neutral axis at 25 gives +1 and prints ＜.
-            PrintLine(fn, Format(25 + 20 * k, "000 ") & Mid("＞＝＜", (Math.Sign(LB.数値(enm寸法.esz前壁厚) * 100 - (LB.comp検討扶壁(k, enm検討扶壁.ekc中立軸位置))) + 2), 1))
+            PrintLine(fn, Format(25 + 20 * k, "000 ") & Mid("＞＝＜", (Math.Sign(LB.寸法(enm寸法.esz前壁厚) * 100 - (LB.comp検討扶壁(k, enm検討扶壁.ekc中立軸位置))) + 2), 1))
         Next k
 
         '***************************
@@ -806,9 +806,9 @@ Partial Module mdlPrnSub05
             PrintLine(fn, Format(12 + 30 * k, "000 ") & Format2(Dm, "#####.000"))
             Dm = LB.comp検討扶壁(k, enm検討扶壁.ekc単位巾)
             PrintLine(fn, Format(13 + 30 * k, "000 ") & Format2(Dm, "  ####0.0"))
-            Dm = LB.数値(enm寸法.esz扶壁厚) * 100
+            Dm = LB.寸法(enm寸法.esz扶壁厚) * 100
             PrintLine(fn, Format(26 + 30 * k, "000 ") & Format2(Dm, "  ####0.0"))
-            Dm = LB.数値(enm寸法.esz前壁厚2) * 100
+            Dm = LB.寸法(enm寸法.esz前壁厚2) * 100
             PrintLine(fn, Format(27 + 30 * k, "000 ") & Format2(Dm, "  ####0.0"))
 
 

@@ -20,7 +20,7 @@ Module mdlPrnSub07
         Dim pp As CRect
         Dim rSW As enmDrawFlag
         Dim Mz As Double            'Ｍz
-        Dim My As Double
+        Dim My_ As Double
         Dim siya As Double
         Dim gi As Double
         Dim E_Pi1 As Double
@@ -68,7 +68,7 @@ Module mdlPrnSub07
         posit.y = 600
 
         pp = New CRect()
-        pp.f(0, LB.寸法(enm寸法.esz全高さ), LB.寸法(enm寸法.esz全奥行))
+        pp.f(0, LB.寸法(enm寸法.esz全高さ), LB.寸法(enm寸法.esz全奥行), 0)
 
         rSW = &H1 Or &H2 Or &H400
         BlockSide(pzkFlNo, posit, 1500, 1500, pp, enm調整種類.eat左下, rSW)
@@ -76,7 +76,7 @@ Module mdlPrnSub07
         FileClose(pzkFlNo)
         '
         Mz = 0.0
-        My = 0.0
+        My_ = 0.0
         PrintLine(FFile, "$0  LB_710.PFM")
         maruNo = 1
         d = 0
@@ -97,7 +97,7 @@ Module mdlPrnSub07
                 '
                 E_Pi1 = LB.comp重心(d + 1, enm重心.ejsW)
                 PrintLine(FFile, "002 " & Format2(E_Pi1, "#0.000"))
-                ' Mz totals the weights and My the moments. Their quotient below is the
+                ' Mz totals the weights and My_ the moments. Their quotient below is the
                 ' centre-of-gravity distance.
                 Mz = Mz + E_Pi1
                 '
@@ -109,7 +109,7 @@ Module mdlPrnSub07
                 '
                 E_Pi1 = LB.comp重心(d + 1, enm重心.ejsM)
                 PrintLine(FFile, "005 " & Format2(E_Pi1, "###0.000"))
-                My = My + E_Pi1
+                My_ = My_ + E_Pi1
                 '
                 maruNo = maruNo + 1
             End If
@@ -117,15 +117,15 @@ Module mdlPrnSub07
         Loop
         PrintLine(FFile, "$0  LB_715.PFM")
         PrintLine(FFile, "002 " & Format2(Mz, "#0.000"))
-        PrintLine(FFile, "004 " & Format2(My, "###0.000"))
+        PrintLine(FFile, "004 " & Format2(My_, "###0.000"))
 
         If Marume_Sw = 1 Then
-            ' Example: W 2.0 at X 0.5 and W 1.0 at X 1.1 give My 2.1 and Mz 3.0, so x0 = 0.700.
-            LB.mvar吊筋x0 = funMarume(My / Mz, 10 ^ -3)
+            ' Example: W 2.0 at X 0.5 and W 1.0 at X 1.1 give My_ 2.1 and Mz 3.0, so x0 = 0.700.
+            LB.mvar吊筋x0 = funMarume(My_ / Mz, 10 ^ -3)
         Else
             ' With the rounding switch off, the value still passes through a three-decimal format
             ' and back through Val.
-            LB.mvar吊筋x0 = Val(Format2(My / Mz, "0000.000"))
+            LB.mvar吊筋x0 = Val(Format2(My_ / Mz, "0000.000"))
         End If
 
         Dim etaW(4) As Double
@@ -134,7 +134,7 @@ Module mdlPrnSub07
             PrintLine(FFile, "$1  LB_720.PFM      LB_720.pzk")
             ' 
             pzkFlNo = CreatePzkFile("LB_720.pzk", "吊筋の設計 重心位置", 40, 15)
-            PrintLine(FFile, "001 " & Format2(My, "##0.000"))
+            PrintLine(FFile, "001 " & Format2(My_, "##0.000"))
             PrintLine(FFile, "002 " & Format2(Mz, "##0.000"))
             PrintLine(FFile, "003 " & Format2(LB.吊筋(etk吊筋.etkX0), "#0.000"))
             PrintLine(FFile, "004 " & Format2(LB.吊筋(etk吊筋.etkX0) - LB.吊筋(etk吊筋.etkX1), "#0.000"))
@@ -167,7 +167,7 @@ Module mdlPrnSub07
             PrintLine(FFile, "$1  LB_720B.PFM     LB_720.PZK")
 
             pzkFlNo = CreatePzkFile("LB_720.PZK", "吊筋の設計 重心位置", 40, 15)
-            PrintLine(FFile, "001 " & Format2(My, "##0.000"))
+            PrintLine(FFile, "001 " & Format2(My_, "##0.000"))
             PrintLine(FFile, "002 " & Format2(Mz, "##0.000"))
             PrintLine(FFile, "003 " & Format2(LB.吊筋(etk吊筋.etkX0), "#0.000"))
 
@@ -217,7 +217,7 @@ Module mdlPrnSub07
         posit.x = 500
         posit.y = 500
         ' h1 is added to the height so the side view has room for the bars above the block.
-        pp.f(0, LB.寸法(enm寸法.esz全高さ) + LB.吊筋(etk吊筋.etkh1), LB.寸法(enm寸法.esz全奥行))
+        pp.f(0, LB.寸法(enm寸法.esz全高さ) + LB.吊筋(etk吊筋.etkh1), LB.寸法(enm寸法.esz全奥行), 0)
         rSW = enmDrawFlag.etk奥行Dim Or enmDrawFlag.etkFlag
         '
         BlockSide(pzkFlNo, posit, 1200, 2500, pp, enm調整種類.eat左上, rSW)

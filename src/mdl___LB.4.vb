@@ -144,10 +144,10 @@ Partial Module mdl構造体LB
                             itainx2 = 底版鉄筋種別下側(iBase, 0)
                         End If
                     End If
-                    MyClHan(1) = mdlTypedef1.get_鉄筋径(itainx1, eti鉄筋Info.実径)
+                    MyClHan(1) = mdlTypedef1.鉄筋径(itainx1, eti鉄筋Info.実径)
                     ' A second type code of 0 reuses the first diameter, so the area below counts
                     ' the first bar twice.
-                    MyClHan(2) = IIf(itainx2 > 0, mdlTypedef1.get_鉄筋径(itainx2, eti鉄筋Info.実径), MyClHan(1))
+                    MyClHan(2) = IIf(itainx2 > 0, mdlTypedef1.鉄筋径(itainx2, eti鉄筋Info.実径), MyClHan(1))
 
 
                     ' For the cantilever the cover side follows the moment sign: index 3 when
@@ -581,8 +581,8 @@ Partial Module mdl構造体LB
                     FTNID2 = フーチング鉄筋種別(0)
                 End If
 
-                MyClHan(1) = mdlTypedef1.get_鉄筋径(FTNID1, eti鉄筋Info.実径)
-                MyClHan(2) = IIf(FTNID2 > 0, mdlTypedef1.get_鉄筋径(FTNID2, eti鉄筋Info.実径), MyClHan(1))
+                MyClHan(1) = mdlTypedef1.鉄筋径(FTNID1, eti鉄筋Info.実径)
+                MyClHan(2) = IIf(FTNID2 > 0, mdlTypedef1.鉄筋径(FTNID2, eti鉄筋Info.実径), MyClHan(1))
 
                 If mdl変数.LB.有効かぶりSw = 0 Then
                     If (FTNID1 <= Kaburi_Max) Then

@@ -1,0 +1,3 @@
+' 印刷図形の回転用（CPicGraph の PrintR。宣言だけで使われていない）
+Public Class CRotator
+End Class
