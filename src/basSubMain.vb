@@ -17,7 +17,26 @@ Module basSubMain
     'SI4追加----------------------------------------------------------------
 
     Public Sub Main()
+        APPPATH = GetAppPath()
+        With My.Application.Info.Version
+            SYSTEMVER = .Major & "." & .Minor & "." & .Build
+        End With
+        DATAPATH = APPPATH & "\"
+        DATAFILE = ""
 
+        ' 起動時に最新バージョンを確認する（終了時に保存した設定）
+        g_VerCheckFlag = CBool(GetSetting("BlockTypeL2", "Settings", "VerCheckFlag", "False"))
+        If g_VerCheckFlag Then
+            ChDir(APPPATH)
+            Dim hProc As Process = Process.Start("AutoVerUp.exe")
+            hProc.WaitForExit()
+            ' 終了コード 3 は更新のため終了する
+            If hProc.ExitCode = 3 Then Exit Sub
+        End If
+
+        Application.EnableVisualStyles()
+        Application.SetCompatibleTextRenderingDefault(False)
+        Application.Run(frmMain)
     End Sub
 
 End Module

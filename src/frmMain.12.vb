@@ -398,13 +398,13 @@ Partial Public Class frmMain
 		If Dir("*.PDT") = "" Then
 			MsgBox("表示する帳票がありません", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "確認")
 		Else
-			FileCopy(APPPATH + "\AECPRO.KEY", "AECPRO.KEY")
+			If System.IO.File.Exists(APPPATH + "/AECPRO.KEY") Then FileCopy(APPPATH + "\AECPRO.KEY", "AECPRO.KEY")
 			Dim tTXT = ToolStripButton5.Text
 			ToolStripButton5.Text = "テスト"
 
 			' The form waits by polling until the viewer exits, and only then restores the button
 			' text.
-			Dim hProc As Process = Process.Start(APPPATH & "\Print\ViewGARDENIA2007.exe", "/NotEdit /PDTOPEN")
+			Dim hProc As Process = Process.Start(APPPATH & "\Print\ViewAEC2007.exe", "/NotEdit /PDTOPEN")
 			While True
 				If hProc.HasExited Then
 					hProc.Close()
@@ -412,7 +412,7 @@ Partial Public Class frmMain
 					Exit While
 				End If
 
-				Sleep(10)
+				System.Threading.Thread.Sleep(10)
 			End While
 			ToolStripButton5.Text = tTXT
 		End If

@@ -209,25 +209,25 @@ Partial Public Class frmMain
 
 
         '残留水位図
-        wimage = System.Drawing.Image.FromFile(APPPATH & "\Material\rwl.bmp")
+        wimage = System.Drawing.Image.FromFile(APPPATH & "/Material/rwl.bmp")
         Pic残留水圧.BackgroundImage = wimage
         Pic残留水圧.BackgroundImageLayout = ImageLayout.Center
 
         '2013/11/19
-        wimage = System.Drawing.Image.FromFile(APPPATH & "\Material\H_nami.bmp")
+        wimage = System.Drawing.Image.FromFile(APPPATH & "/Material/H_nami.bmp")
         '2013/11/19
         Pic引き波波圧.BackgroundImage = wimage
         Pic引き波波圧.BackgroundImageLayout = ImageLayout.Center
 
-        wimage = System.Drawing.Image.FromFile(APPPATH & "\Material\hanryoku.bmp")
+        wimage = System.Drawing.Image.FromFile(APPPATH & "/Material/hanryoku.bmp")
         Pic地盤反力.BackgroundImage = wimage
         Pic地盤反力.BackgroundImageLayout = ImageLayout.Center
 
-        wimage = System.Drawing.Image.FromFile(APPPATH & "\Material\F_yoatu.bmp")
+        wimage = System.Drawing.Image.FromFile(APPPATH & "/Material/F_yoatu.bmp")
         Pic負の揚圧力.BackgroundImage = wimage
         Pic負の揚圧力.BackgroundImageLayout = ImageLayout.Center
 
-        wimage = System.Drawing.Image.FromFile(APPPATH & "\Material\L型新外力.bmp")
+        wimage = System.Drawing.Image.FromFile(APPPATH & "/Material/L型新外力.bmp")
         Pic前壁摩擦力他.BackgroundImage = wimage
         Pic前壁摩擦力他.BackgroundImageLayout = ImageLayout.Center
 

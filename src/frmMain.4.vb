@@ -47,7 +47,7 @@ Partial Public Class frmMain
                 Dim IMG As System.Drawing.Image
                 ' Image.FromFile throws if the file is missing, so a Material folder holding these
                 ' bitmaps must exist under APPPATH.
-                IMG = System.Drawing.Image.FromFile(APPPATH & "\Material\" & strFullPath)
+                IMG = System.Drawing.Image.FromFile(APPPATH & "/Material/" & strFullPath)
 
                 Pickeijyo.BackgroundImage = IMG
                 Pickeijyo.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
@@ -152,7 +152,7 @@ Partial Public Class frmMain
                     strFullPath = "kentou_4.bmp"
                 End If
                 Dim IMG As System.Drawing.Image
-                IMG = System.Drawing.Image.FromFile(APPPATH & "\Material\" & strFullPath)
+                IMG = System.Drawing.Image.FromFile(APPPATH & "/Material/" & strFullPath)
 
                 Pic検討位置.BackgroundImage = IMG
                 Pic検討位置.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center

@@ -63,7 +63,7 @@ Partial Public Class frmMain
         Next i
 
         ' Image.FromFile throws if the bitmap is not under Material beside APPPATH.
-        bm = Image.FromFile(APPPATH & "\Material\" & StrFileName)
+        bm = Image.FromFile(APPPATH & "/Material/" & StrFileName)
 
         PicDoatu.BackgroundImage = bm
         PicDoatu.BackgroundImageLayout = ImageLayout.Center

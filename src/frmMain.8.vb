@@ -89,7 +89,7 @@ Partial Public Class frmMain
 
         If System.IO.File.Exists(mdl変数.APPPATH & "\Material\" & fn) = True Then
 
-            Dim cImage03_HP As Image = Image.FromFile(mdl変数.APPPATH & "\Material\" & fn)
+            Dim cImage03_HP As Image = Image.FromFile(mdl変数.APPPATH & "/Material/" & fn)
             Me.Pic吊筋.BackgroundImage = cImage03_HP
             Me.Pic吊筋.BackgroundImageLayout = ImageLayout.Center
 
