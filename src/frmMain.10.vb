@@ -7,7 +7,7 @@ Partial Public Class frmMain
     '
     '　引数：Grid    (I/O)照査表グリッドコントロール
     '------------------------------------------------------------------------------------------------
-    Private Sub Make_Grid_限界通常(ByVal GNo As Integer, ByVal Syu As Integer, ByVal Grid As GARDENIA_GRID)
+    Private Sub Make_Grid_限界通常(ByVal GNo As Integer, ByVal Syu As Integer, ByVal Grid As AEC_GRID)
 
         ' Only the layout is built here. Set_Grid_限界通常 writes into it by fixed row and column
         ' numbers, so both must agree on the row count and the column blocks.
@@ -141,8 +141,8 @@ Partial Public Class frmMain
             Next ii
 
 
-            Grid.GARDENIA_Img_Enb_Change = 1
-            Grid.GARDENIA_CellColorCheckOn = Color.White
+            Grid.AEC_Img_Enb_Change = 1
+            Grid.AEC_CellColorCheckOn = Color.White
 
 
             ' The grid is sized three pixels beyond its summed cells so the outer border fits
@@ -172,7 +172,7 @@ Partial Public Class frmMain
     '
     '　引数：Grid    (I/O)照査表グリッドコントロール
     '------------------------------------------------------------------------------------------------
-    Public Sub Set_Grid_限界通常(ByVal GNo As Integer, ByVal Syu As Integer, ByVal Grid As GARDENIA_GRID)
+    Public Sub Set_Grid_限界通常(ByVal GNo As Integer, ByVal Syu As Integer, ByVal Grid As AEC_GRID)
         ' Values go in by fixed row: bending in rows 0 to 4, and shear in rows 5 to 7 only when
         ' SdGsw = 1. Columns for sections that are not checked are blanked.
         Dim i As Integer, j As Integer, k As Integer, so As Integer

@@ -51,7 +51,7 @@ Partial Public Class frmMain
 
         ' Recompute before refilling the grid so the grid shows results for the new value.
         CompNud_Nuk()
-        Dim i As Integer = GardeNia_GRID限界抜け出し.maxVRow
+        Dim i As Integer = AeC_GRID限界抜け出し.maxVRow
 
         Set_Grid_限界抜け出し()
     End Sub

@@ -16,7 +16,7 @@ Partial Public Class frmMain
         ' Every reinforcement branch below sets Pa and Pb; Pn is set for all of them except the
         ' pull-out tab.
         Dim Pa As Panel = Nothing, Pb As Panel = Nothing, Pn As Panel = Nothing
-        Dim AG As GARDENIA_GRID = Nothing, AGK As GARDENIA_GRID = Nothing
+        Dim AG As AEC_GRID = Nothing, AGK As AEC_GRID = Nothing
 
         Select Case WTab.SelectedTab.Name
             ' Design-condition tabs need no setup here and leave the status bar as it is.
@@ -82,7 +82,7 @@ Partial Public Class frmMain
                         Pa = Pnl配筋許容前
                         Pb = Pnl配筋限界前
 
-                        AG = GardeNia_GRID許容前壁
+                        AG = AeC_GRID許容前壁
                     Else
                         Pnl地震時断1前.Visible = True
                         Pnl地震時断2前.Visible = True
@@ -90,8 +90,8 @@ Partial Public Class frmMain
                         Pnl地震時断4前.Visible = True
                         Pa = Pnl配筋限界前
                         Pb = Pnl配筋許容前
-                        AG = GardeNia_GRID限界終局前壁
-                        AGK = GardeNia_GRID限界使用前壁
+                        AG = AeC_GRID限界終局前壁
+                        AGK = AeC_GRID限界使用前壁
                     End If
                 ElseIf WTab.SelectedTab.Name = TabPage底版上側.Name Or WTab.SelectedTab.Name = TabPage底版下側.Name Then
                     ' The lower base-slab tab is usable only when NFhk is nonzero.
@@ -109,22 +109,22 @@ Partial Public Class frmMain
                         Pnl地震時断3底.Visible = False
                         Pa = Pnl配筋許容底
                         Pb = Pnl配筋限界底
-                        AG = GardeNia_GRID許容底版
+                        AG = AeC_GRID許容底版
                     Else
                         Pnl地震時断1底.Visible = True
                         Pnl地震時断2底.Visible = True
                         Pnl地震時断3底.Visible = True
                         Pa = Pnl配筋限界底
                         Pb = Pnl配筋許容底
-                        AG = GardeNia_GRID限界終局底版
-                        AGK = GardeNia_GRID限界使用底版
+                        AG = AeC_GRID限界終局底版
+                        AGK = AeC_GRID限界使用底版
                     End If
                 ElseIf WTab.SelectedTab.Name = TabPageフーチング.Name Then
                     Pn = Pnl配筋入力フーチング
                     If LB.設計手法 = 0 Then
                         Pa = Pnl配筋許容フ
                         Pb = Pnl配筋限界フ
-                        AG = GardeNia_GRID許容フーチング
+                        AG = AeC_GRID許容フーチング
                     Else
                         Pa = Pnl配筋限界フ
                         Pb = Pnl配筋許容フ
@@ -141,15 +141,15 @@ Partial Public Class frmMain
                         Pnl地震時断C扶.Visible = False
                         Pa = Pnl配筋許容扶
                         Pb = Pnl配筋限界扶
-                        AG = GardeNia_GRID許容扶壁
+                        AG = AeC_GRID許容扶壁
                     Else
                         Pnl地震時断A扶.Visible = True
                         Pnl地震時断B扶.Visible = True
                         Pnl地震時断C扶.Visible = True
                         Pa = Pnl配筋限界扶
                         Pb = Pnl配筋許容扶
-                        AG = GardeNia_GRID限界終局扶壁
-                        AGK = GardeNia_GRID限界使用扶壁
+                        AG = AeC_GRID限界終局扶壁
+                        AGK = AeC_GRID限界使用扶壁
                     End If
 
                 ElseIf WTab.SelectedTab.Name = TabPage抜け出し.Name Then
@@ -158,7 +158,7 @@ Partial Public Class frmMain
                     If LB.設計手法 = 0 Then
                         Pa = Pnl配筋許容抜
                         Pb = Pnl配筋限界抜
-                        AG = GardeNia_GRID許容抜け出し
+                        AG = AeC_GRID許容抜け出し
                     Else
                         Pa = Pnl配筋限界抜
                         Pb = Pnl配筋許容抜

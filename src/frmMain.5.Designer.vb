@@ -562,7 +562,7 @@ Partial Public Class frmMain
         Me.GroupBox土圧地震時.Controls.Add(Me.Panel10)
         Me.GroupBox土圧地震時.Controls.Add(Me.Panel13)
         Me.GroupBox土圧地震時.Controls.Add(Me.ComboKajuN1)
-        Me.GroupBox土圧地震時.Controls.Add(Me.GardeNia_GRID土圧1)
+        Me.GroupBox土圧地震時.Controls.Add(Me.AeC_GRID土圧1)
         Me.GroupBox土圧地震時.Location = New System.Drawing.Point(305, 406)
         Me.GroupBox土圧地震時.Name = "GroupBox土圧地震時"
         Me.GroupBox土圧地震時.Size = New System.Drawing.Size(244, 368)
@@ -834,7 +834,7 @@ Partial Public Class frmMain
         Me.GroupBox土圧常時.Controls.Add(Me.PanelD0L1)
         Me.GroupBox土圧常時.Controls.Add(Me.PanelD0L0)
         Me.GroupBox土圧常時.Controls.Add(Me.ComboKajuN0)
-        Me.GroupBox土圧常時.Controls.Add(Me.GardeNia_GRID土圧0)
+        Me.GroupBox土圧常時.Controls.Add(Me.AeC_GRID土圧0)
         Me.GroupBox土圧常時.Location = New System.Drawing.Point(305, 14)
         Me.GroupBox土圧常時.Name = "GroupBox土圧常時"
         Me.GroupBox土圧常時.Size = New System.Drawing.Size(244, 368)
@@ -1098,7 +1098,7 @@ Partial Public Class frmMain
         Me.GroupBox土圧引き波時.Controls.Add(Me.Panel23)
         Me.GroupBox土圧引き波時.Controls.Add(Me.Panel24)
         Me.GroupBox土圧引き波時.Controls.Add(Me.ComboKajuN2)
-        Me.GroupBox土圧引き波時.Controls.Add(Me.GardeNia_GRID土圧2)
+        Me.GroupBox土圧引き波時.Controls.Add(Me.AeC_GRID土圧2)
         Me.GroupBox土圧引き波時.Location = New System.Drawing.Point(570, 303)
         Me.GroupBox土圧引き波時.Name = "GroupBox土圧引き波時"
         Me.GroupBox土圧引き波時.Size = New System.Drawing.Size(244, 368)
@@ -1366,7 +1366,7 @@ Partial Public Class frmMain
         Me.GroupBox残留水圧引き波時.Controls.Add(Me.Panel42)
         Me.GroupBox残留水圧引き波時.Controls.Add(Me.Panel43)
         Me.GroupBox残留水圧引き波時.Controls.Add(Me.Panel44)
-        Me.GroupBox残留水圧引き波時.Controls.Add(Me.GardeNia_GRID残留水圧2)
+        Me.GroupBox残留水圧引き波時.Controls.Add(Me.AeC_GRID残留水圧2)
         Me.GroupBox残留水圧引き波時.Location = New System.Drawing.Point(305, 143)
         Me.GroupBox残留水圧引き波時.Name = "GroupBox残留水圧引き波時"
         Me.GroupBox残留水圧引き波時.Size = New System.Drawing.Size(246, 123)
@@ -1471,7 +1471,7 @@ Partial Public Class frmMain
         Me.GroupBox残留水圧地震時.Controls.Add(Me.Panel3)
         Me.GroupBox残留水圧地震時.Controls.Add(Me.Panel4)
         Me.GroupBox残留水圧地震時.Controls.Add(Me.Panel5)
-        Me.GroupBox残留水圧地震時.Controls.Add(Me.GardeNia_GRID残留水圧1)
+        Me.GroupBox残留水圧地震時.Controls.Add(Me.AeC_GRID残留水圧1)
 
     End Sub
 

@@ -110,7 +110,7 @@ Partial Class frmMain
         Me.GroupBox残留水圧常時.Controls.Add(Me.PanelS0固定行1)
         Me.GroupBox残留水圧常時.Controls.Add(Me.PanelS0L1)
         Me.GroupBox残留水圧常時.Controls.Add(Me.Panel11)
-        Me.GroupBox残留水圧常時.Controls.Add(Me.GardeNia_GRID残留水圧0)
+        Me.GroupBox残留水圧常時.Controls.Add(Me.AeC_GRID残留水圧0)
         Me.GroupBox残留水圧常時.Location = New System.Drawing.Point(305, 14)
         Me.GroupBox残留水圧常時.Name = "GroupBox残留水圧常時"
         Me.GroupBox残留水圧常時.Size = New System.Drawing.Size(246, 123)
@@ -245,7 +245,7 @@ Partial Class frmMain
         Me.GroupBox引き波波圧.Controls.Add(Me.PanelH0固定行1)
         Me.GroupBox引き波波圧.Controls.Add(Me.PanelH0L1)
         Me.GroupBox引き波波圧.Controls.Add(Me.Panel17)
-        Me.GroupBox引き波波圧.Controls.Add(Me.GardeNia_GRID引き波波圧)
+        Me.GroupBox引き波波圧.Controls.Add(Me.AeC_GRID引き波波圧)
         Me.GroupBox引き波波圧.Location = New System.Drawing.Point(305, 14)
         Me.GroupBox引き波波圧.Name = "GroupBox引き波波圧"
         Me.GroupBox引き波波圧.Size = New System.Drawing.Size(246, 175)
@@ -385,7 +385,7 @@ Partial Class frmMain
         Me.GroupBox地盤反力2.Controls.Add(Me.Panel37)
         Me.GroupBox地盤反力2.Controls.Add(Me.Panel38)
         Me.GroupBox地盤反力2.Controls.Add(Me.Panel39)
-        Me.GroupBox地盤反力2.Controls.Add(Me.GardeNia_GRID地盤反力2)
+        Me.GroupBox地盤反力2.Controls.Add(Me.AeC_GRID地盤反力2)
         Me.GroupBox地盤反力2.Location = New System.Drawing.Point(305, 168)
         Me.GroupBox地盤反力2.Name = "GroupBox地盤反力2"
         Me.GroupBox地盤反力2.Size = New System.Drawing.Size(244, 141)
@@ -556,7 +556,7 @@ Partial Class frmMain
         Me.GroupBox地盤反力1.Controls.Add(Me.Panel28)
         Me.GroupBox地盤反力1.Controls.Add(Me.Panel29)
         Me.GroupBox地盤反力1.Controls.Add(Me.Panel30)
-        Me.GroupBox地盤反力1.Controls.Add(Me.GardeNia_GRID地盤反力1)
+        Me.GroupBox地盤反力1.Controls.Add(Me.AeC_GRID地盤反力1)
         Me.GroupBox地盤反力1.Location = New System.Drawing.Point(566, 15)
         Me.GroupBox地盤反力1.Name = "GroupBox地盤反力1"
         Me.GroupBox地盤反力1.Size = New System.Drawing.Size(244, 141)
@@ -731,7 +731,7 @@ Partial Class frmMain
         Me.GroupBox地盤反力0.Controls.Add(Me.Panel21)
         Me.GroupBox地盤反力0.Controls.Add(Me.Panel20)
         Me.GroupBox地盤反力0.Controls.Add(Me.PanelJ0L3)
-        Me.GroupBox地盤反力0.Controls.Add(Me.GardeNia_GRID地盤反力0)
+        Me.GroupBox地盤反力0.Controls.Add(Me.AeC_GRID地盤反力0)
         Me.GroupBox地盤反力0.Controls.Add(Me.PanelJ0L2)
         Me.GroupBox地盤反力0.Controls.Add(Me.PanelJ0固定行)
         Me.GroupBox地盤反力0.Controls.Add(Me.Panel14)

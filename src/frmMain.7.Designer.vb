@@ -56,8 +56,8 @@ Partial Public Class frmMain
         Me.Pnl配筋限界前.Controls.Add(Me.Panel107)
         Me.Pnl配筋限界前.Controls.Add(Me.Panel110)
         Me.Pnl配筋限界前.Controls.Add(Me.Panel111)
-        Me.Pnl配筋限界前.Controls.Add(Me.GardeNia_GRID限界使用前壁)
-        Me.Pnl配筋限界前.Controls.Add(Me.GardeNia_GRID限界終局前壁)
+        Me.Pnl配筋限界前.Controls.Add(Me.AeC_GRID限界使用前壁)
+        Me.Pnl配筋限界前.Controls.Add(Me.AeC_GRID限界終局前壁)
         Me.Pnl配筋限界前.Location = New System.Drawing.Point(675, 27)
         Me.Pnl配筋限界前.Name = "Pnl配筋限界前"
         Me.Pnl配筋限界前.Size = New System.Drawing.Size(912, 566)
@@ -1013,7 +1013,7 @@ Partial Public Class frmMain
         Me.Pnl配筋許容前.Controls.Add(Me.Panel54)
         Me.Pnl配筋許容前.Controls.Add(Me.Panel55)
         Me.Pnl配筋許容前.Controls.Add(Me.Panel56)
-        Me.Pnl配筋許容前.Controls.Add(Me.GardeNia_GRID許容前壁)
+        Me.Pnl配筋許容前.Controls.Add(Me.AeC_GRID許容前壁)
         Me.Pnl配筋許容前.Location = New System.Drawing.Point(6, 6)
         Me.Pnl配筋許容前.Name = "Pnl配筋許容前"
         Me.Pnl配筋許容前.Size = New System.Drawing.Size(653, 515)

@@ -199,7 +199,7 @@ Partial Class frmMain
         Me.Pnl配筋許容底.Controls.Add(Me.Panel143)
         Me.Pnl配筋許容底.Controls.Add(Me.Panel144)
         Me.Pnl配筋許容底.Controls.Add(Me.Panel145)
-        Me.Pnl配筋許容底.Controls.Add(Me.GardeNia_GRID許容底版)
+        Me.Pnl配筋許容底.Controls.Add(Me.AeC_GRID許容底版)
         Me.Pnl配筋許容底.Location = New System.Drawing.Point(6, 6)
         Me.Pnl配筋許容底.Name = "Pnl配筋許容底"
         Me.Pnl配筋許容底.Size = New System.Drawing.Size(580, 515)
@@ -809,8 +809,8 @@ Partial Class frmMain
         Me.Pnl配筋限界底.Controls.Add(Me.Panel136)
         Me.Pnl配筋限界底.Controls.Add(Me.Panel137)
         Me.Pnl配筋限界底.Controls.Add(Me.Panel139)
-        Me.Pnl配筋限界底.Controls.Add(Me.GardeNia_GRID限界終局底版)
-        Me.Pnl配筋限界底.Controls.Add(Me.GardeNia_GRID限界使用底版)
+        Me.Pnl配筋限界底.Controls.Add(Me.AeC_GRID限界終局底版)
+        Me.Pnl配筋限界底.Controls.Add(Me.AeC_GRID限界使用底版)
         Me.Pnl配筋限界底.Location = New System.Drawing.Point(605, 14)
         Me.Pnl配筋限界底.Name = "Pnl配筋限界底"
         Me.Pnl配筋限界底.Size = New System.Drawing.Size(755, 567)
