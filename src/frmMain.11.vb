@@ -501,4 +501,108 @@ Partial Public Class frmMain
 
     End Sub
 
+    ' フーチング（GNo 4）の鉄筋とせん断補強筋。許容応力度法は LB、限界状態設計法は Kjc に入れ、照査表を詰め直す
+    Private Sub フーチング鉄筋編集_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txtピッチ断1フ.LostFocus, Cmb種1断1フ.SelectedIndexChanged, Cmb種2断1フ.SelectedIndexChanged, Cmb補強筋Kin.SelectedIndexChanged, Txt補強筋S.LostFocus, Txt補強筋αs.LostFocus, Txt補強筋Hon.LostFocus
+
+        If OldGNo <> 4 Then Exit Sub
+        Dim Dat As Double
+
+        If sender.name = Cmb補強筋Kin.Name Then
+            ' せん断補強筋は Get_配筋情報 と同じく LB.Fu補強筋 に Val のまま入れる
+            Dat = sender.SelectedIndex
+            If LB.Fu補強筋.Kin = Dat Then Exit Sub
+            LB.Fu補強筋.Kin = Dat
+        ElseIf sender.name = Txt補強筋S.Name Then
+            Dat = Val(sender.text)
+            If LB.Fu補強筋.S = Dat Then Exit Sub
+            LB.Fu補強筋.S = Dat
+        ElseIf sender.name = Txt補強筋αs.Name Then
+            Dat = Val(sender.text)
+            If LB.Fu補強筋.αs = Dat Then Exit Sub
+            LB.Fu補強筋.αs = Dat
+        ElseIf sender.name = Txt補強筋Hon.Name Then
+            Dat = Val(sender.text)
+            If LB.Fu補強筋.Hon = Dat Then Exit Sub
+            LB.Fu補強筋.Hon = Dat
+        ElseIf sender.name = Txtピッチ断1フ.Name Then
+            Dat = Marume.funMarume(Val(sender.text), 1, 0)
+            If LB.設計手法 = 0 Then
+                If LB.フーチング鉄筋ピッチ = Dat Then Exit Sub
+                LB.フーチング鉄筋ピッチ = Dat
+            Else
+                If Kjc.Tpt = Dat Then Exit Sub
+                Kjc.Tpt = Dat
+            End If
+        Else
+            Dat = sender.SelectedIndex
+            If LB.設計手法 = 0 Then
+                If sender.name = Cmb種1断1フ.Name Then
+                    If LB.フーチング鉄筋種別(0) = Dat Then Exit Sub
+                    LB.フーチング鉄筋種別(0) = Dat
+                Else
+                    If LB.フーチング鉄筋種別(1) = Dat Then Exit Sub
+                    LB.フーチング鉄筋種別(1) = Dat
+                End If
+            ElseIf sender.name = Cmb種1断1フ.Name Then
+                If Kjc.Tk1 = Dat Then Exit Sub
+                Kjc.Tk1 = Dat
+            Else
+                If Kjc.Tk2 = Dat Then Exit Sub
+                Kjc.Tk2 = Dat
+            End If
+        End If
+        ' Aw は Get_配筋情報 と同じく種別と本数から求め直す
+        LB.Fu補強筋.Aw = MdlTypedef1.公称断面積(LB.Fu補強筋.Kin) * LB.Fu補強筋.Hon * 100
+
+        If LB.設計手法 = 0 Then
+            Set_Grid_許容(4, AeC_GRID許容フーチング)
+        Else
+            CompMud_Fuc()
+            CompW_Fuc()
+            CompVcd_Fuc()
+            Set_Grid_限界フーチング(0)
+        End If
+    End Sub
+
+    ' 扶壁（GNo 5）の鉄筋。名前の 5 文字目が種・本の番号、末尾が断面（Cmb種2断B → 種2・断B）
+    Private Sub 扶壁鉄筋編集_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt本1断A.LostFocus, Txt本1断B.LostFocus, Txt本1断C.LostFocus, Txt本2断A.LostFocus, Txt本2断B.LostFocus, Txt本2断C.LostFocus, Txt本3断A.LostFocus, Txt本3断B.LostFocus, Txt本3断C.LostFocus, Cmb種1断A.SelectedIndexChanged, Cmb種1断B.SelectedIndexChanged, Cmb種1断C.SelectedIndexChanged, Cmb種2断A.SelectedIndexChanged, Cmb種2断B.SelectedIndexChanged, Cmb種2断C.SelectedIndexChanged, Cmb種3断A.SelectedIndexChanged, Cmb種3断B.SelectedIndexChanged, Cmb種3断C.SelectedIndexChanged
+
+        If OldGNo <> 5 Then Exit Sub
+        Dim iii As Integer = InStr("ABC", VB.Right(sender.name, 1)) - 1
+        Dim ii As Integer = Val(Mid(sender.name, 5, 1)) - 1
+        Dim Dat As Integer
+        Dim Kj() As Integer
+
+        ' Kj は Kjd の該当する配列そのもの（参照）なので、Kj に入れると Kjd に入る
+        If TypeOf sender Is TextBox Then
+            Dat = Marume.funMarume(Val(sender.text), 1, 0)
+            Kj = Choose(ii + 1, Kjd.Tpt1, Kjd.Tpt2, Kjd.Tpt3)
+        Else
+            Dat = sender.SelectedIndex
+            Kj = Choose(ii + 1, Kjd.Tk1, Kjd.Tk2, Kjd.Tk3)
+        End If
+
+        If LB.設計手法 = 0 Then
+            If TypeOf sender Is TextBox Then
+                If LB.扶壁鉄筋本数(iii, ii) = Dat Then Exit Sub
+                LB.扶壁鉄筋本数(iii, ii) = Dat
+            Else
+                If LB.扶壁鉄筋種別(iii, ii) = Dat Then Exit Sub
+                LB.扶壁鉄筋種別(iii, ii) = Dat
+            End If
+
+            Set_Grid_許容(5, AeC_GRID許容扶壁)
+        Else
+            If Kj(iii) = Dat Then Exit Sub
+            Kj(iii) = Dat
+
+            CompMud_Fhk()
+            CompW_Fhk()
+            CompVcd_Fhk()
+
+            Set_Grid_限界通常(5, 0, AeC_GRID限界終局扶壁)
+            Set_Grid_限界通常(5, 1, AeC_GRID限界使用扶壁)
+        End If
+    End Sub
+
 End Class

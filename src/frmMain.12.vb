@@ -56,6 +56,27 @@ Partial Public Class frmMain
         Set_Grid_限界抜け出し()
     End Sub
 
+    ' 許容応力度法の抜け出し（GNo 6）。値は LB に入れ、照査表を詰め直す
+    Private Sub 抜け出し鉄筋編集許容_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Txtピッチ断1前壁と扶壁許容.LostFocus, Cmb種1前壁と扶壁許容.SelectedIndexChanged, Txtピッチ断1底版と扶壁許容.LostFocus, Cmb種1底版と扶壁許容.SelectedIndexChanged
+        If OldGNo <> 6 Or LB.設計手法 <> 0 Then Return
+
+        Dim tDat As Integer
+        Dim kasyoNO As Integer = 0
+        If sender.name = Txtピッチ断1底版と扶壁許容.Name Or sender.name = Cmb種1底版と扶壁許容.Name Then kasyoNO = 1
+
+        If TypeOf sender Is TextBox Then
+            tDat = Marume.funMarume(Val(sender.text), 1.0, 0)
+            If LB.抜出鉄筋ピッチ(kasyoNO) = tDat Then Exit Sub
+            LB.抜出鉄筋ピッチ(kasyoNO) = tDat
+        Else
+            tDat = sender.SelectedIndex
+            If LB.抜出鉄筋種別(kasyoNO, 0) = tDat Then Exit Sub
+            LB.抜出鉄筋種別(kasyoNO, 0) = tDat
+        End If
+
+        Set_Grid_許容(6, AeC_GRID許容抜け出し)
+    End Sub
+
     ''' <summary>
     ''' Loads one reinforcement group into its controls. GNo 0–1 use four front-wall sections, 2–3
     ''' use three bottom-slab sections, 4 uses one, and 5 uses sections A–C with three bar rows
@@ -387,7 +408,7 @@ Partial Public Class frmMain
 		End If
 	End Function
 
-	Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 		PicMain.Refresh()
 	End Sub
 	Private Sub 帳票印刷PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 帳票印刷PToolStripMenuItem.Click, ToolStripButton5.Click
@@ -437,6 +458,9 @@ Partial Public Class frmMain
 	End Sub
 	Private Sub バージョン情報AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles バージョン情報AToolStripMenuItem.Click
 		frmAbout.ShowDialog()
+	End Sub
+	Private Sub Btn枠外オプション_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn枠外オプション.Click
+		frm枠外オプション.ShowDialog()
 	End Sub
 	Private Sub ライセンス認証ユーザーページToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ライセンス認証ユーザーページToolStripMenuItem.Click
 		' #Ignore Im6003
@@ -560,6 +584,33 @@ Partial Public Class frmMain
 		Else
 			GroupBoxT1d.Enabled = False
 		End If
+	End Sub
+
+	Private Sub Radio有効かぶりSw_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Radio有効かぶりSw0.CheckedChanged, Radio有効かぶりSw1.CheckedChanged
+		' 有効かぶりは「入力値」のときだけ入力する（「自動計算」ではかぶりから求める）
+		Panel有効かぶり入力値.Enabled = Radio有効かぶりSw1.Checked
+	End Sub
+
+	Private Sub Radio設計基準仕様_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Radio設計基準仕様0.CheckedChanged, Radio設計基準仕様1.CheckedChanged
+		' 画面で切り替わる欄はないので、GetValue と同じく値を LB に入れるだけ
+		If sender.Checked = True Then LB.設計基準仕様 = IIf(sender Is Radio設計基準仕様1, 1, 0)
+	End Sub
+
+	''' <summary>
+	''' 設計法を切り替えたら、開いたことのある鉄筋設計のタブ（OldGNo）の鉄筋欄を新しい設計法の値に入れ替え、
+	''' 許容／限界のパネルと照査表を Tab切替Action で切り替える。SetValue 中は Syokika の後で OldGNo = -1。
+	''' </summary>
+	Private Sub Radio設計手法_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Radio許容応力度法.CheckedChanged, Radio限界状態設計法.CheckedChanged
+		If OldGNo = -1 Or sender.Checked = False Then Exit Sub
+
+		' 鉄筋欄は旧設計法の値なので旧設計法の側に入れ、新設計法の値を読み込む（次の GetValue が旧値を新設計法の側に書かないように）
+		Call Get_配筋情報(OldGNo)
+		LB.設計手法 = IIf(Radio限界状態設計法.Checked, 1, 0)
+		Call Set_配筋情報(OldGNo)
+
+		Dim Msg As String = ToolStripStatusLabel1.Text
+		Call Tab切替Action(TabControl鉄筋設計)
+		ToolStripStatusLabel1.Text = Msg
 	End Sub
 
 

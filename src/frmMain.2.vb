@@ -317,6 +317,23 @@ Partial Public Class frmMain
         End If
     End Sub
 
+    ' 最近使ったファイル：項目の Text がファイル名（Open_DFile の Sw=1）。後は 開く と同じ
+    Private Sub MenuItem_RecentFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem_RecentFile01.Click, MenuItem_RecentFile02.Click, MenuItem_RecentFile03.Click, MenuItem_RecentFile04.Click, MenuItem_RecentFile05.Click
+        If Not SP_MODE = -1 Then
+            If SaveCheck() = 2 Then
+                Exit Sub
+            End If
+        End If
+        If Open_DFile(1, sender.Text) = 0 Then
+
+            Call Mk_Dan_xyminmax()
+            Call Mk_Dan_scl()
+            Me.PicMain.Refresh()
+
+            Call ToolStrip2ClickAction(Me.TabControl設計条件)
+        End If
+    End Sub
+
     Private Sub 上書き保存SToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 上書き保存SToolStripMenuItem.Click, ToolStripButton3.Click
         Call File_Save()
     End Sub

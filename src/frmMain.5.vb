@@ -599,4 +599,94 @@ Partial Public Class frmMain
         End With
 
     End Sub
+
+    Private Sub TextBox_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
+            Handles TxtHWL.MouseDown, TxtLWL.MouseDown, TxtRWL.MouseDown, Txtブロック据付高.MouseDown, Txt天端高.MouseDown, Txt盛土高.MouseDown, Txt裏込土境界線1.MouseDown, Txt裏込土境界線2.MouseDown, txtけん引力作用位置.MouseDown, _
+            txtFhkA.MouseDown, txtFhkL.MouseDown, txtけん引力作用力.MouseDown, txt寸法ハンチ厚.MouseDown, txt寸法全幅.MouseDown, txt寸法全高さ.MouseDown, txt寸法前壁厚.MouseDown, txt寸法前壁水平距離.MouseDown, txt寸法前壁鉛直部高.MouseDown, _
+            txt寸法底版厚.MouseDown, txt寸法底版奥行.MouseDown, txt寸法扶壁厚.MouseDown, txt寸法扶壁背高.MouseDown, txt寸法扶壁頂長.MouseDown, txt検討前壁Iti0.MouseDown, txt検討前壁Iti1.MouseDown, txt検討前壁Iti2.MouseDown, txt検討前壁Iti3.MouseDown, txt検討扶壁Iti0.MouseDown, txt検討扶壁Iti1.MouseDown, _
+            txt寸法フーチングハンチ.MouseDown, txt寸法フーチング厚.MouseDown, txt寸法フーチング長.MouseDown, txt上載荷重常時.MouseDown, txt上載荷重地震時.MouseDown, txt上載荷重引き波時.MouseDown, txt荷重揚圧力P.MouseDown, txt荷重揚圧力D.MouseDown, _
+            txt荷重動水圧DL.MouseDown, txt荷重動水圧H.MouseDown, txt荷重動水圧K.MouseDown, txt荷重前壁摩擦力P0.MouseDown, txt荷重前壁摩擦力P1.MouseDown, txt荷重背面土圧P0.MouseDown, txt荷重背面土圧P1.MouseDown, txt吊筋h1.MouseDown, txt吊筋h2.MouseDown, txt吊筋b.MouseDown, txt吊筋l.MouseDown, _
+            txtTaFuheki.MouseDown, txtTaEtc.MouseDown, txtToa.MouseDown, txtr鉄筋コンクリ.MouseDown, txtr無筋コンクリ.MouseDown, txtr海水.MouseDown, Txtr裏込土湿潤A.MouseDown, Txtr裏込土湿潤B.MouseDown, Txtr裏込土湿潤C.MouseDown, _
+            Txtr裏込土水中A.MouseDown, Txtr裏込土水中B.MouseDown, Txtr裏込土水中C.MouseDown, Txtr裏込土飽和A.MouseDown, Txtr裏込土飽和B.MouseDown, Txtr裏込土飽和C.MouseDown, txt扶壁中心間隔.MouseDown, _
+            txtGbA使用性.MouseDown, txtGbA断面地震.MouseDown, txtGbA断面常時.MouseDown, txtGbB使用性.MouseDown, txtGbB断面常時.MouseDown, txtGbC使用性.MouseDown, txtGbC断面地震.MouseDown, txtGbC断面常時.MouseDown, _
+            txtGfDf使用性.MouseDown, txtGfDf断面地震.MouseDown, txtGfDf断面常時.MouseDown, txtGfDf断面常時2.MouseDown, txtGfDs使用性.MouseDown, txtGfDv使用性.MouseDown, txtGfDv断面地震.MouseDown, txtGfDv断面常時.MouseDown, txtGfDv断面常時2.MouseDown, _
+            txtGfD断面常時.MouseDown, txtGfF使用性.MouseDown, txtGfF断面地震.MouseDown, txtGfF断面常時.MouseDown, txtGfF断面常時2.MouseDown, txtGfH断面常時2.MouseDown, txtGfJ断面常時2.MouseDown, txtGfW断面常時2.MouseDown, _
+            txtGiA使用性.MouseDown, txtGiA断面地震.MouseDown, txtGiA断面常時.MouseDown, txt吊筋k.MouseDown, txt吊筋Gb.MouseDown, txt吊筋Alf.MouseDown, txt吊筋γi.MouseDown, txt吊筋γf.MouseDown, _
+            txtZck.MouseDown, txtZca.MouseDown, txt鉄筋Type1Zsa.MouseDown, txt鉄筋Type2Zsa.MouseDown, txt鉄筋Type2Ta.MouseDown, txtfdck.MouseDown, txtEc.MouseDown, txtFyk0.MouseDown, txtEs.MouseDown, txtFyk1.MouseDown, txt扶壁有効幅.MouseDown, _
+            txtかぶり前壁外.MouseDown, txtかぶり前壁内.MouseDown, txtかぶり底版上.MouseDown, txtかぶり底版下.MouseDown, txtかぶりフーチング上.MouseDown, txtかぶりフーチング下.MouseDown, txtかぶり扶壁純.MouseDown, txtかぶり扶壁有1.MouseDown, txtかぶり扶壁有2.MouseDown, txtかぶり扶壁有3.MouseDown, _
+            txt有効かぶり前壁外.MouseDown, txt有効かぶり前壁内.MouseDown, txt有効かぶり底版上.MouseDown, txt有効かぶり底版下.MouseDown, txt有効かぶりフーチング上.MouseDown, txt有効かぶりフーチング下.MouseDown, _
+            txtWlim0.MouseDown, txtWlim1.MouseDown, txtEFai0.MouseDown, txtEFai1.MouseDown, txtEFai2.MouseDown, txt吊筋t.MouseDown, _
+            txtSTnm0.MouseDown, txtSTnm1.MouseDown, txt鉄筋Type1.MouseDown, txt鉄筋Type2.MouseDown, Txt補強筋Hon.MouseDown, Txt補強筋S.MouseDown, Txt補強筋αs.MouseDown
+
+        ' クリックで全選択（Option Strict Off の遅延バインド）
+        sender.SelectAll()
+
+    End Sub
+
+    ' 数値欄を離れたら SetValue と同じ書式で書き直す（値は GetValue と同じく funMarume で丸める）
+    Private Sub TextBox標高_Leave(ByVal sender As Object, ByVal e As System.EventArgs) _
+            Handles TxtHWL.Leave, TxtLWL.Leave, TxtRWL.Leave, Txtブロック据付高.Leave, Txt天端高.Leave, Txt盛土高.Leave, Txt裏込土境界線1.Leave, Txt裏込土境界線2.Leave, txtけん引力作用位置.Leave
+
+        ' 数値でなければ未入力（1E-10）なので空白のまま
+        If IsNumeric(sender.Text) = False Then
+            sender.Text = ""
+        Else
+            sender.Text = String.Format("{0,-8:+0.000;-0.000;0.000}", funMarume(Val(sender.Text), CDbl(0.001), 0))
+        End If
+    End Sub
+
+    Private Sub TextBox0000空白_Leave(ByVal sender As Object, ByVal e As System.EventArgs) _
+            Handles txtFhkA.Leave, txtFhkL.Leave, txtけん引力作用力.Leave, txt寸法ハンチ厚.Leave, txt寸法全幅.Leave, txt寸法全高さ.Leave, txt寸法前壁厚.Leave, txt寸法前壁水平距離.Leave, txt寸法前壁鉛直部高.Leave, _
+            txt寸法底版厚.Leave, txt寸法底版奥行.Leave, txt寸法扶壁厚.Leave, txt寸法扶壁背高.Leave, txt寸法扶壁頂長.Leave, txt検討前壁Iti0.Leave, txt検討前壁Iti1.Leave, txt検討前壁Iti2.Leave, txt検討前壁Iti3.Leave, txt検討扶壁Iti0.Leave, txt検討扶壁Iti1.Leave
+
+        ' 数値でなければ未入力で空白。扶壁の検討位置は GetValue が 0.0001 以下も未入力とする
+        If IsNumeric(sender.Text) = False OrElse ((sender Is txt検討扶壁Iti0 Or sender Is txt検討扶壁Iti1) And Math.Abs(Val(sender.Text)) <= CDbl(0.0001)) Then
+            sender.Text = ""
+        Else
+            sender.Text = Format(funMarume(Val(sender.Text), CDbl(0.001), 0), "0.000")
+        End If
+    End Sub
+
+    Private Sub TextBox0000_Leave(ByVal sender As Object, ByVal e As System.EventArgs) _
+            Handles txt寸法フーチングハンチ.Leave, txt寸法フーチング厚.Leave, txt寸法フーチング長.Leave, txt上載荷重常時.Leave, txt上載荷重地震時.Leave, txt上載荷重引き波時.Leave, txt荷重揚圧力P.Leave, txt荷重揚圧力D.Leave, _
+            txt荷重動水圧DL.Leave, txt荷重動水圧H.Leave, txt荷重動水圧K.Leave, txt荷重前壁摩擦力P0.Leave, txt荷重前壁摩擦力P1.Leave, txt荷重背面土圧P0.Leave, txt荷重背面土圧P1.Leave, txt吊筋h1.Leave, txt吊筋h2.Leave, txt吊筋b.Leave, txt吊筋l.Leave
+
+        sender.Text = Format(funMarume(Val(sender.Text), CDbl(0.001), 0), "0.000")
+    End Sub
+
+    Private Sub TextBox000_Leave(ByVal sender As Object, ByVal e As System.EventArgs) _
+            Handles txtTaFuheki.Leave, txtTaEtc.Leave, txtToa.Leave, txtr鉄筋コンクリ.Leave, txtr無筋コンクリ.Leave, txtr海水.Leave, Txtr裏込土湿潤A.Leave, Txtr裏込土湿潤B.Leave, Txtr裏込土湿潤C.Leave, _
+            Txtr裏込土水中A.Leave, Txtr裏込土水中B.Leave, Txtr裏込土水中C.Leave, Txtr裏込土飽和A.Leave, Txtr裏込土飽和B.Leave, Txtr裏込土飽和C.Leave, txt扶壁中心間隔.Leave, _
+            txtGbA使用性.Leave, txtGbA断面地震.Leave, txtGbA断面常時.Leave, txtGbB使用性.Leave, txtGbB断面常時.Leave, txtGbC使用性.Leave, txtGbC断面地震.Leave, txtGbC断面常時.Leave, _
+            txtGfDf使用性.Leave, txtGfDf断面地震.Leave, txtGfDf断面常時.Leave, txtGfDf断面常時2.Leave, txtGfDs使用性.Leave, txtGfDv使用性.Leave, txtGfDv断面地震.Leave, txtGfDv断面常時.Leave, txtGfDv断面常時2.Leave, _
+            txtGfD断面常時.Leave, txtGfF使用性.Leave, txtGfF断面地震.Leave, txtGfF断面常時.Leave, txtGfF断面常時2.Leave, txtGfH断面常時2.Leave, txtGfJ断面常時2.Leave, txtGfW断面常時2.Leave, _
+            txtGiA使用性.Leave, txtGiA断面地震.Leave, txtGiA断面常時.Leave, txt吊筋k.Leave, txt吊筋Gb.Leave, txt吊筋Alf.Leave, txt吊筋γi.Leave, txt吊筋γf.Leave
+
+        sender.Text = Format(funMarume(Val(sender.Text), CDbl(0.01), 0), "0.00")
+    End Sub
+
+    Private Sub TextBox00_Leave(ByVal sender As Object, ByVal e As System.EventArgs) _
+            Handles txtZck.Leave, txtZca.Leave, txt鉄筋Type1Zsa.Leave, txt鉄筋Type2Zsa.Leave, txt鉄筋Type2Ta.Leave, txtfdck.Leave, txtEc.Leave, txtFyk0.Leave, txtEs.Leave, txtFyk1.Leave, txt扶壁有効幅.Leave, _
+            txtかぶり前壁外.Leave, txtかぶり前壁内.Leave, txtかぶり底版上.Leave, txtかぶり底版下.Leave, txtかぶりフーチング上.Leave, txtかぶりフーチング下.Leave, txtかぶり扶壁純.Leave, txtかぶり扶壁有1.Leave, txtかぶり扶壁有2.Leave, txtかぶり扶壁有3.Leave, _
+            txt有効かぶり前壁外.Leave, txt有効かぶり前壁内.Leave, txt有効かぶり底版上.Leave, txt有効かぶり底版下.Leave, txt有効かぶりフーチング上.Leave, txt有効かぶりフーチング下.Leave
+
+        sender.Text = Format(funMarume(Val(sender.Text), CDbl(0.1), 0), "0.0")
+    End Sub
+
+    Private Sub TextBox00000_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtWlim0.Leave, txtWlim1.Leave
+        sender.Text = Format(funMarume(Val(sender.Text), CDbl(0.0001), 0), "0.0000")
+    End Sub
+
+    Private Sub TextBox000000_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEFai0.Leave, txtEFai1.Leave, txtEFai2.Leave
+        sender.Text = Format(funMarume(Val(sender.Text), CDbl(10 ^ -5), 0), "0.00000")
+    End Sub
+
+    Private Sub TextBox0_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt吊筋t.Leave
+        sender.Text = Format(funMarume(Val(sender.Text), CDbl(1), 0), "0")
+    End Sub
+
+    ' せん断補強筋は Set_配筋情報 と同じく書式なしの数値（Get_配筋情報 は Val で読む）
+    Private Sub TextBox補強筋_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt補強筋Hon.Leave, Txt補強筋S.Leave, Txt補強筋αs.Leave
+        sender.Text = Val(sender.Text)
+    End Sub
 End Class

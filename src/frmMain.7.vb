@@ -543,4 +543,10 @@ Partial Public Class frmMain
 
     End Sub
 
+    Private Sub Radio形状種類_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Radio形状種類0.CheckedChanged, Radio形状種類1.CheckedChanged, Radio形状種類2.CheckedChanged, Radio形状種類3.CheckedChanged, Radio扶壁数0.CheckedChanged, Radio扶壁数1.CheckedChanged
+        ' 外れる側は何もしない。吊筋のガイド図（TR_扶壁数・本数・状態・形状）は形状と扶壁数で変わるので描き直す
+        If sender.Checked = False Then Exit Sub
+        Call Pic形状種類mangaSet()
+    End Sub
+
 End Class
