@@ -81,15 +81,15 @@ Module MdlGen_CalC
         '-------------------------------------------------------------------
         '常時
         '全荷重Ｐe_F24_フーチング前方、Ｐe_G24_フーチング後方'
-        Kjc.Pe(0, 0) = LB.GfJ(0, enm荷重.ekj常時) * Kjc.D1(0) + LB.GfH(0, enm荷重.ekj常時) * Kjc.RA(0, 0) + LB.GfPu(0, enm荷重.ekj常時) * Kjc.Pu(0, 0)
-        Kjc.Pe(1, 0) = LB.GfJ(0, enm荷重.ekj常時) * Kjc.D1(1) + LB.GfH(0, enm荷重.ekj常時) * Kjc.RA(1, 0) + LB.GfPu(0, enm荷重.ekj常時) * Kjc.Pu(1, 0)
+        Kjc.Pe(0, 0) = LB.GfJ(0, 0) * Kjc.D1(0) + LB.GfH(0, 0) * Kjc.RA(0, 0) + LB.GfPu(0, 0) * Kjc.Pu(0, 0)
+        Kjc.Pe(1, 0) = LB.GfJ(0, 0) * Kjc.D1(1) + LB.GfH(0, 0) * Kjc.RA(1, 0) + LB.GfPu(0, 0) * Kjc.Pu(1, 0)
         '引抜時＝地震時標準'
-        Kjc.Pe(0, 1) = LB.GfJ(0, enm荷重.ekj地震時) * Kjc.D1(0) + LB.GfH(0, enm荷重.ekj地震時) * Kjc.RA(0, 1)
+        Kjc.Pe(0, 1) = LB.GfJ(0, 1) * Kjc.D1(0) + LB.GfH(0, 1) * Kjc.RA(0, 1)
         ' The seismic combination has no uplift term, and Ps uses factor row 1.
-        Kjc.Pe(1, 1) = LB.GfJ(0, enm荷重.ekj地震時) * Kjc.D1(1) + LB.GfH(0, enm荷重.ekj地震時) * Kjc.RA(1, 1)
+        Kjc.Pe(1, 1) = LB.GfJ(0, 1) * Kjc.D1(1) + LB.GfH(0, 1) * Kjc.RA(1, 1)
         'そり強度時Ｐs'
-        Kjc.Ps(0, 0) = LB.GfJ(1, enm荷重.ekj常時) * Kjc.D1(0) + LB.GfH(1, enm荷重.ekj常時) * Kjc.RA(0, 0) + LB.GfPu(1, enm荷重.ekj常時) * Kjc.Pu(0, 0)
-        Kjc.Ps(1, 0) = LB.GfJ(1, enm荷重.ekj常時) * Kjc.D1(1) + LB.GfH(1, enm荷重.ekj常時) * Kjc.RA(1, 0) + LB.GfPu(1, enm荷重.ekj常時) * Kjc.Pu(1, 0)
+        Kjc.Ps(0, 0) = LB.GfJ(1, 0) * Kjc.D1(0) + LB.GfH(1, 0) * Kjc.RA(0, 0) + LB.GfPu(1, 0) * Kjc.Pu(0, 0)
+        Kjc.Ps(1, 0) = LB.GfJ(1, 0) * Kjc.D1(1) + LB.GfH(1, 0) * Kjc.RA(1, 0) + LB.GfPu(1, 0) * Kjc.Pu(1, 0)
         '--------------------------------------------------------------------
         If Marume_Sw = 1 Then
             ' Loads are adjusted before the moments and shears are formed from them, so this order

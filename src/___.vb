@@ -28,6 +28,9 @@ Module mdl初期化
 
         'LB対策 暫定　副詞ラベルの初期化
         LB.ini()
+        '鉄筋径・吊筋径の表
+        Set鉄筋径()
+        Set吊筋径()
 
         '計算書作成用
         GK_Flag = False
