@@ -7,7 +7,7 @@ Imports System.Windows.Forms
 Friend Module TestEnv
     ''' <summary>一時フォルダに実行フォルダ（Print, Material, 代替プログラム）を作り APPPATH をそこに向ける。</summary>
     Public Function MakeAppPath() As String
-        Dim exeDir = Path.GetDirectoryName(GetType(WLB_SI4.frmMain).Assembly.Location)
+        Dim exeDir = AppDomain.CurrentDomain.BaseDirectory
         Dim srcOut = Path.GetFullPath(Path.Combine(exeDir, "..", "..", "..", "..", "src", "bin", "Debug", "net48"))
         Dim d = Path.Combine(Path.GetTempPath(), "wlbsi4_" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Path.Combine(d, "Print"))
