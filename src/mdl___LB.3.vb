@@ -221,10 +221,10 @@ Partial Module mdl構造体LB
                 Return buf
             End Get
         End Property
-        ReadOnly Property 盤重() As String
+        ReadOnly Property 盤重() As Double
             Get
-                ' Unit weight 1 minus unit weight 2, returned as text.
-                Dim buf As String = CStr(Me.単重(1) - Me.単重(2))
+                ' Unit weight 1 minus unit weight 2.
+                Dim buf As Double = Me.単重(1) - Me.単重(2)
                 Return buf
             End Get
         End Property
