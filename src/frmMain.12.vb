@@ -308,7 +308,7 @@ Partial Public Class frmMain
 			If (LB.mvar形状標高(3) = 1E-10) Then Msg = Msg & "④:裏込土境界線１が未入力です" & vbCrLf & "：【設計条件】－【設計条件(1)】" & vbCrLf
 		End If
 		If (LB.土圧C層) Then
-			If (LB.mvar形状標高(3) = 1E-10) Then Msg = Msg & "⑤:裏込土境界線２が未入力です" & vbCrLf & "：【設計条件】－【設計条件(1)】" & vbCrLf
+			If (LB.mvar形状標高(4) = 1E-10) Then Msg = Msg & "⑤:裏込土境界線２が未入力です" & vbCrLf & "：【設計条件】－【設計条件(1)】" & vbCrLf
 		End If
 
 		' A value of exactly 1E-10 means "not entered"; anything below it is reported as ≤0.
