@@ -178,8 +178,8 @@ Module IO
     '       FName   :ファイル名(出力)
     '-------------------------------------------------------------------------------
     Public Sub GetFilePath(ByVal FullPathStr As String, ByRef FPath As String, ByRef FName As String)
-        ' Splits at the last backslash, and FPath keeps that backslash. Forward slashes do not
-        ' split. With no backslash, i ends at 0, so FPath is "" and FName is the whole string.
+        ' Splits at the last backslash or slash (Mono's file dialogs give "/"), and FPath keeps
+        ' it. With neither, i ends at 0, so FPath is "" and FName is the whole string.
         ' Empty input gives two empty strings.
         Dim i As Integer, s As String
         If Len(FullPathStr) <= 0 Then
@@ -190,7 +190,7 @@ Module IO
 
         For i = Len(FullPathStr) To 1 Step -1
             s = Mid(FullPathStr, i, 1)
-            If s = "\" Then Exit For
+            If s = "\" Or s = "/" Then Exit For
         Next
         FPath = Mid(FullPathStr, 1, i)
         FName = Mid(FullPathStr, i + 1)
