@@ -163,9 +163,10 @@ Module IO
             RecentFile(i + 1).Visible = False
         Next
         ' WriteRecentFile never writes past RecentFile4 while nPos stays at 4 or below, so UBound
-        ' is at most 3. Menu order follows the order in which GetAllSettings returns the values.
+        ' is at most 3. Slot n shows RecentFile n by name, because GetAllSettings returns the
+        ' values in no fixed order (Mono's registry), and OnRecentFileList takes the slot as nPos.
         For i = 0 To UBound(Buff)
-            RecentFile(i + 1).Text = Buff(i, 1)
+            RecentFile(i + 1).Text = GetSetting(ThisApp, ThisKey, "RecentFile" & i + 1)
             RecentFile(i + 1).Visible = True
         Next
 
