@@ -51,11 +51,8 @@ Module IO
             RFileName = FileName
         End If
 
-        ' DATAPATH and DATAFILE are shared state that File_Save joins back together, and the next
-        ' dialog opens in DATAPATH. For example, "C:\data\wall.LB2" gives "C:\data\" and
-        ' "wall.LB2".
-        GetFilePath(RFileName, DATAPATH, DATAFILE)
-        Extension = Path.GetExtension(DATAFILE)
+        Extension = Path.GetExtension(RFileName)
+        CC = RFileName
         ' Both extensions use the LB2 reader, and the comparison ignores case, so ".lb2" also
         ' matches.
         If String.Equals(Extension, ".LB2", StringComparison.OrdinalIgnoreCase) Or String.Equals(Extension, ".WLB", StringComparison.OrdinalIgnoreCase) Then
@@ -66,14 +63,23 @@ Module IO
                 Exit Function
             End If
         ElseIf String.Equals(Extension, ".KL2", StringComparison.OrdinalIgnoreCase) Then
-            ' KL2 data is mapped onto the same LB fields as a native file.
-            Read_DFile2(RFileName)
+            ' KL2 data is mapped onto the same LB fields as a native file, and is saved under the
+            ' returned "x.KL2.LB2", so 上書き保存 never writes LB2 text over the .KL2 ("-1": missing).
+            CC = Read_DFile2(RFileName)
+            If CC = "-1" Then
+                iRet = 1
+                Exit Function
+            End If
         Else
             MsgBox(RFileName & "を開けません。", MsgBoxStyle.Critical, "読み込みエラー")
             iRet = -1
             Exit Function
         End If
 
+        ' DATAPATH and DATAFILE are shared state that File_Save joins back together, and the next
+        ' dialog opens in DATAPATH. For example, "C:\data\wall.LB2" gives "C:\data\" and
+        ' "wall.LB2". They change only after a file was read, so a missing one keeps the open name.
+        GetFilePath(CC, DATAPATH, DATAFILE)
         UpdateFileMenu(RFileName)
         frmMain.Text = My.Application.Info.Title & " Ver." & SYSTEMVER & " - " & Path.GetFileNameWithoutExtension(DATAFILE)
         frmMain.GetBlockInfo()
@@ -1936,12 +1942,10 @@ Module IO
     End Function
 
     ''' <summary>
-    ''' Imports gravity quay-wall (.KL2) data into LB. LB.ini runs before the existence check, so a
-    ''' missing file still resets LB. In that case the -1 comes back as the string "-1".
+    ''' Imports gravity quay-wall (.KL2) data into LB. Syokika (LB.ini) runs after the existence
+    ''' check, so a missing file leaves LB untouched; the -1 then comes back as the string "-1".
     ''' </summary>
     Public Function Read_DFile2(ByVal DataFileName As String) As String
-        LB.ini()
-
         If Not File.Exists(DataFileName) Then
             MsgBox(DataFileName & "を開けません。移動または削除されている可能性があります", MsgBoxStyle.Critical, "読み込みエラー")
             Return -1
