@@ -391,15 +391,15 @@ Partial Public Class frmMain
                 cmb2(0).SelectedIndex = LB.フーチング鉄筋種別(1)
                 txt1(0).Text = LB.フーチング鉄筋ピッチ
 
-                Cmb補強筋Kin.SelectedIndex = LB.Fu補強筋.Kin
-                Txt補強筋S.Text = LB.Fu補強筋.S
-                Txt補強筋αs.Text = LB.Fu補強筋.αs
-                Txt補強筋Hon.Text = LB.Fu補強筋.Hon
-
             Else
                 cmb1(0).SelectedIndex = Kjc.Tk1
                 cmb2(0).SelectedIndex = Kjc.Tk2
                 txt1(0).Text = Kjc.Tpt
+
+                Cmb補強筋Kin.SelectedIndex = LB.Fu補強筋.Kin
+                Txt補強筋S.Text = LB.Fu補強筋.S
+                Txt補強筋αs.Text = LB.Fu補強筋.αs
+                Txt補強筋Hon.Text = LB.Fu補強筋.Hon
 
             End If
 
