@@ -850,7 +850,7 @@ Partial Public Class frmMain
         '
         Me.Cmb種1前壁と扶壁限界.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種1前壁と扶壁限界.FormattingEnabled = True
-        Me.Cmb種1前壁と扶壁限界.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種1前壁と扶壁限界.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種1前壁と扶壁限界.Location = New System.Drawing.Point(244, 26)
         Me.Cmb種1前壁と扶壁限界.Name = "Cmb種1前壁と扶壁限界"
         Me.Cmb種1前壁と扶壁限界.Size = New System.Drawing.Size(157, 23)
@@ -888,7 +888,7 @@ Partial Public Class frmMain
         '
         Me.Cmb種1底版と扶壁限界.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種1底版と扶壁限界.FormattingEnabled = True
-        Me.Cmb種1底版と扶壁限界.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種1底版と扶壁限界.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種1底版と扶壁限界.Location = New System.Drawing.Point(401, 26)
         Me.Cmb種1底版と扶壁限界.Name = "Cmb種1底版と扶壁限界"
         Me.Cmb種1底版と扶壁限界.Size = New System.Drawing.Size(157, 23)
@@ -1283,7 +1283,7 @@ Partial Public Class frmMain
         '
         Me.Cmb種1前壁と扶壁許容.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種1前壁と扶壁許容.FormattingEnabled = True
-        Me.Cmb種1前壁と扶壁許容.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種1前壁と扶壁許容.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種1前壁と扶壁許容.Location = New System.Drawing.Point(358, 27)
         Me.Cmb種1前壁と扶壁許容.Name = "Cmb種1前壁と扶壁許容"
         Me.Cmb種1前壁と扶壁許容.Size = New System.Drawing.Size(79, 23)
@@ -1360,7 +1360,7 @@ Partial Public Class frmMain
         '
         Me.Cmb種1底版と扶壁許容.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種1底版と扶壁許容.FormattingEnabled = True
-        Me.Cmb種1底版と扶壁許容.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種1底版と扶壁許容.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種1底版と扶壁許容.Location = New System.Drawing.Point(436, 27)
         Me.Cmb種1底版と扶壁許容.Name = "Cmb種1底版と扶壁許容"
         Me.Cmb種1底版と扶壁許容.Size = New System.Drawing.Size(79, 23)

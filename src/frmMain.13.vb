@@ -1078,7 +1078,7 @@ Partial Public Class frmMain
         '
         Me.Cmb補強筋Kin.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb補強筋Kin.FormattingEnabled = True
-        Me.Cmb補強筋Kin.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb補強筋Kin.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb補強筋Kin.Location = New System.Drawing.Point(162, 0)
         Me.Cmb補強筋Kin.Name = "Cmb補強筋Kin"
         Me.Cmb補強筋Kin.Size = New System.Drawing.Size(158, 23)
@@ -1324,7 +1324,7 @@ Partial Public Class frmMain
         '
         Me.Cmb種1断1フ.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種1断1フ.FormattingEnabled = True
-        Me.Cmb種1断1フ.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種1断1フ.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種1断1フ.Location = New System.Drawing.Point(240, 23)
         Me.Cmb種1断1フ.Name = "Cmb種1断1フ"
         Me.Cmb種1断1フ.Size = New System.Drawing.Size(158, 23)
@@ -1334,7 +1334,7 @@ Partial Public Class frmMain
         '
         Me.Cmb種2断1フ.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種2断1フ.FormattingEnabled = True
-        Me.Cmb種2断1フ.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種2断1フ.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種2断1フ.Location = New System.Drawing.Point(240, 47)
         Me.Cmb種2断1フ.Name = "Cmb種2断1フ"
         Me.Cmb種2断1フ.Size = New System.Drawing.Size(158, 23)

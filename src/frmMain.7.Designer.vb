@@ -411,7 +411,7 @@ Partial Public Class frmMain
         '
         Me.Cmb種1断2前.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種1断2前.FormattingEnabled = True
-        Me.Cmb種1断2前.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種1断2前.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種1断2前.Location = New System.Drawing.Point(318, 23)
         Me.Cmb種1断2前.Name = "Cmb種1断2前"
         Me.Cmb種1断2前.Size = New System.Drawing.Size(79, 23)
@@ -421,7 +421,7 @@ Partial Public Class frmMain
         '
         Me.Cmb種2断2前.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種2断2前.FormattingEnabled = True
-        Me.Cmb種2断2前.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種2断2前.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種2断2前.Location = New System.Drawing.Point(318, 47)
         Me.Cmb種2断2前.Name = "Cmb種2断2前"
         Me.Cmb種2断2前.Size = New System.Drawing.Size(79, 23)
@@ -431,7 +431,7 @@ Partial Public Class frmMain
         '
         Me.Cmb種1断1前.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種1断1前.FormattingEnabled = True
-        Me.Cmb種1断1前.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種1断1前.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種1断1前.Location = New System.Drawing.Point(240, 23)
         Me.Cmb種1断1前.Name = "Cmb種1断1前"
         Me.Cmb種1断1前.Size = New System.Drawing.Size(79, 23)
@@ -441,7 +441,7 @@ Partial Public Class frmMain
         '
         Me.Cmb種1断3前.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種1断3前.FormattingEnabled = True
-        Me.Cmb種1断3前.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種1断3前.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種1断3前.Location = New System.Drawing.Point(396, 23)
         Me.Cmb種1断3前.Name = "Cmb種1断3前"
         Me.Cmb種1断3前.Size = New System.Drawing.Size(79, 23)
@@ -451,7 +451,7 @@ Partial Public Class frmMain
         '
         Me.Cmb種2断3前.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種2断3前.FormattingEnabled = True
-        Me.Cmb種2断3前.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種2断3前.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種2断3前.Location = New System.Drawing.Point(396, 47)
         Me.Cmb種2断3前.Name = "Cmb種2断3前"
         Me.Cmb種2断3前.Size = New System.Drawing.Size(79, 23)
@@ -461,7 +461,7 @@ Partial Public Class frmMain
         '
         Me.Cmb種1断4前.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種1断4前.FormattingEnabled = True
-        Me.Cmb種1断4前.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種1断4前.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種1断4前.Location = New System.Drawing.Point(474, 23)
         Me.Cmb種1断4前.Name = "Cmb種1断4前"
         Me.Cmb種1断4前.Size = New System.Drawing.Size(79, 23)
@@ -471,7 +471,7 @@ Partial Public Class frmMain
         '
         Me.Cmb種2断4前.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種2断4前.FormattingEnabled = True
-        Me.Cmb種2断4前.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種2断4前.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種2断4前.Location = New System.Drawing.Point(474, 47)
         Me.Cmb種2断4前.Name = "Cmb種2断4前"
         Me.Cmb種2断4前.Size = New System.Drawing.Size(79, 23)
@@ -481,7 +481,7 @@ Partial Public Class frmMain
         '
         Me.Cmb種2断1前.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種2断1前.FormattingEnabled = True
-        Me.Cmb種2断1前.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種2断1前.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種2断1前.Location = New System.Drawing.Point(240, 47)
         Me.Cmb種2断1前.Name = "Cmb種2断1前"
         Me.Cmb種2断1前.Size = New System.Drawing.Size(79, 23)

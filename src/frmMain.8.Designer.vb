@@ -1143,7 +1143,7 @@ Partial Class frmMain
         '
         Me.Cmb種1断2底.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種1断2底.FormattingEnabled = True
-        Me.Cmb種1断2底.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種1断2底.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種1断2底.Location = New System.Drawing.Point(318, 23)
         Me.Cmb種1断2底.Name = "Cmb種1断2底"
         Me.Cmb種1断2底.Size = New System.Drawing.Size(79, 23)
@@ -1153,7 +1153,7 @@ Partial Class frmMain
         '
         Me.Cmb種2断2底.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種2断2底.FormattingEnabled = True
-        Me.Cmb種2断2底.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種2断2底.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種2断2底.Location = New System.Drawing.Point(318, 47)
         Me.Cmb種2断2底.Name = "Cmb種2断2底"
         Me.Cmb種2断2底.Size = New System.Drawing.Size(79, 23)
@@ -1163,7 +1163,7 @@ Partial Class frmMain
         '
         Me.Cmb種1断1底.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種1断1底.FormattingEnabled = True
-        Me.Cmb種1断1底.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種1断1底.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種1断1底.Location = New System.Drawing.Point(240, 23)
         Me.Cmb種1断1底.Name = "Cmb種1断1底"
         Me.Cmb種1断1底.Size = New System.Drawing.Size(79, 23)
@@ -1173,7 +1173,7 @@ Partial Class frmMain
         '
         Me.Cmb種1断3底.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種1断3底.FormattingEnabled = True
-        Me.Cmb種1断3底.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種1断3底.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種1断3底.Location = New System.Drawing.Point(396, 23)
         Me.Cmb種1断3底.Name = "Cmb種1断3底"
         Me.Cmb種1断3底.Size = New System.Drawing.Size(79, 23)
@@ -1183,7 +1183,7 @@ Partial Class frmMain
         '
         Me.Cmb種2断3底.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種2断3底.FormattingEnabled = True
-        Me.Cmb種2断3底.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種2断3底.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種2断3底.Location = New System.Drawing.Point(396, 47)
         Me.Cmb種2断3底.Name = "Cmb種2断3底"
         Me.Cmb種2断3底.Size = New System.Drawing.Size(79, 23)
@@ -1193,7 +1193,7 @@ Partial Class frmMain
         '
         Me.Cmb種2断1底.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種2断1底.FormattingEnabled = True
-        Me.Cmb種2断1底.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種2断1底.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種2断1底.Location = New System.Drawing.Point(240, 47)
         Me.Cmb種2断1底.Name = "Cmb種2断1底"
         Me.Cmb種2断1底.Size = New System.Drawing.Size(79, 23)

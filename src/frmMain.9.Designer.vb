@@ -888,7 +888,7 @@ Partial Class frmMain
         '
         Me.Cmb種3断B.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種3断B.FormattingEnabled = true
-        Me.Cmb種3断B.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種3断B.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種3断B.Location = New System.Drawing.Point(319, 115)
         Me.Cmb種3断B.Name = "Cmb種3断B"
         Me.Cmb種3断B.Size = New System.Drawing.Size(79, 23)
@@ -898,7 +898,7 @@ Partial Class frmMain
         '
         Me.Cmb種3断A.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種3断A.FormattingEnabled = true
-        Me.Cmb種3断A.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種3断A.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種3断A.Location = New System.Drawing.Point(241, 115)
         Me.Cmb種3断A.Name = "Cmb種3断A"
         Me.Cmb種3断A.Size = New System.Drawing.Size(79, 23)
@@ -908,7 +908,7 @@ Partial Class frmMain
         '
         Me.Cmb種3断C.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種3断C.FormattingEnabled = true
-        Me.Cmb種3断C.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種3断C.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種3断C.Location = New System.Drawing.Point(397, 115)
         Me.Cmb種3断C.Name = "Cmb種3断C"
         Me.Cmb種3断C.Size = New System.Drawing.Size(79, 23)
@@ -939,7 +939,7 @@ Partial Class frmMain
         '
         Me.Cmb種2断B.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種2断B.FormattingEnabled = true
-        Me.Cmb種2断B.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種2断B.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種2断B.Location = New System.Drawing.Point(319, 69)
         Me.Cmb種2断B.Name = "Cmb種2断B"
         Me.Cmb種2断B.Size = New System.Drawing.Size(79, 23)
@@ -949,7 +949,7 @@ Partial Class frmMain
         '
         Me.Cmb種2断A.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種2断A.FormattingEnabled = true
-        Me.Cmb種2断A.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種2断A.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種2断A.Location = New System.Drawing.Point(241, 69)
         Me.Cmb種2断A.Name = "Cmb種2断A"
         Me.Cmb種2断A.Size = New System.Drawing.Size(79, 23)
@@ -959,7 +959,7 @@ Partial Class frmMain
         '
         Me.Cmb種2断C.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種2断C.FormattingEnabled = true
-        Me.Cmb種2断C.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種2断C.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種2断C.Location = New System.Drawing.Point(397, 69)
         Me.Cmb種2断C.Name = "Cmb種2断C"
         Me.Cmb種2断C.Size = New System.Drawing.Size(79, 23)
@@ -990,7 +990,7 @@ Partial Class frmMain
         '
         Me.Cmb種1断B.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種1断B.FormattingEnabled = true
-        Me.Cmb種1断B.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種1断B.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種1断B.Location = New System.Drawing.Point(319, 23)
         Me.Cmb種1断B.Name = "Cmb種1断B"
         Me.Cmb種1断B.Size = New System.Drawing.Size(79, 23)
@@ -1000,7 +1000,7 @@ Partial Class frmMain
         '
         Me.Cmb種1断A.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種1断A.FormattingEnabled = true
-        Me.Cmb種1断A.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種1断A.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種1断A.Location = New System.Drawing.Point(241, 23)
         Me.Cmb種1断A.Name = "Cmb種1断A"
         Me.Cmb種1断A.Size = New System.Drawing.Size(79, 23)
@@ -1010,7 +1010,7 @@ Partial Class frmMain
         '
         Me.Cmb種1断C.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Cmb種1断C.FormattingEnabled = true
-        Me.Cmb種1断C.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D38", "D41"})
+        Me.Cmb種1断C.Items.AddRange(New Object() {"なし", "D6", "D10", "D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
         Me.Cmb種1断C.Location = New System.Drawing.Point(397, 23)
         Me.Cmb種1断C.Name = "Cmb種1断C"
         Me.Cmb種1断C.Size = New System.Drawing.Size(79, 23)
