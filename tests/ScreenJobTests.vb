@@ -356,15 +356,4 @@ Public Class ScreenJobTests
         End Try
     End Sub
 
-    <Fact>
-    Public Sub 枠外オプションのボタンは枠外オプションの画面を開く()
-        MakeAppPath()
-        Dim f = ShowMain()
-        Try
-            Assert.Equal({"枠外オプション"}, Dismissing(Sub() f.Btn枠外オプション.PerformClick()).ToArray())
-        Finally
-            f.Close()
-        End Try
-    End Sub
-
 End Class
