@@ -51,11 +51,8 @@ Module IO
             RFileName = FileName
         End If
 
-        ' DATAPATH and DATAFILE are shared state that File_Save joins back together, and the next
-        ' dialog opens in DATAPATH. For example, "C:\data\wall.LB2" gives "C:\data\" and
-        ' "wall.LB2".
-        GetFilePath(RFileName, DATAPATH, DATAFILE)
-        Extension = Path.GetExtension(DATAFILE)
+        Extension = Path.GetExtension(RFileName)
+        CC = RFileName
         ' Both extensions use the LB2 reader, and the comparison ignores case, so ".lb2" also
         ' matches.
         If String.Equals(Extension, ".LB2", StringComparison.OrdinalIgnoreCase) Or String.Equals(Extension, ".WLB", StringComparison.OrdinalIgnoreCase) Then
@@ -66,14 +63,23 @@ Module IO
                 Exit Function
             End If
         ElseIf String.Equals(Extension, ".KL2", StringComparison.OrdinalIgnoreCase) Then
-            ' KL2 data is mapped onto the same LB fields as a native file.
-            Read_DFile2(RFileName)
+            ' KL2 data is mapped onto the same LB fields as a native file, and is saved under the
+            ' returned "x.KL2.LB2", so 上書き保存 never writes LB2 text over the .KL2 ("-1": missing).
+            CC = Read_DFile2(RFileName)
+            If CC = "-1" Then
+                iRet = 1
+                Exit Function
+            End If
         Else
             MsgBox(RFileName & "を開けません。", MsgBoxStyle.Critical, "読み込みエラー")
             iRet = -1
             Exit Function
         End If
 
+        ' DATAPATH and DATAFILE are shared state that File_Save joins back together, and the next
+        ' dialog opens in DATAPATH. For example, "C:\data\wall.LB2" gives "C:\data\" and
+        ' "wall.LB2". They change only after a file was read, so a missing one keeps the open name.
+        GetFilePath(CC, DATAPATH, DATAFILE)
         UpdateFileMenu(RFileName)
         frmMain.Text = My.Application.Info.Title & " Ver." & SYSTEMVER & " - " & Path.GetFileNameWithoutExtension(DATAFILE)
         frmMain.GetBlockInfo()
@@ -163,9 +169,10 @@ Module IO
             RecentFile(i + 1).Visible = False
         Next
         ' WriteRecentFile never writes past RecentFile4 while nPos stays at 4 or below, so UBound
-        ' is at most 3. Menu order follows the order in which GetAllSettings returns the values.
+        ' is at most 3. Slot n shows RecentFile n by name, because GetAllSettings returns the
+        ' values in no fixed order (Mono's registry), and OnRecentFileList takes the slot as nPos.
         For i = 0 To UBound(Buff)
-            RecentFile(i + 1).Text = Buff(i, 1)
+            RecentFile(i + 1).Text = GetSetting(ThisApp, ThisKey, "RecentFile" & i + 1)
             RecentFile(i + 1).Visible = True
         Next
 
@@ -178,8 +185,8 @@ Module IO
     '       FName   :ファイル名(出力)
     '-------------------------------------------------------------------------------
     Public Sub GetFilePath(ByVal FullPathStr As String, ByRef FPath As String, ByRef FName As String)
-        ' Splits at the last backslash, and FPath keeps that backslash. Forward slashes do not
-        ' split. With no backslash, i ends at 0, so FPath is "" and FName is the whole string.
+        ' Splits at the last backslash or slash (Mono's file dialogs give "/"), and FPath keeps
+        ' it. With neither, i ends at 0, so FPath is "" and FName is the whole string.
         ' Empty input gives two empty strings.
         Dim i As Integer, s As String
         If Len(FullPathStr) <= 0 Then
@@ -190,7 +197,7 @@ Module IO
 
         For i = Len(FullPathStr) To 1 Step -1
             s = Mid(FullPathStr, i, 1)
-            If s = "\" Then Exit For
+            If s = "\" Or s = "/" Then Exit For
         Next
         FPath = Mid(FullPathStr, 1, i)
         FName = Mid(FullPathStr, i + 1)
@@ -1935,12 +1942,10 @@ Module IO
     End Function
 
     ''' <summary>
-    ''' Imports gravity quay-wall (.KL2) data into LB. LB.ini runs before the existence check, so a
-    ''' missing file still resets LB. In that case the -1 comes back as the string "-1".
+    ''' Imports gravity quay-wall (.KL2) data into LB. Syokika (LB.ini) runs after the existence
+    ''' check, so a missing file leaves LB untouched; the -1 then comes back as the string "-1".
     ''' </summary>
     Public Function Read_DFile2(ByVal DataFileName As String) As String
-        LB.ini()
-
         If Not File.Exists(DataFileName) Then
             MsgBox(DataFileName & "を開けません。移動または削除されている可能性があります", MsgBoxStyle.Critical, "読み込みエラー")
             Return -1
