@@ -44,7 +44,7 @@ Module IO
                     '取消された
                     RFileName = ""
                     iRet = -1
-                    Exit Function
+                    Return iRet
                 End If
             End With
         Else
@@ -60,7 +60,7 @@ Module IO
             If Not Read_DFile(RFileName) = 0 Then
                 '読み込みできない時の処理
                 iRet = 1
-                Exit Function
+                Return iRet
             End If
         ElseIf String.Equals(Extension, ".KL2", StringComparison.OrdinalIgnoreCase) Then
             ' KL2 data is mapped onto the same LB fields as a native file, and is saved under the
@@ -68,12 +68,12 @@ Module IO
             CC = Read_DFile2(RFileName)
             If CC = "-1" Then
                 iRet = 1
-                Exit Function
+                Return iRet
             End If
         Else
             MsgBox(RFileName & "を開けません。", MsgBoxStyle.Critical, "読み込みエラー")
             iRet = -1
-            Exit Function
+            Return iRet
         End If
 
         ' DATAPATH and DATAFILE are shared state that File_Save joins back together, and the next
@@ -1164,8 +1164,8 @@ Module IO
                 End If
             End If
 
-            ' One field applies the count to all three cases. Two fields mean 常時 and 引波時, with 地震時
-            ' copying 常時; Write_DFile always writes two. Three fields give each case its own
+            ' One field applies the count to all three cases. Two fields give 常時, then 地震時 and 引波時
+            ' alike (Write_DFile always writes two: the second is 引波時 or 地震時 by pattern). Three fields give each case its own
             ' count.
             Buff = sr.ReadLine.Split(","c)
             If Buff.Length = 1 Then
@@ -1175,7 +1175,7 @@ Module IO
             ElseIf Buff.Length = 2 Then
                 LB.荷重土圧数(LEnum.egkPT.ept常時) = CInt(Buff(0))
                 LB.荷重土圧数(LEnum.egkPT.ept引波時) = CInt(Buff(1))
-                LB.荷重土圧数(LEnum.egkPT.ept地震時) = LB.荷重土圧数(LEnum.egkPT.ept常時)
+                LB.荷重土圧数(LEnum.egkPT.ept地震時) = LB.荷重土圧数(LEnum.egkPT.ept引波時)
             Else
                 LB.荷重土圧数(LEnum.egkPT.ept常時) = CInt(Buff(0))
                 LB.荷重土圧数(LEnum.egkPT.ept地震時) = CInt(Buff(1))

@@ -264,12 +264,12 @@ Module mdlPrnSub02
                     For n = 0 To 3
                         If .検討前壁(n) <> 0.0000000001 Then
                             HW = .comp検討前壁(n, mdltypedef.enm検討前壁.ekf標高)
-                            P(0) = .comp検討前壁(n, If(k = 0, mdltypedef.enm検討前壁.ekf合成常時, mdltypedef.enm検討前壁.ekf合成非常時))
+                            P(0) = .comp検討前壁(n, If(k = 0, mdltypedef.enm検討前壁.ekf合成常時未補正, mdltypedef.enm検討前壁.ekf合成非常時未補正))
                             ' Radians are converted to degrees for printing; for example, 0.5
                             ' rad gives about 28.648.
                             dum(0) = .寸法2(LEnum.enm寸法2.est前壁傾斜角2) * 180.0# / Math.PI
                             dum(1) = .寸法2(LEnum.enm寸法2.est前壁傾斜角) * 180.0# / Math.PI
-                            P(1) = .comp検討前壁(n, If(k = 0, mdltypedef.enm検討前壁.ekf前面水位, mdltypedef.enm検討前壁.ekf前面常時水位))
+                            P(1) = .comp検討前壁(n, If(k = 0, mdltypedef.enm検討前壁.ekf合成常時, mdltypedef.enm検討前壁.ekf合成非常時))
                             PrintLine(i, "$0  LB_208.PFM")
                             PrintLine(i, "001 Ｐ" & MaruNum(n + 1))
                             PrintLine(i, "002 " & Format2(P(0), .fmt荷重))

@@ -19,8 +19,6 @@ Public Module mdlTypedef
         ekfモーメント海
         ekf中立軸比
         ekf中立軸比海
-        ekf前面常時水位
-        ekf前面水位
         ekf動水圧y
         ekf動水圧強度
         ekf単位巾

@@ -108,8 +108,14 @@ Public Class FileJobTests
             Dim x = Path.Combine(dir, "壁1.LB2")
             別々の値を入れる()
             LB.mvar寸法全高さ = 5.75
+            LB.荷重土圧数(0) = 4 : LB.荷重土圧数(1) = 6       ' 変化点 常時 3・地震時 4
             Write_DFile(x)
             Syokika()
+
+            ' 取り消した 開く は画面をそのままにする（設計条件へ移らない）
+            f.ToolStrip2ClickAction(f.TabControl形状)
+            Assert.Equal({"開く"}, Dismissing(Sub() f.開くOToolStripMenuItem.PerformClick()))
+            Assert.True(f.TabControl形状.Visible)
 
             Dim seen = Dismissing(Sub() f.開くOToolStripMenuItem.PerformClick(), DialogResult.OK, 選ぶ(x))
 
@@ -122,6 +128,7 @@ Public Class FileJobTests
             Assert.Equal(7.0, Val(f.TxtHWL.Text))                          ' 潮位(0)
             Assert.Equal("1.500", f.txt上載荷重常時.Text)                ' 設計条件(2)
             Assert.Equal("5.750", f.txt寸法全高さ.Text)                  ' 形状
+            Assert.Equal({"3", "4"}, {f.ComboKajuN0.Text, f.ComboKajuN1.Text}) ' 荷重
             Assert.Equal("11.00000", f.txtEFai2.Text)                  ' 限界
             Assert.Equal(File.ReadAllText(x, SJIS), File.ReadAllText(Path.Combine(dir, "DataFileA.LB2"), SJIS))
         Finally

@@ -57,6 +57,25 @@ Public Class ReportJobTests
     End Sub
 
     <Fact>
+    Public Sub 計算帳票作成は前壁傾斜の許容応力度法で傾斜前壁の表に補正前の荷重と角度と補正後の荷重を載せる()
+        Dim dir = MakeAppPath()
+        Dim f = ShowMain()
+        Try
+            Dismissing(Sub() Open_DFile(1, Wall1))
+            f.Radio形状種類2.Checked = True
+            f.txt寸法前壁水平距離.Text = "1.000"
+            f.txt寸法前壁鉛直部高.Text = "2.000"
+            Assert.Equal({"吊筋径の選択"}, Dismissing(Sub() f.計算帳票作成ToolStripMenuItem.PerformClick(), DialogResult.OK))
+            Dim lines = 帳票(dir, "PRINT02.PDT").ToList()
+            Dim r = lines.IndexOf("$0  LB_208.PFM")
+            ' 断面①の常時: 補正前 = 土圧 24.100 + 残留水圧 6.060、角度 = 90°−atan(4.0/1.0)、補正後 = 30.160×cos(14.036°) = 29.2594…
+            Assert.Equal({"001 Ｐ①", "002   30.160", "003 14.036", "004   29.259"}, lines.Skip(r + 1).Take(4))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub 計算帳票作成は限界状態設計法でG版の帳票を書き係数を掛けた荷重を載せる()
         Dim dir = MakeAppPath()
         Dim f = ShowMain()
