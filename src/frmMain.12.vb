@@ -368,35 +368,35 @@ Partial Public Class frmMain
 		' before comparison, so 0.30 allows a cover up to 30.
 		If LB.mvar寸法前壁厚 > 1.0E-10 Then
 			If LB.かぶり(0) < 0.01 Then
-				Msg = Msg & "前壁 外かぶりが未入力です" & vbCrLf & "：【設計条件】－【設計条件(2)】" & vbCrLf
+				Msg = Msg & "前壁 外かぶりが未入力です" & vbCrLf & "：【設計条件】－【設計条件(3)】" & vbCrLf
 			ElseIf LB.mvar寸法前壁厚 * 100 < LB.かぶり(0) Then
-				Msg = Msg & "前壁 外かぶりが前壁厚を超えています" & vbCrLf & "：【設計条件】－【設計条件(2)】" & vbCrLf
+				Msg = Msg & "前壁 外かぶりが前壁厚を超えています" & vbCrLf & "：【設計条件】－【設計条件(3)】" & vbCrLf
 			End If
 			If LB.かぶり(1) < 0.01 Then
-				Msg = Msg & "前壁 内かぶりが未入力です" & vbCrLf & "：【設計条件】－【設計条件(2)】" & vbCrLf
+				Msg = Msg & "前壁 内かぶりが未入力です" & vbCrLf & "：【設計条件】－【設計条件(3)】" & vbCrLf
 			ElseIf LB.mvar寸法前壁厚 * 100 < LB.かぶり(1) Then
-				Msg = Msg & "前壁 内かぶりが前壁厚を超えています" & vbCrLf & "：【設計条件】－【設計条件(2)】" & vbCrLf
+				Msg = Msg & "前壁 内かぶりが前壁厚を超えています" & vbCrLf & "：【設計条件】－【設計条件(3)】" & vbCrLf
 			End If
 		End If
 
 		If LB.mvar寸法底版厚 > 1.0E-10 Then
 			If LB.かぶり(2) < 0.01 Then
-				Msg = Msg & "底版 上かぶりが未入力です" & vbCrLf & "：【設計条件】－【設計条件(2)】" & vbCrLf
+				Msg = Msg & "底版 上かぶりが未入力です" & vbCrLf & "：【設計条件】－【設計条件(3)】" & vbCrLf
 			ElseIf LB.mvar寸法底版厚 * 100 < LB.かぶり(2) Then
-				Msg = Msg & "底版 上かぶりが底版厚を超えています" & vbCrLf & "：【設計条件】－【設計条件(2)】" & vbCrLf
+				Msg = Msg & "底版 上かぶりが底版厚を超えています" & vbCrLf & "：【設計条件】－【設計条件(3)】" & vbCrLf
 			End If
 			If LB.かぶり(3) < 0.01 Then
-				Msg = Msg & "底版 内かぶりが未入力です" & vbCrLf & "：【設計条件】－【設計条件(2)】" & vbCrLf
+				Msg = Msg & "底版 内かぶりが未入力です" & vbCrLf & "：【設計条件】－【設計条件(3)】" & vbCrLf
 			ElseIf LB.mvar寸法底版厚 * 100 < LB.かぶり(3) Then
-				Msg = Msg & "底版 内かぶりが底版厚を超えています" & vbCrLf & "：【設計条件】－【設計条件(2)】" & vbCrLf
+				Msg = Msg & "底版 内かぶりが底版厚を超えています" & vbCrLf & "：【設計条件】－【設計条件(3)】" & vbCrLf
 			End If
 		End If
 
 		If LB.mvar寸法扶壁厚 > 1.0E-10 Then
 			If LB.かぶり(8) < 0.01 Then
-				Msg = Msg & "扶壁(純かぶり)が未入力です" & vbCrLf & "：【設計条件】－【設計条件(2)】" & vbCrLf
+				Msg = Msg & "扶壁(純かぶり)が未入力です" & vbCrLf & "：【設計条件】－【設計条件(3)】" & vbCrLf
 			ElseIf LB.mvar寸法扶壁厚 * 100 < LB.かぶり(8) Then
-				Msg = Msg & "扶壁(純かぶり)が扶壁厚を超えています" & vbCrLf & "：【設計条件】－【設計条件(2)】" & vbCrLf
+				Msg = Msg & "扶壁(純かぶり)が扶壁厚を超えています" & vbCrLf & "：【設計条件】－【設計条件(3)】" & vbCrLf
 			End If
 		End If
 
@@ -410,6 +410,13 @@ Partial Public Class frmMain
 
 	Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 		PicMain.Refresh()
+		' MdlGen_CalC のフーチングのせん断耐力：棒部材は funVcd に GbC、ディープビームは補強筋ありなら funVdd補強筋あり に GbD、なしなら funVdd に GbC
+		Dim γb = Function(名 As String, 常時 As TextBox, 地震 As TextBox, 使用性 As TextBox) "【部材係数γb】－【" & 名 & "】" & vbCrLf & "　断面常時 " & 常時.Text & "　断面地震 " & 地震.Text & "　使用性 " & 使用性.Text & vbCrLf
+		Dim Msg As String = γb("せん断(補強筋なし)", txtGbC断面常時, txtGbC断面地震, txtGbC使用性)
+		If RadioDeepBeamSw1.Checked Then
+			Msg = "補強筋ありの時" & vbCrLf & γb("せん断(補強筋あり)", txtGbD断面常時, txtGbD断面地震, txtGbD使用性) & "補強筋なしの時" & vbCrLf & Msg
+		End If
+		MsgBox("フーチングのせん断耐力（" & If(RadioDeepBeamSw1.Checked, RadioDeepBeamSw1.Text, RadioDeepBeamSw0.Text) & "）に用いる部材係数γb" & vbCrLf & vbCrLf & Msg, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, Button1.Text)
 	End Sub
 	Private Sub 帳票印刷PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 帳票印刷PToolStripMenuItem.Click, ToolStripButton5.Click
 		' The current directory is switched so that Dir("*.PDT") and the relative copy target both

@@ -53,10 +53,10 @@ Module mdlGeneral1
 
         p.x = 480 * picsizeK
         p.y = 100 * picsizeK
-        figuHeight = 500 * picsizeK
+        figuHeight = 400 * picsizeK
         figuWidth = 500 * picsizeK
         pic.SetFrame(p, figuHeight, figuWidth)
-        ' Uses the body view's rect, so the elevations share its data range.
+        ' Uses the body view's frame size and rect, so the elevations share its scale.
         pic.SetDataRect(rect.left, rect.top, rect.rihght, rect.bottom)
         pic.GraphFrameAdjust(LEnum.enm調整種類.eat左下, 0)
 

@@ -30,6 +30,12 @@ Public Class ReportJobTests
             f.Txt裏込土境界線2.Text = ""
             Assert.Equal({"データエラー"}, Dismissing(Sub() f.計算帳票作成ToolStripMenuItem.PerformClick(), DialogResult.OK))
             Assert.Empty(帳票一覧(dir))
+            ' 前壁の外かぶりが空: 欄のあるタブの名を示す
+            f.Txt裏込土境界線2.Text = "+0.000"
+            f.txtかぶり前壁外.Text = ""
+            Assert.Equal("前壁 外かぶりが未入力です" & vbCrLf & "：【設計条件】－【" & f.txtかぶり前壁外.Parent.Parent.Text & "】" & vbCrLf & vbCrLf & "データを確認してください！",
+                         文面(Sub() f.計算帳票作成ToolStripMenuItem.PerformClick()))
+            Assert.Empty(帳票一覧(dir))
         Finally
             f.Close()
         End Try

@@ -292,6 +292,46 @@ Public Class ScreenJobTests
     End Sub
 
     <Fact>
+    Public Sub 模式図の水位の標高は擁壁の図と同じ縮尺で壁の高さに描く()
+        MakeAppPath()
+        Dim f = ShowMain()
+        Try
+            擁壁を入力する(f)
+            ' 高さ 6 m・奥行 6 m（高さが奥行の 1.25 倍に満たない）、H.W.L は天端と同じ +1.000
+            f.Txt天端高.Text = "1.0" : f.Txt盛土高.Text = "1.0" : f.TxtHWL.Text = "1.0" : f.txt寸法全高さ.Text = "6.0"
+            f.ToolStripButton模式図.PerformClick()
+            Dim 点 = 明るい点(描いた絵(f))
+            ' 標高の下線（本体図の左、長い横線）のいちばん上の行と、本体図（x 250-450）の天端の行
+            Dim 下線 = 点.Where(Function(p) p.X < 245).GroupBy(Function(p) p.Y).Where(Function(g) g.Count() > 60).Min(Function(g) g.Key)
+            Dim 天端 = 点.Where(Function(p) p.X >= 250 AndAlso p.X <= 450).Min(Function(p) p.Y)
+            Assert.InRange(下線 - 天端, -2, 2)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub γbについてはフーチングのせん断耐力の検討方法ごとに計算が使う部材係数を示す()
+        MakeAppPath()
+        Dim f = ShowMain()
+        Try
+            f.ToolStripButton設計.PerformClick()
+            f.TabControl設計条件.SelectedTab = f.TabPage設計限界
+            f.txtGbC断面常時.Text = "1.31" : f.txtGbC断面地震.Text = "1.32" : f.txtGbC使用性.Text = "1.03"
+            f.txtGbD断面常時.Text = "1.11" : f.txtGbD断面地震.Text = "1.12" : f.txtGbD使用性.Text = "1.01"
+            Dim なし = "【部材係数γb】－【せん断(補強筋なし)】" & vbCrLf & "　断面常時 1.31　断面地震 1.32　使用性 1.03" & vbCrLf
+            f.RadioDeepBeamSw0.Checked = True
+            Assert.Equal("フーチングのせん断耐力（棒部材）に用いる部材係数γb" & vbCrLf & vbCrLf & なし, 文面(Sub() f.Button1.PerformClick()))
+            f.RadioDeepBeamSw1.Checked = True
+            Assert.Equal("フーチングのせん断耐力（ディープビーム）に用いる部材係数γb" & vbCrLf & vbCrLf & "補強筋ありの時" & vbCrLf &
+                         "【部材係数γb】－【せん断(補強筋あり)】" & vbCrLf & "　断面常時 1.11　断面地震 1.12　使用性 1.01" & vbCrLf & "補強筋なしの時" & vbCrLf & なし,
+                         文面(Sub() f.Button1.PerformClick()))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub 数値欄を離れるとSetValueと同じ書式で書き直す()
         MakeAppPath()
         Dim f = ShowMain()

@@ -52,6 +52,13 @@ Friend Module TestEnv
         Return seen
     End Function
 
+    ''' <summary>action の間に出た MsgBox（Mono の MessageBoxForm）の本文。</summary>
+    Public Function 文面(action As Action) As String
+        Dim t = ""
+        Dismissing(action, DialogResult.OK, Sub(d) t = CStr(d.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d)))
+        Return t
+    End Function
+
     ''' <summary>frmMain の既定インスタンスを表示する（起動時の New と Load を通る）。</summary>
     Public Function ShowMain() As WLB_SI4.frmMain
         Dim f = WLB_SI4.My.MyProject.Forms.frmMain
