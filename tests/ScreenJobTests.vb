@@ -89,6 +89,11 @@ Public Class ScreenJobTests
             Assert.Equal("12.500", g(1, 0).Value)            ' Set_KetaMoji(1, "#0.000", True)
             打ち込む(g, 1, 1, "abc")
             Assert.Equal("0.000", g(1, 1).Value)             ' 数値だけの列：数値以外は元に戻す
+            ' Ctrl+V：タブ・改行区切りを現在のセルから右下へ、数値だけの列の数値以外は元のまま
+            Clipboard.SetText("1" & vbTab & "8" & vbCrLf & "-1" & vbTab & "x")
+            g.CurrentCell = g(0, 2)
+            Assert.True(GetType(DataGridView).GetMethod("ProcessDataGridViewKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New KeyEventArgs(Keys.Control Or Keys.V)}))
+            Assert.Equal({"1.000", "8.000", "-1.000", "0.000"}, {g(0, 2).Value, g(1, 2).Value, g(0, 3).Value, g(1, 3).Value})
 
             f.ComboKajuN0.Text = "4"
             Assert.Equal(6, g.RowCount)
