@@ -1165,8 +1165,8 @@ Module IO
             End If
 
             ' One field applies the count to all three cases. Two fields give 常時, then 地震時 and 引波時
-            ' alike (Write_DFile always writes two: the second is 引波時 or 地震時 by pattern). Three fields give each case its own
-            ' count.
+            ' alike (Write_DFile always writes two: the second is 引波時 or 地震時 by pattern). Three
+            ' fields give each case its own count.
             Buff = sr.ReadLine.Split(","c)
             If Buff.Length = 1 Then
                 LB.荷重土圧数(LEnum.egkPT.ept常時) = CInt(Buff(0))
