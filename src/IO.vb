@@ -1908,10 +1908,12 @@ Module IO
                 Buff = sr.ReadLine.Split(","c)
                 LB.有効かぶり(0) = CDbl(Buff(0))
                 LB.有効かぶり(1) = CDbl(Buff(1))
-                LB.有効かぶり(2) = CDbl(Buff(2))
-                LB.有効かぶり(3) = CDbl(Buff(3))
-                LB.有効かぶり(4) = CDbl(Buff(4))
-                LB.有効かぶり(5) = CDbl(Buff(5))
+                Buff = sr.ReadLine.Split(","c)
+                LB.有効かぶり(2) = CDbl(Buff(0))
+                LB.有効かぶり(3) = CDbl(Buff(1))
+                Buff = sr.ReadLine.Split(","c)
+                LB.有効かぶり(4) = CDbl(Buff(0))
+                LB.有効かぶり(5) = CDbl(Buff(1))
             End If
 
             If VerInt >= 503 Then

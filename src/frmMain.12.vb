@@ -410,11 +410,13 @@ Partial Public Class frmMain
 
 	Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 		PicMain.Refresh()
-		' MdlGen_CalC のフーチングのせん断耐力：棒部材は funVcd に GbC、ディープビームは補強筋ありなら funVdd補強筋あり に GbD、なしなら funVdd に GbC
-		Dim γb = Function(名 As String, 常時 As TextBox, 地震 As TextBox, 使用性 As TextBox) "【部材係数γb】－【" & 名 & "】" & vbCrLf & "　断面常時 " & 常時.Text & "　断面地震 " & 地震.Text & "　使用性 " & 使用性.Text & vbCrLf
-		Dim Msg As String = γb("せん断(補強筋なし)", txtGbC断面常時, txtGbC断面地震, txtGbC使用性)
+		' MdlGen_CalC のフーチングのせん断耐力：棒部材は funVcd に GbC、補強筋ありなら funVsd に GbD も（使用性は 1.1 固定）、
+		' ディープビームは補強筋ありなら funVdd補強筋あり に GbD、なしなら funVdd に GbC
+		Dim Msg As String = "【部材係数γb】－【せん断(補強筋なし)】" & vbCrLf & "　断面常時 " & txtGbC断面常時.Text & "　断面地震 " & txtGbC断面地震.Text & "　使用性 " & txtGbC使用性.Text & vbCrLf
 		If RadioDeepBeamSw1.Checked Then
-			Msg = "補強筋ありの時" & vbCrLf & γb("せん断(補強筋あり)", txtGbD断面常時, txtGbD断面地震, txtGbD使用性) & "補強筋なしの時" & vbCrLf & Msg
+			Msg = "補強筋ありの時" & vbCrLf & "【部材係数γb】－【せん断(補強筋あり)】" & vbCrLf & "　断面常時 " & txtGbD断面常時.Text & "　断面地震 " & txtGbD断面地震.Text & "　使用性 " & txtGbD使用性.Text & vbCrLf & "補強筋なしの時" & vbCrLf & Msg
+		Else
+			Msg = Msg & "補強筋ありの時" & vbCrLf & "【部材係数γb】－【せん断(補強筋あり)】" & vbCrLf & "　断面常時 " & txtGbD断面常時.Text & "　断面地震 " & txtGbD断面地震.Text & vbCrLf
 		End If
 		MsgBox("フーチングのせん断耐力（" & If(RadioDeepBeamSw1.Checked, RadioDeepBeamSw1.Text, RadioDeepBeamSw0.Text) & "）に用いる部材係数γb" & vbCrLf & vbCrLf & Msg, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, Button1.Text)
 	End Sub

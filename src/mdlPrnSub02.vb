@@ -118,7 +118,7 @@ Module mdlPrnSub02
                         ' Layer j spans 土圧標高(j) down to 土圧標高(j + 1), so 土圧標高 must hold one
                         ' more entry than the layer count. With zero layers only the ＰE
                         ' heading is written for the section.
-                        For j = 0 To (If(k = 1, .土圧荷重層数(1), .土圧荷重層数(0)) - 1)
+                        For j = 0 To (.土圧荷重層数(If(k = 1, .検討パターン, 0)) - 1)
                             GH1 = .土圧標高(j, LT)
                             GH2 = .土圧標高(j + 1, LT)
                             HW = .comp検討前壁(n, mdltypedef.enm検討前壁.ekf標高)
@@ -770,7 +770,7 @@ Module mdlPrnSub02
                     ' Str puts a leading space before a positive number, and Right$(…, 1)
                     ' drops it, leaving just the digit.
                     PrintLine(i, "01  PE" & Right$(Str(n + 1), 1) & " ＝ ")
-                    For j = 0 To IIf(k = 1, LB.土圧荷重層数(1), LB.土圧荷重層数(0)) - 1
+                    For j = 0 To LB.土圧荷重層数(IIf(k = 1, LB.検討パターン, 0)) - 1
                         GH1 = LB.土圧標高(j, LT)
                         GH2 = LB.土圧標高(j + 1, LT)
                         HW = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf標高)

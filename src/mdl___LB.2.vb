@@ -379,10 +379,10 @@ Partial Module mdl構造体LB
         End Property
         Public ReadOnly Property 荷重土圧(ByVal no As Integer, ByVal Index As enm荷重) As Double
             Get
-                ' Seismic and wave-drawdown pressures are bounded by 荷重土圧数(1). All others,
-                ' ekj標高引波時 included, are bounded by 荷重土圧数(0). The upper bound is inclusive.
-                If Index = enm荷重.ekj標高地震時 Or Index = enm荷重.ekj地震時 Or Index = enm荷重.ekj引波時 Then
-                    If no < 0 Or no > 荷重土圧数(1) Then
+                ' Seismic pressures are bounded by 荷重土圧数(1), wave-drawdown ones (ekj標高引波時
+                ' included) by 荷重土圧数(2), all others by 荷重土圧数(0). The upper bound is inclusive.
+                If Index = enm荷重.ekj標高地震時 Or Index = enm荷重.ekj地震時 Or Index = enm荷重.ekj引波時 Or Index = enm荷重.ekj標高引波時 Then
+                    If no < 0 Or no > 荷重土圧数(IIf(Index = enm荷重.ekj標高地震時 Or Index = enm荷重.ekj地震時, 1, 2)) Then
                         MsgBox("荷重番号が異常です", , "Property 荷重土圧() Error")
                         Stop
                     End If

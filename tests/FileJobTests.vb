@@ -109,6 +109,8 @@ Public Class FileJobTests
             別々の値を入れる()
             LB.mvar寸法全高さ = 5.75
             LB.荷重土圧数(0) = 4 : LB.荷重土圧数(1) = 6       ' 変化点 常時 3・地震時 4
+            LB.DeepBeamSw = 1
+            For i = 2 To 5 : LB.有効かぶり(i) = 5.5 + i : Next
             Write_DFile(x)
             Syokika()
 
@@ -130,6 +132,8 @@ Public Class FileJobTests
             Assert.Equal("5.750", f.txt寸法全高さ.Text)                  ' 形状
             Assert.Equal({"3", "4"}, {f.ComboKajuN0.Text, f.ComboKajuN1.Text}) ' 荷重
             Assert.Equal("11.00000", f.txtEFai2.Text)                  ' 限界
+            Assert.True(f.RadioDeepBeamSw1.Checked)
+            Assert.Equal({"7.5", "8.5", "9.5", "10.5"}, {f.txt有効かぶり底版上.Text, f.txt有効かぶり底版下.Text, f.txt有効かぶりフーチング上.Text, f.txt有効かぶりフーチング下.Text})
             Assert.Equal(File.ReadAllText(x, SJIS), File.ReadAllText(Path.Combine(dir, "DataFileA.LB2"), SJIS))
         Finally
             f.Close()

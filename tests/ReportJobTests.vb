@@ -57,6 +57,22 @@ Public Class ReportJobTests
             Assert.Contains("014   54.012", 帳票(dir, "PRINT04.PDT"))
             ' 底版の設計の盤重 = 24.00 − 10.10
             Assert.Contains("010 13.90", 帳票(dir, "PRINT03.PDT"))
+
+            ' 常時＋引き波時：地震時 3 点、引波時 4 点（断面はみな引波時の第 3 層 +2.800〜−3.000 にある）
+            f.Radio常時引き波時.Checked = True
+            f.ToolStripButton荷重.PerformClick()
+            f.ComboKajuN1.Text = "3" : f.ComboKajuN2.Text = "4"
+            Dim g = f.AeC_GRID土圧2
+            For r = 0 To g.RowCount - 1
+                If CStr(g(0, r).Value) <> "----" Then g(0, r).Value = Choose(r + 1, "3.000", "2.900", "", "2.800", "", "-3.000")
+                g(1, r).Value = Format(10 + r, "0.000")
+            Next
+            ' 引波時の行を引波時の荷重数で確かめる（荷重番号が異常です は出ない）
+            Assert.Equal({"吊筋径の選択"}, Dismissing(Sub() f.計算帳票作成ToolStripMenuItem.PerformClick(), DialogResult.OK))
+            Dim lines = 帳票(dir, "PRINT02.PDT").ToList()
+            Dim pe = lines.IndexOf("001 ＰE1＝", lines.IndexOf("001 ｂ）引き波時"))
+            ' 引き波時の表は引波時の層を回る：第 3 層の層厚 5.800
+            Assert.Equal("002    5.800", lines(pe + 1))
         Finally
             f.Close()
         End Try

@@ -326,7 +326,8 @@ Public Class ScreenJobTests
             f.txtGbD断面常時.Text = "1.11" : f.txtGbD断面地震.Text = "1.12" : f.txtGbD使用性.Text = "1.01"
             Dim なし = "【部材係数γb】－【せん断(補強筋なし)】" & vbCrLf & "　断面常時 1.31　断面地震 1.32　使用性 1.03" & vbCrLf
             f.RadioDeepBeamSw0.Checked = True
-            Assert.Equal("フーチングのせん断耐力（棒部材）に用いる部材係数γb" & vbCrLf & vbCrLf & なし, 文面(Sub() f.Button1.PerformClick()))
+            Assert.Equal("フーチングのせん断耐力（棒部材）に用いる部材係数γb" & vbCrLf & vbCrLf & なし & "補強筋ありの時" & vbCrLf &
+                         "【部材係数γb】－【せん断(補強筋あり)】" & vbCrLf & "　断面常時 1.11　断面地震 1.12" & vbCrLf, 文面(Sub() f.Button1.PerformClick()))
             f.RadioDeepBeamSw1.Checked = True
             Assert.Equal("フーチングのせん断耐力（ディープビーム）に用いる部材係数γb" & vbCrLf & vbCrLf & "補強筋ありの時" & vbCrLf &
                          "【部材係数γb】－【せん断(補強筋あり)】" & vbCrLf & "　断面常時 1.11　断面地震 1.12　使用性 1.01" & vbCrLf & "補強筋なしの時" & vbCrLf & なし,
