@@ -413,10 +413,11 @@ Partial Public Class frmMain
 		' MdlGen_CalC のフーチングのせん断耐力：棒部材は funVcd に GbC、補強筋ありなら funVsd に GbD も（使用性は 1.1 固定）、
 		' ディープビームは補強筋ありなら funVdd補強筋あり に GbD、なしなら funVdd に GbC
 		Dim Msg As String = "【部材係数γb】－【せん断(補強筋なし)】" & vbCrLf & "　断面常時 " & txtGbC断面常時.Text & "　断面地震 " & txtGbC断面地震.Text & "　使用性 " & txtGbC使用性.Text & vbCrLf
+		Dim MsgD As String = "補強筋ありの時" & vbCrLf & "【部材係数γb】－【せん断(補強筋あり)】" & vbCrLf & "　断面常時 " & txtGbD断面常時.Text & "　断面地震 " & txtGbD断面地震.Text
 		If RadioDeepBeamSw1.Checked Then
-			Msg = "補強筋ありの時" & vbCrLf & "【部材係数γb】－【せん断(補強筋あり)】" & vbCrLf & "　断面常時 " & txtGbD断面常時.Text & "　断面地震 " & txtGbD断面地震.Text & "　使用性 " & txtGbD使用性.Text & vbCrLf & "補強筋なしの時" & vbCrLf & Msg
+			Msg = MsgD & "　使用性 " & txtGbD使用性.Text & vbCrLf & "補強筋なしの時" & vbCrLf & Msg
 		Else
-			Msg = Msg & "補強筋ありの時" & vbCrLf & "【部材係数γb】－【せん断(補強筋あり)】" & vbCrLf & "　断面常時 " & txtGbD断面常時.Text & "　断面地震 " & txtGbD断面地震.Text & vbCrLf
+			Msg = Msg & MsgD & vbCrLf
 		End If
 		MsgBox("フーチングのせん断耐力（" & If(RadioDeepBeamSw1.Checked, RadioDeepBeamSw1.Text, RadioDeepBeamSw0.Text) & "）に用いる部材係数γb" & vbCrLf & vbCrLf & Msg, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, Button1.Text)
 	End Sub
