@@ -1927,6 +1927,7 @@ Module IO
                 LB.Fu補強筋.S = CDbl(Buff(1))
                 LB.Fu補強筋.αs = CDbl(Buff(2))
                 LB.Fu補強筋.Hon = CDbl(Buff(3))
+                LB.Fu補強筋.Aw = MdlTypedef1.公称断面積(LB.Fu補強筋.Kin) * LB.Fu補強筋.Hon * 100
             End If
 
             sr.Close()

@@ -215,13 +215,13 @@ Partial Module mdl構造体LB
             Next
             'TでもTSでも概ねOK
             If item = LEnum.enm荷重.ekj常時 Then
-                ' The normal case reads change point count 0; every other case reads count 1.
+                ' The normal case reads change point count 0, 地震時 count 1 and 引波時 count 2.
                 For ii As Integer = 0 To 土圧荷重変化点数(0) - 1
                     wH = 土圧標高(ii, LEnum.enm荷重.ekj常時)
                     maxH = IIf(maxH < wH, wH, maxH)
                 Next
             Else
-                For ii As Integer = 0 To 土圧荷重変化点数(1) - 1
+                For ii As Integer = 0 To 土圧荷重変化点数(If(item = LEnum.enm荷重.ekj地震時, 1, 2)) - 1
                     wH = 土圧標高(ii, item)
                     maxH = IIf(maxH < wH, wH, maxH)
                 Next
@@ -263,7 +263,7 @@ Partial Module mdl構造体LB
                     minH = IIf(minH > wH, wH, minH)
                 Next
             Else
-                For ii As Integer = 0 To CInt(土圧荷重層数(1))
+                For ii As Integer = 0 To CInt(土圧荷重層数(If(item = LEnum.enm荷重.ekj地震時, 1, 2)))
                     wH = 土圧標高(ii, item)
                     minH = IIf(minH > wH, wH, minH)
                 Next

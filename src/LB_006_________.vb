@@ -446,9 +446,9 @@ Partial Structure LB_Para
     Public Function 荷重土圧Max(ByVal item As LEnum.enm荷重) As Double
 
         荷重土圧Max = 0
-        ' IIf evaluates both branches, so 荷重土圧数 needs at least two elements whatever item is.
+        ' Each case reads its own count: 0 常時, 1 地震時, 2 引波時.
         ' Starting from 0 means a zero count or all-negative pressures return 0.
-        For i As Integer = 0 To CInt(IIf(item = LEnum.enm荷重.ekj常時, 荷重土圧数(0), 荷重土圧数(1))) - 1 '2010.07.20 常時と地震時、津波時の土圧の数の違いに対応
+        For i As Integer = 0 To 荷重土圧数(If(item = LEnum.enm荷重.ekj常時, 0, If(item = LEnum.enm荷重.ekj地震時, 1, 2))) - 1 '2010.07.20 常時と地震時、津波時の土圧の数の違いに対応
             If 荷重土圧Max < Me.荷重土圧(i, item) Then
                 荷重土圧Max = Me.荷重土圧(i, item)
             End If

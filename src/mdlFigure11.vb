@@ -106,9 +106,9 @@ Module mdlFigure11
         KikanF.DatAdd(LB.土圧標高(0, Target荷重))
         KikanT.DatAdd(LB.土圧標高(0, Target荷重))
 
-        ' Emergency cases take their layer count from index 1, others from index 0. Both lists
+        ' The layer count is that of the case drawn: index 0 常時, 1 地震時, 2 引波時. Both lists
         ' start at the top elevation of the first layer.
-        For H1 = 0 To IIf(LoadNo = enm荷重番号.eno非常時, LB.土圧荷重層数(1), LB.土圧荷重層数(0)) - 1
+        For H1 = 0 To LB.土圧荷重層数(If(Target荷重 = enm荷重.ekj常時, 0, If(Target荷重 = enm荷重.ekj地震時, 1, 2))) - 1
             yTemp = LB.土圧標高(H1, Target荷重)
             yA = LB.土圧標高(H1 + 1, Target荷重)
             Pe1(0) = LB.荷重土圧2(yTemp, Target荷重)

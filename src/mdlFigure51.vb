@@ -132,9 +132,9 @@ Module mdlFigure51
 
         Hs.DatAdd(LB.土圧標高(0.0#, kk))
 
-        ' The emergency case uses the second layer count. The loop reads elevation i + 1, so there
-        ' is one more elevation than layers.
-        For i = 0 To IIf(LoadNo = enm荷重番号.eno非常時, LB.土圧荷重層数(1), LB.土圧荷重層数(0)) - 1
+        ' The layer count is that of the case kk (0 常時, 1 地震時, 2 引波時). The loop reads
+        ' elevation i + 1, so there is one more elevation than layers.
+        For i = 0 To LB.土圧荷重層数(If(kk = enm荷重.ekj常時, 0, If(kk = enm荷重.ekj地震時, 1, 2))) - 1
 
             B(0).x = 0.0#
             B(0).y = LB.土圧標高(i, kk) - LB.据付高

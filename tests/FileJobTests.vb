@@ -111,6 +111,7 @@ Public Class FileJobTests
             LB.荷重土圧数(0) = 4 : LB.荷重土圧数(1) = 6       ' 変化点 常時 3・地震時 4
             LB.DeepBeamSw = 1
             For i = 2 To 5 : LB.有効かぶり(i) = 5.5 + i : Next
+            LB.Fu補強筋.Kin = 3 : LB.Fu補強筋.Hon = 4       ' せん断補強筋 D13×4
             Write_DFile(x)
             Syokika()
 
@@ -134,6 +135,8 @@ Public Class FileJobTests
             Assert.Equal("11.00000", f.txtEFai2.Text)                  ' 限界
             Assert.True(f.RadioDeepBeamSw1.Checked)
             Assert.Equal({"7.5", "8.5", "9.5", "10.5"}, {f.txt有効かぶり底版上.Text, f.txt有効かぶり底版下.Text, f.txt有効かぶりフーチング上.Text, f.txt有効かぶりフーチング下.Text})
+            ' 補強筋の断面積も読んだ種別と本数から求まる（計算と帳票が補強筋を数える）: 1.267×4×100
+            Assert.Equal(506.8, LB.Fu補強筋.Aw, 6)
             Assert.Equal(File.ReadAllText(x, SJIS), File.ReadAllText(Path.Combine(dir, "DataFileA.LB2"), SJIS))
         Finally
             f.Close()

@@ -73,6 +73,22 @@ Public Class ReportJobTests
             Dim pe = lines.IndexOf("001 ＰE1＝", lines.IndexOf("001 ｂ）引き波時"))
             ' 引き波時の表は引波時の層を回る：第 3 層の層厚 5.800
             Assert.Equal("002    5.800", lines(pe + 1))
+            ' 引き波時の荷重図も引波時の 3 層を描く：第 3 層下端の土圧 15.000
+            Assert.Contains(" 15.000", 帳票(dir, "LB_202b.pzk"))
+
+            ' 引波時 3 点が地震時 4 点より少なくても、引波時の荷重数で回る（荷重番号が異常です は出ない）
+            f.ComboKajuN1.Text = "4" : f.ComboKajuN2.Text = "3"
+            For Each g In {f.AeC_GRID土圧1, f.AeC_GRID土圧2}
+                Dim hs = If(g Is f.AeC_GRID土圧1, {"3.000", "2.000", "1.000", "-3.000"}, {"3.000", "0.000", "-3.000"})
+                Dim k = 0
+                For r = 0 To g.RowCount - 1
+                    If CStr(g(0, r).Value) <> "----" Then g(0, r).Value = hs(k) : k += 1
+                    g(1, r).Value = Format(10 + r, "0.000")
+                Next
+            Next
+            Assert.Equal({"吊筋径の選択"}, Dismissing(Sub() f.計算帳票作成ToolStripMenuItem.PerformClick(), DialogResult.OK))
+            f.Radio限界状態設計法.Checked = True
+            Assert.Equal({"吊筋径の選択"}, Dismissing(Sub() f.計算帳票作成ToolStripMenuItem.PerformClick(), DialogResult.OK))
         Finally
             f.Close()
         End Try
