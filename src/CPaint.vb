@@ -19,12 +19,14 @@ Public Class CPaint
     Public Sub Flood(ByVal fX As Single, ByVal fY As Single)
         Dim hdc As IntPtr 'デバイスコンテキスト
         Dim crColor As UInteger '色
-        hdc = mobjDevice.CreateGraphics.GetHdc()
+        Dim g As System.Drawing.Graphics = mobjDevice.CreateGraphics
+        hdc = g.GetHdc()
         ' The alpha byte is removed. FloodFill stops at pixels of this colour, filling with the
         ' device's current brush.
-        crColor = mobjDevice.ForeColor.ToArgb() And &HFFFFFF
+        crColor = CUInt(System.Drawing.ColorTranslator.ToWin32(mobjDevice.ForeColor))
         GDI.FloodFill(hdc, XtoP(fX), yTop(fY), crColor)
-        mobjDevice.CreateGraphics.ReleaseHdc(hdc)
+        g.ReleaseHdc(hdc)
+        g.Dispose()
     End Sub
 
     'XをピクセルＸに
