@@ -290,6 +290,7 @@ Public Class CPicGraph
         End Select
         ' CInt rounds halves to even, so 2.5 becomes 2 and 3.5 becomes 4.
         rPic.DrawLine(Pen1, CInt(StartPoint.x), CInt(StartPoint.y), CInt(EndPoint.x), CInt(EndPoint.y))
+        Pen1.Dispose()
 
     End Sub
     '文字 データ座標 描画
