@@ -26,7 +26,7 @@ Public Class CSerial
     End Function
     Public Sub DatSort(Optional ByVal sortFlag As Boolean = False)
         Dim i As Integer
-        For i = 0 To DatN
+        For i = 0 To DatN - 1
             ' Rounds half up to five decimals, e.g. 1.234567 becomes 1.23457.
             Dat(i) = Int(Dat(i) * 100000 + 0.5) / 100000
         Next i
