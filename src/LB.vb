@@ -39,11 +39,15 @@ Partial Module mdl構造体LB
             If PosX < 荷重揚圧力G(LEnum.eap揚圧力.eap距離) Or PosX > Me(LEnum.enm寸法.esz全奥行) Then
                 ret = 0.0
             Else
-                ' If the start distance equals the full depth, wB is zero and PosX at that point
-                ' gives 0/0, which is NaN.
+                ' If the start distance equals the full depth, wB is zero and the span has no
+                ' width, so the value is zero.
                 Dim wB As Double = Me(LEnum.enm寸法.esz全奥行) - 荷重揚圧力G(LEnum.eap揚圧力.eap距離)
                 Dim wD As Double = Me(LEnum.enm寸法.esz全奥行) - PosX
-                ret = 荷重揚圧力G(LEnum.eap揚圧力.eap強度) * wD / wB
+                If wB = 0.0 Then
+                    ret = 0.0
+                Else
+                    ret = 荷重揚圧力G(LEnum.eap揚圧力.eap強度) * wD / wB
+                End If
             End If
             ' Rounded to a 0.001 step only when Marume_Sw is 1; otherwise the raw value is
             ' returned.
@@ -346,8 +350,9 @@ Partial Module mdl構造体LB
             許容応力度(4) = Marume.funMarume(許容応力度(4) / 100.0 * 9.8, 1.0, 0)
             許容応力度(5) = Marume.funMarume(許容応力度(5) / 100.0 * 9.8, 1.0, 0)
             許容応力度(6) = Marume.funMarume(許容応力度(6) / 100.0 * 9.8, 1.0, 0)
-            上載荷重(0) = Marume.funMarume(上載荷重(0) * 9.80665, 0.001, 0)
-            上載荷重(1) = Marume.funMarume(上載荷重(1) * 9.80665, 0.001, 0)
+            上載荷重(16) = Marume.funMarume(上載荷重(16) * 9.80665, 0.001, 0)
+            上載荷重(32) = Marume.funMarume(上載荷重(32) * 9.80665, 0.001, 0)
+            上載荷重(64) = Marume.funMarume(上載荷重(64) * 9.80665, 0.001, 0)
             ' Only values above 1.0E-10 are scaled, so zeros and the unset marker keep their
             ' value.
             For ii As Integer = 0 To 8

@@ -42,4 +42,15 @@ Public Class CalcRuleTests
         Assert.Equal("  12.346", MdlString01.Format2(12.3456))
     End Sub
 
+    <Fact>
+    Public Sub SI_Convは旧版ファイルから読んだ上載荷重をkNに換える()
+        MakeAppPath()
+        Syokika()
+        LB.上載荷重(16) = 1.0 : LB.上載荷重(32) = 0.5 : LB.上載荷重(64) = 2.0
+        LB.SI_Conv()
+        Assert.Equal(9.807, LB.上載荷重(16), 9)
+        Assert.Equal(4.903, LB.上載荷重(32), 9)
+        Assert.Equal(19.613, LB.上載荷重(64), 9)
+    End Sub
+
 End Class
