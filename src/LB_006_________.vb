@@ -94,9 +94,9 @@ Partial Structure LB_Para
 
                     Case 3
                         sSikiW = Format(bc_w, "#0.00") & "x" & Format(bc, "#0.00") & "x" & Format(Hiz - 底版厚, "#0.00")
-                        ' The count is printed only when bc_n = 2, while Wk always multiplies by
-                        ' bc_n.
-                        If bc_n = 2 Then
+                        ' The count is printed only when bc_n is 2 or more, while Wk always
+                        ' multiplies by bc_n.
+                        If bc_n >= 2 Then
                             sSikiW = sSikiW & "x" & Format(bc_n, "0")
                         End If
 
@@ -106,7 +106,7 @@ Partial Structure LB_Para
 
                     Case 4  'グリーンのインタラプト部
                         sSikiW = "1/2x" & Format(Hiz - 底版厚 - bc_h, "#0.00") & "x" & Format(aa - bf_x - S_X - bc_w, "#0.00") & "x" & Format(bc, "#0.00")
-                        If bc_n = 2 Then
+                        If bc_n >= 2 Then
                             sSikiW = sSikiW & "x" & Format(bc_n, "0")
                         End If
                         Wk = 1 / 2 * (Hiz - 底版厚 - bc_h) * (aa - bf_x - S_X - bc_w) * bc * bc_n
@@ -117,7 +117,7 @@ Partial Structure LB_Para
 
                     Case 5
                         sSikiW = Format(bc_h, "#0.00") & "x" & Format(bc, "#0.00") & "x" & Format(aa - bf_x - S_X - bc_w, "#0.00")
-                        If bc_n = 2 Then
+                        If bc_n >= 2 Then
                             sSikiW = sSikiW & "x" & Format(bc_n, "0")
                         End If
                         Wk = bc_h * bc * (aa - bf_x - S_X - bc_w) * bc_n
