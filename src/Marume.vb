@@ -74,8 +74,8 @@ Module Marume
     End Function
 
     Public Function funFmod(X As Double, y As Double) As Double
-        Dim n As Integer
-        ' n is Integer, so a quotient outside its range throws OverflowException. The result takes
+        Dim n As Double
+        ' n is Double, so a large quotient does not overflow. The result takes
         ' the sign of y: funFmod(-7, 3) is 2.
         n = Int(X / y)
         funFmod = X - n * y
