@@ -667,10 +667,10 @@ Module MdlGen_CalC
                         dw1 = funMarume(dw1, 0.001, 0) '浮動小数点処理('20130107 VB)
                     End If
                 End If
-                ' No Math.Abs is applied here, unlike Md in CompMud_Fuc, so Vd and the ratio carry
-                ' the sign of SA or SB. A dw1 below 1e-6, including any negative value, gives
+                ' Math.Abs is applied here, as for Md in CompMud_Fuc, so Vd and the ratio use the
+                ' magnitude of SA or SB. A dw1 below 1e-6, including any negative value, gives
                 ' ratio 0 and a blank verdict.
-                Kjc.Vd(ii1, ji1) = d1 * LB.GiA(ji1, ii1)
+                Kjc.Vd(ii1, ji1) = Math.Abs(d1) * LB.GiA(ji1, ii1)
                 'VdVcd_K34_鉄筋サイズ+付着区分
                 If dw1 < 0.000001 Then
                     Kjc.VdVcd(ii1, ji1) = 0

@@ -223,6 +223,28 @@ Public Class ReportJobTests
     End Sub
 
     <Fact>
+    Public Sub 限界状態のフーチング計算は負のせん断力も大きさで耐力と比べる()
+        MakeAppPath()
+        Dim f = ShowMain()
+        Try
+            Dismissing(Sub() Open_DFile(1, Wall1))
+            ' 地震時の地盤反力 2 では自重が勝ち、基部のせん断力は負
+            LB.mvar荷重地盤反力(0).地震時 = 2 : LB.mvar荷重地盤反力(1).地震時 = 2
+            Set_Zairyou()
+            CompKja_Fuc()
+            CompMud_Fuc()
+            CompW_Fuc()
+            CompVcd_Fuc()
+            Assert.Equal(-7.035, Kjc.SA(1), 3)
+            ' 7.035 / 201.445 の切り上げ
+            Assert.Equal(201.445, Kjc.Vcd(1, 0), 3)
+            Assert.Equal(0.035, Kjc.VdVcd(1, 0), 3)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub フーチングの荷重図は壁のフーチング寸法どおりの記録を書く()
         Dim dir = MakeAppPath()
         Dim f = ShowMain()
