@@ -22,10 +22,10 @@ Module MdlString01
             ElseIf Left(using_, 1) = "+" And num > 0 Then
                 Format2 = Right(Space(Len(using_)) & Format(num, using_), Len(using_))
             Else
-                ' The first format character is replaced by "#", so a leading "+" is dropped for
+                ' A leading "+" in the format is replaced by "#", so it is dropped for
                 ' zero and negatives. For example, -1.5 with "+0.00" uses "#0.00" and gives
                 ' "-1.50".
-                w = "#" & Mid(using_, 2)
+                If Left(using_, 1) = "+" Then w = "#" & Mid(using_, 2) Else w = using_
                 Format2 = Right(Space(Len(using_)) & Format(num, w), Len(using_))
             End If
         ElseIf Len(Trim(num)) = 0 Then

@@ -37,6 +37,8 @@ Public Class CalcRuleTests
         Assert.Equal(" 1.50", MdlString01.Format2(1.5, "#0.00"))
         Assert.Equal("+1.50", MdlString01.Format2(1.5, "+0.00"))
         Assert.Equal("-1.50", MdlString01.Format2(-1.5, "+0.00"))
+        ' "+" のない書式は先頭の 0 桁を残す
+        Assert.Equal("0.50", MdlString01.Format2(0.5, "0.00"))
         Assert.Equal(Space(5), MdlString01.Format2(NotData, "#0.00"))
         ' 書式を省いた呼び出し（Print05）は荷重・寸法の書式 ###0.000
         Assert.Equal("  12.346", MdlString01.Format2(12.3456))
