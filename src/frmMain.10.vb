@@ -501,6 +501,11 @@ Partial Public Class frmMain
                                 Grid.Rows(7).Cells(i).Style.ForeColor = Color.Red
                             End If
                         End If
+                    Else
+                        For gyo = 0 To Grid.RowCount - 1
+                            Grid.Rows(gyo).Cells(i).Value = ""
+                            Grid.Rows(gyo).Cells(i).Style.ForeColor = Color.Black
+                        Next gyo
                     End If
                 Next i
 
