@@ -49,7 +49,9 @@ Partial Public Class frmMain
                 ' bitmaps must exist under APPPATH.
                 IMG = System.Drawing.Image.FromFile(APPPATH & "/Material/" & strFullPath)
 
+                Dim oldIMG As System.Drawing.Image = Pickeijyo.BackgroundImage
                 Pickeijyo.BackgroundImage = IMG
+                If oldIMG IsNot Nothing Then oldIMG.Dispose()
                 Pickeijyo.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
 
             Case TabControl形状.Name
@@ -154,7 +156,9 @@ Partial Public Class frmMain
                 Dim IMG As System.Drawing.Image
                 IMG = System.Drawing.Image.FromFile(APPPATH & "/Material/" & strFullPath)
 
+                Dim oldIMG As System.Drawing.Image = Pic検討位置.BackgroundImage
                 Pic検討位置.BackgroundImage = IMG
+                If oldIMG IsNot Nothing Then oldIMG.Dispose()
                 Pic検討位置.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
 
             Case TabControl吊筋.Name
