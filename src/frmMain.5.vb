@@ -391,11 +391,22 @@ Partial Public Class frmMain
             Else
                 txt寸法扶壁背高.Text = Format(.mvar寸法扶壁背高, "0.000")
             End If
-            ' These three footing dimensions have no undefined check. The marker 1.0E-10 would
-            ' appear as "0.000" rather than blank.
-            txt寸法フーチング長.Text = Format(.mvar寸法フーチング長, "0.000")
-            txt寸法フーチング厚.Text = Format(.mvar寸法フーチング厚, "0.000")
-            txt寸法フーチングハンチ.Text = Format(.mvar寸法フーチングハンチ, "0.000")
+            ' These three footing dimensions are shown blank when they hold the marker 1.0E-10.
+            If .mvar寸法フーチング長 = 1.0E-10 Then
+                txt寸法フーチング長.Text = ""
+            Else
+                txt寸法フーチング長.Text = Format(.mvar寸法フーチング長, "0.000")
+            End If
+            If .mvar寸法フーチング厚 = 1.0E-10 Then
+                txt寸法フーチング厚.Text = ""
+            Else
+                txt寸法フーチング厚.Text = Format(.mvar寸法フーチング厚, "0.000")
+            End If
+            If .mvar寸法フーチングハンチ = 1.0E-10 Then
+                txt寸法フーチングハンチ.Text = ""
+            Else
+                txt寸法フーチングハンチ.Text = Format(.mvar寸法フーチングハンチ, "0.000")
+            End If
 
             If .mvarFhkL = 1.0E-10 Then
                 txtFhkL.Text = ""
