@@ -24,7 +24,7 @@ Module mdl変数
     ''' <param name="lpExitCode"></param>
     ''' <returns></returns>
     ''' <remarks>参考：New2\Common\端子専用.bas</remarks>
-    Public Declare Function GetExitCodeProcess Lib "kernel32" (ByVal hProcess As Long, ByVal lpExitCode As Long) As Long
+    Public Declare Function GetExitCodeProcess Lib "kernel32" (ByVal hProcess As IntPtr, ByRef lpExitCode As Integer) As Integer
     ''' <summary>
     ''' windowsAPI対策用関数
     ''' </summary>
@@ -33,7 +33,7 @@ Module mdl変数
     ''' <param name="dwProcessId"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Declare Function OpenProcess Lib "kernel32" (ByVal dwDesiredAccess As Long, ByVal bInheritHandle As Long, ByVal dwProcessId As Long) As Long
+    Public Declare Function OpenProcess Lib "kernel32" (ByVal dwDesiredAccess As Integer, ByVal bInheritHandle As Integer, ByVal dwProcessId As Integer) As IntPtr
     ''' <summary>
     ''' windowsAPI対策用関数
     ''' </summary>
