@@ -93,7 +93,8 @@ Module mdlCalTool
         Next
         hh = hh * 2 / System.Math.Sqrt(System.Math.PI)
         ' Rounding can push the sum just past 1 for large Z; this caps it.
-        If hh > 1 Or hh < 0 Then hh = 1.0
+        If hh > 1 Then hh = 1.0
+        If hh < -1 Then hh = -1.0
         Erf = hh
     End Function
 
