@@ -349,7 +349,7 @@ Module mdlFigure11
             ' hydrodynamic pressure ey is added on the right.
             yBottom = 0
 
-            yA = LB.荷重土圧2(LB.据付高(), Target荷重) + LB.荷重残留水圧2(LB.据付高(), enm荷重.ekj常時)
+            yA = LB.荷重土圧2(LB.据付高(), Target荷重) + LB.荷重残留水圧2(LB.据付高(), enm荷重.ekj地震時)
             yE = yA : yTemp = LB.DsLv - LB.据付高()
             dblPm(0).x = yA : dblPm(0).y = yBottom
             dblPm(1).x = yE : dblPm(1).y = yTemp
