@@ -706,6 +706,8 @@ Exit_diskLoad1G:
                 strx = "Ps" & Format(i + 1, "0")
             ElseIf Ptn = 1 And Sptn = 0 Then
                 strx = "Pd" & Format(i + 1, "0")
+            Else
+                strx = ""
             End If
 
             If Wp > 0 Then
