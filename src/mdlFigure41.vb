@@ -525,6 +525,8 @@ Module mdlFigure41
                 moji = "Ps" & Format(I + 1, "0")
             ElseIf Ptn = 1 And Sptn = 0 Then
                 moji = "Pd" & Format(I + 1, "0")
+            Else
+                moji = IIf(Sptn = 0, "Pd", "Ps") & Format(I + 1, "0")
             End If
             ' Both branches draw the same leader; only the text placement code differs, by sign
             ' and for the middle node I = 1.
