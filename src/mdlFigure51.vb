@@ -635,7 +635,7 @@ Module mdlFigure51
 
             F1 = 0.0#
 
-            R1 = LB.荷重土圧2(LB.据付高, kk) + LB.荷重残留水圧2(LB.据付高, enm荷重.ekj常時)
+            R1 = LB.荷重土圧2(LB.据付高, kk) + LB.荷重残留水圧2(LB.据付高, enm荷重.ekj地震時)
 
             F2 = R1
 
