@@ -143,7 +143,7 @@ Module mdlFigure52
             P(0).x = x0 - ss0 * 5 : P(0).y = y1 + ss0 'ここまで
             P(1).x = x0 - ss5 : P(1).y = y1 + ss0
             P(2).x = x0 - ss5 : P(2).y = y3 + y6 + ss5 * Math.Tan(α1) - ss5 / Math.Cos(α1)
-            P(3).x = x2 + x3 + (y2 - y3 - LB.検討扶壁(Index2) - ss5) * Math.Tan(θ) - ss3 / Math.Cos(θ) : P(3).y = y3 + LB.検討扶壁(Index2)
+            P(3).x = x2 + x3 + (y2 - y3 - LB.検討扶壁(Index2) - ss5) * Math.Tan(θ) - ss5 / Math.Cos(θ) : P(3).y = y3 + LB.検討扶壁(Index2) + ss5
             pg.PolylineD(P, 4, False, 0, 2)
         End If
 
@@ -562,7 +562,7 @@ Module mdlFigure52
             P(0).x = x0 - ss0 * 5 : P(0).y = y1 + ss0 'ここまで
             P(1).x = x0 - ss4 : P(1).y = y1 + ss0
             P(2).x = x0 - ss4 : P(2).y = y3 + y6 + ss4 * Math.Tan(α1) - ss4 / Math.Cos(α1)
-            P(3).x = x2 + x3 + (y2 - y3 - LB.検討扶壁(Index2) - ss4) * Math.Tan(θ) - ss2 / Math.Cos(θ) : P(3).y = y3 + LB.検討扶壁(Index2)
+            P(3).x = x2 + x3 + (y2 - y3 - LB.検討扶壁(Index2) - ss4) * Math.Tan(θ) - ss4 / Math.Cos(θ) : P(3).y = y3 + LB.検討扶壁(Index2) + ss4
             pg.PolylineD(P, 4, False, 0, 2)
         End If
 
