@@ -587,7 +587,7 @@ Module mdlGen_CalB
             End If
             ikA = 0
 
-            For i = 0 To 3
+            For i = 0 To 2
                 If LB.検討底版 = 0 And i = 1 Then
                 Else
                     Kjb.K1(ikA, 0, j) = 1.0
