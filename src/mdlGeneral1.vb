@@ -27,9 +27,9 @@ Module mdlGeneral1
         ' gives 900 by 500.
         frmMain.PicMain.ClientSize = New Size(pW, pH)
         zx_min = frmMain.PicMain.ClientRectangle.Left
-        zx_max = frmMain.ClientRectangle.Width
-        zy_min = frmMain.ClientRectangle.Top
-        zy_max = frmMain.ClientRectangle.Height
+        zx_max = frmMain.PicMain.ClientRectangle.Width
+        zy_min = frmMain.PicMain.ClientRectangle.Top
+        zy_max = frmMain.PicMain.ClientRectangle.Height
 
 
         '始点を入力してください。
