@@ -632,7 +632,7 @@ Module mdlPrnSub02
                     s = Format$(n * 20 + 17, "000 ") & s
                     PrintLine(i, s)
 
-                    s = Format$(n * 20 + 18, "000 ") & Format2(LB.前壁鉄筋ピッチ海側(n), "####0  ")
+                    s = Format$(n * 20 + 18, "000 ") & Format2(LB.前壁鉄筋ピッチ海側(n), "    ####0  ")
                     PrintLine(i, s)
 
                     PE = LB.comp検討前壁(n, mdltypedef.enm検討前壁.ekf断面積海)
