@@ -106,7 +106,7 @@ Partial Module mdlPrnSub05
                 ' P, later rows print cnt + 1 - 1, so rows 0, 1 (P) and 2 read 1, P, 2 with no gap
                 ' in the numbering.
                 nn1 = 0
-                nRite = True
+                nRite = False
                 ' Only the first pass has a serviceability set, and its page starts with $1.
                 If i = 1 And j = 1 Then
                     Exit For
@@ -530,7 +530,7 @@ Partial Module mdlPrnSub05
         End If
 
         ' sd carries the next roman numeral, so the LG_SCEX item continues whichever items were
-        ' printed before it. With no bearing check it is ⅳ); after the bearing check it is ⅴ) or
+        ' printed before it. With no bearing check it is ⅳ) or ⅴ); after the bearing check it is ⅴ) or
         ' ⅵ), depending on SdGsw.
         If LB.示方Sw = 1 And LB.C0(5) > 0.0001 Then
             PrintLine(pfile, "$0  RCF_HGK32.PFM   RCF_HGK32.PZK")
@@ -544,7 +544,7 @@ Partial Module mdlPrnSub05
             PrintLine(pfile, "$0  RCF_HGK52.PFM")
             PrintLine(pfile, "$0  RCF_HGK53.PFM   RCF_HGK53.PZK")
         Else
-            sd = "ⅳ)"
+            sd = IIf(LB.SdGsw = 0, "ⅳ)", "ⅴ)")
         End If
         If LB.K2007Sw = 1 Then
             PrintLine(pfile, "$0  LG_SCEX.PFM")
