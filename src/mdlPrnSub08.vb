@@ -27,6 +27,7 @@ Module mdlPrnSub08
             Fn = FreeFile()
             ' OpenMode.Output replaces any existing PRINT08.PDT from the start.
             FileOpen(Fn, APPPATH + "\Print\PRINT08.PDT", OpenMode.Output)
+            Try
             PrintLine(Fn, "数量計算")
             PrintLine(Fn, DateTimeforPrn2(System.IO.Path.GetFileNameWithoutExtension(DATAFILE)))
             PrintLine(Fn, "$M0 数量計算")
@@ -593,7 +594,9 @@ Module mdlPrnSub08
                 PrintLine(Fn, "01  " + c + Space(Kn - Len(c)))
                 PrintLine(Fn, "02  " + Format2(wk, "###0.000"))
             End If
+            Finally
             FileClose(Fn)
+            End Try
         End If
     End Sub
 
