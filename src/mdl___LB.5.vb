@@ -619,7 +619,7 @@ Partial Module mdl構造体LB
                 ' the cosine of the wall slope, which raises it.
                 If no = 0 Then
                     For r As Integer = 0 To 3
-                        If Q < Math.Abs(Me.comp検討前壁(r, mdltypedef.enm検討前壁.ekf荷重)) Then
+                        If Q < Math.Abs(Me.comp検討前壁(r, mdltypedef.enm検討前壁.ekf荷重)) / IIf(形状種類 <> 2, 1.0#, Math.Cos(Me.寸法2(LEnum.enm寸法2.est前壁傾斜角2))) Then
                             If 形状種類 <> 2 Then
                                 Q = Math.Abs(Me.comp検討前壁(r, mdltypedef.enm検討前壁.ekf荷重))
                             Else
