@@ -332,9 +332,9 @@ Module mdlFigure11
                 KikanF.DatAdd(LB.comp検討前壁(H1, enm検討前壁.ekf標高))
             End If
         Next H1
-        ' Descending order makes each consecutive pair one dimension span. Labels alternate right
+        ' Ascending order makes each consecutive pair one dimension span. Labels alternate right
         ' and left, so adjacent values sit on opposite sides.
-        KikanF.DatSort(False) ' 標高(降順に
+        KikanF.DatSort(False) ' 標高(昇順に
         For H1 = 0 To KikanF.Count - 2
             dblPm(0).x = 0 : dblPm(0).y = KikanF(H1) - LB.据付高()
             dblPm(1).x = 0 : dblPm(1).y = KikanF(H1 + 1) - LB.据付高()
