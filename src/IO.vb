@@ -309,11 +309,11 @@ Module IO
                 .Write(Komoji)
                 .WriteLine(LB.鉄筋Type(1))
 
-                .Write(Format(LB.上載荷重(16), "0.000"))
+                .Write(Format(LB.上載荷重(LEnum.enm荷重.ekj常時), "0.000"))
                 .Write(Komoji)
-                .Write(Format(LB.上載荷重(32), "0.000"))
+                .Write(Format(LB.上載荷重(LEnum.enm荷重.ekj地震時), "0.000"))
                 .Write(Komoji)
-                .WriteLine(Format(LB.上載荷重(64), "0.000"))
+                .WriteLine(Format(LB.上載荷重(LEnum.enm荷重.ekj引波時), "0.000"))
 
                 .Write(Format(LB.かぶり(0), "0.0"))
                 .Write(Komoji)
@@ -1098,9 +1098,9 @@ Module IO
             Buff = sr.ReadLine.Split(","c)
             LB.上載荷重(LEnum.egkE.e車両) = CDbl(Buff(0))
             LB.上載荷重(LEnum.egkE.e鉄道) = CDbl(Buff(1))
-            ' Before 201 the line has two fields, and 上載荷重(64) keeps its earlier value.
+            ' Before 201 the line has two fields, and the 引波時 surcharge keeps its earlier value.
             If VerInt >= 201 Then
-                LB.上載荷重(64) = CDbl(Buff(2))
+                LB.上載荷重(LEnum.enm荷重.ekj引波時) = CDbl(Buff(2))
             End If
 
             Buff = sr.ReadLine.Split(","c)

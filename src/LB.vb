@@ -127,9 +127,9 @@ Partial Module mdl構造体LB
             ' seismic in other patterns, 16 otherwise.
             If mdl変数.LB.設計手法 = 0 Then
                 If mdl変数.LB.検討パターン = 2 Then
-                    wUe = CDbl(-IIf(item = LEnum.enm荷重.ekj引波時, 上載荷重(64), 上載荷重(16)))
+                    wUe = CDbl(-IIf(item = LEnum.enm荷重.ekj引波時, 上載荷重(LEnum.enm荷重.ekj引波時), 上載荷重(LEnum.enm荷重.ekj常時)))
                 Else
-                    wUe = CDbl(-IIf(item = LEnum.enm荷重.ekj地震時, 上載荷重(32), 上載荷重(16)))
+                    wUe = CDbl(-IIf(item = LEnum.enm荷重.ekj地震時, 上載荷重(LEnum.enm荷重.ekj地震時), 上載荷重(LEnum.enm荷重.ekj常時)))
                 End If
             Else
                 wUe = 0.0
@@ -350,9 +350,9 @@ Partial Module mdl構造体LB
             許容応力度(4) = Marume.funMarume(許容応力度(4) / 100.0 * 9.8, 1.0, 0)
             許容応力度(5) = Marume.funMarume(許容応力度(5) / 100.0 * 9.8, 1.0, 0)
             許容応力度(6) = Marume.funMarume(許容応力度(6) / 100.0 * 9.8, 1.0, 0)
-            上載荷重(16) = Marume.funMarume(上載荷重(16) * 9.80665, 0.001, 0)
-            上載荷重(32) = Marume.funMarume(上載荷重(32) * 9.80665, 0.001, 0)
-            上載荷重(64) = Marume.funMarume(上載荷重(64) * 9.80665, 0.001, 0)
+            上載荷重(LEnum.enm荷重.ekj常時) = Marume.funMarume(上載荷重(LEnum.enm荷重.ekj常時) * 9.80665, 0.001, 0)
+            上載荷重(LEnum.enm荷重.ekj地震時) = Marume.funMarume(上載荷重(LEnum.enm荷重.ekj地震時) * 9.80665, 0.001, 0)
+            上載荷重(LEnum.enm荷重.ekj引波時) = Marume.funMarume(上載荷重(LEnum.enm荷重.ekj引波時) * 9.80665, 0.001, 0)
             ' Only values above 1.0E-10 are scaled, so zeros and the unset marker keep their
             ' value.
             For ii As Integer = 0 To 8

@@ -178,10 +178,10 @@ Partial Public Class frmMain
         LB.単重(11) = funMarume(Val(Txtr裏込土飽和C.Text), CDbl(0.01), 0)
         '   荷重
         '     上載荷重
-        LB.上載荷重(16) = funMarume(Val(txt上載荷重常時.Text), CDbl(0.001), 0)
+        LB.上載荷重(LEnum.enm荷重.ekj常時) = funMarume(Val(txt上載荷重常時.Text), CDbl(0.001), 0)
         ' The surcharge is written only to slots 16, 32 and 64. No other slot of 上載荷重 is set here.
-        LB.上載荷重(32) = funMarume(Val(txt上載荷重地震時.Text), CDbl(0.001), 0)
-        LB.上載荷重(64) = funMarume(Val(txt上載荷重引き波時.Text), CDbl(0.001), 0)
+        LB.上載荷重(LEnum.enm荷重.ekj地震時) = funMarume(Val(txt上載荷重地震時.Text), CDbl(0.001), 0)
+        LB.上載荷重(LEnum.enm荷重.ekj引波時) = funMarume(Val(txt上載荷重引き波時.Text), CDbl(0.001), 0)
         '     けん引力作用力
         If IsNumeric(txtけん引力作用力.Text) = False Then
             LB.けん引力 = CDbl(10 ^ -10)

@@ -177,9 +177,9 @@ Partial Public Class frmMain
             Txtr裏込土飽和C.Text = Format(.単重(11), "0.00")
 
             '上載荷重
-            txt上載荷重常時.Text = Format(.上載荷重(16), "0.000")
-            txt上載荷重地震時.Text = Format(.上載荷重(32), "0.000")
-            txt上載荷重引き波時.Text = Format(.上載荷重(64), "0.000")
+            txt上載荷重常時.Text = Format(.上載荷重(LEnum.enm荷重.ekj常時), "0.000")
+            txt上載荷重地震時.Text = Format(.上載荷重(LEnum.enm荷重.ekj地震時), "0.000")
+            txt上載荷重引き波時.Text = Format(.上載荷重(LEnum.enm荷重.ekj引波時), "0.000")
 
             'けん引力
             If .けん引力 = 1.0E-10 Then

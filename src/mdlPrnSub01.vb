@@ -43,20 +43,20 @@ Module mdlPrnSub01
         PrintLine(intFno1, "07  " & String.Format("{0,8:0.00}", LB.単重(0) - LB.単重(2))) '有効重量（中詰）
 
         PrintLine(intFno1, "$M1 上載荷重")
-        ' Pattern 0 prints one surcharge value. Pattern 1 adds 上載荷重(32) under the 地震時 label. Every
-        ' other value adds 上載荷重(64) under 引き波時.
+        ' Pattern 0 prints one surcharge value. Pattern 1 adds the 地震時 surcharge under the 地震時 label.
+        ' Every other value adds the 引波時 surcharge under 引き波時.
         If LB.検討パターン = 0 Then
             PrintLine(intFno1, "$0  LB_104a.PFM")
-            PrintLine(intFno1, "01  " & String.Format("{0,8:0.000}", LB.上載荷重(16)))
+            PrintLine(intFno1, "01  " & String.Format("{0,8:0.000}", LB.上載荷重(LEnum.enm荷重.ekj常時)))
         ElseIf LB.検討パターン = 1 Then
             PrintLine(intFno1, "$0  LB_104b.PFM")
-            PrintLine(intFno1, "01  " & String.Format("{0,8:0.000}", LB.上載荷重(16)))
-            PrintLine(intFno1, "02  " & String.Format("{0,8:0.000}", LB.上載荷重(32)))
+            PrintLine(intFno1, "01  " & String.Format("{0,8:0.000}", LB.上載荷重(LEnum.enm荷重.ekj常時)))
+            PrintLine(intFno1, "02  " & String.Format("{0,8:0.000}", LB.上載荷重(LEnum.enm荷重.ekj地震時)))
             PrintLine(intFno1, "003 地震時")
         Else
             PrintLine(intFno1, "$0  LB_104b.PFM")
-            PrintLine(intFno1, "01  " & String.Format("{0,8:0.000}", LB.上載荷重(16)))
-            PrintLine(intFno1, "02  " & String.Format("{0,8:0.000}", LB.上載荷重(64)))
+            PrintLine(intFno1, "01  " & String.Format("{0,8:0.000}", LB.上載荷重(LEnum.enm荷重.ekj常時)))
+            PrintLine(intFno1, "02  " & String.Format("{0,8:0.000}", LB.上載荷重(LEnum.enm荷重.ekj引波時)))
             PrintLine(intFno1, "003 引き波時")
         End If
 

@@ -57,7 +57,7 @@ Partial Module mdlPrnSub03
                 PrintLine(fno_txt, "$0  " & buf & ".PFM    LB_302a.PZK")
                 fno_pzk = CreatePzkFile("LB_302a.pzk", "底版の設計 設計荷重 常時", 40, 20)
                 PrintLine(fno_txt, "001 ａ）常時")
-                PrintLine(fno_txt, "050 W=" & Format2(LB.上載荷重(16), LB.fmt荷重))
+                PrintLine(fno_txt, "050 W=" & Format2(LB.上載荷重(LEnum.enm荷重.ekj常時), LB.fmt荷重))
                 q3 = LEnum.enm荷重.ekj常時
                 pt.y = 500
             Else

@@ -291,9 +291,9 @@ Partial Module mdl構造体LB
             ' ReDim takes the upper bound, so this makes 273 entries. Only entries 16, 32 and 64
             ' are assigned here, and 64 is assigned 0, so every other entry is 0.
             ReDim 上載荷重(272)
-            上載荷重(16) = 10 '土砂
-            上載荷重(32) = 5 '水
-            上載荷重(64) = 0 '一般地
+            上載荷重(LEnum.enm荷重.ekj常時) = 10 '土砂
+            上載荷重(LEnum.enm荷重.ekj地震時) = 5 '水
+            上載荷重(LEnum.enm荷重.ekj引波時) = 0 '一般地
 
             ReDim Wlim(1)
 

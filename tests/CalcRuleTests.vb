@@ -48,11 +48,11 @@ Public Class CalcRuleTests
     Public Sub SI_Convは旧版ファイルから読んだ上載荷重をkNに換える()
         MakeAppPath()
         Syokika()
-        LB.上載荷重(16) = 1.0 : LB.上載荷重(32) = 0.5 : LB.上載荷重(64) = 2.0
+        LB.上載荷重(LEnum.enm荷重.ekj常時) = 1.0 : LB.上載荷重(LEnum.enm荷重.ekj地震時) = 0.5 : LB.上載荷重(LEnum.enm荷重.ekj引波時) = 2.0
         LB.SI_Conv()
-        Assert.Equal(9.807, LB.上載荷重(16), 9)
-        Assert.Equal(4.903, LB.上載荷重(32), 9)
-        Assert.Equal(19.613, LB.上載荷重(64), 9)
+        Assert.Equal(9.807, LB.上載荷重(LEnum.enm荷重.ekj常時), 9)
+        Assert.Equal(4.903, LB.上載荷重(LEnum.enm荷重.ekj地震時), 9)
+        Assert.Equal(19.613, LB.上載荷重(LEnum.enm荷重.ekj引波時), 9)
     End Sub
 
 End Class

@@ -44,7 +44,7 @@ Public Class FileJobTests
         Dim l As New List(Of Array) From {LB.許容応力度, LB.mvar形状標高, LB.潮位, LB.Wlim, LB.EFai, LB.GbB,
             LB.GmC, LB.GmS, LB.GfD, LB.GfS, LB.GfJ, LB.GfH, LB.GfW, LB.GfK, LB.GfDs, LB.GfF, LB.GfDv, LB.GfDf, LB.GfPu,
             LB.GbA, LB.GbC, LB.GiA}
-        l.Add({LB.上載荷重(16), LB.上載荷重(32), LB.上載荷重(64)})
+        l.Add({LB.上載荷重(LEnum.enm荷重.ekj常時), LB.上載荷重(LEnum.enm荷重.ekj地震時), LB.上載荷重(LEnum.enm荷重.ekj引波時)})
         l.Add(LB.mvar荷重地盤反力.SelectMany(Function(r) {r.常時, r.地震時, r.引波時}).ToArray())
         Return l
     End Function
@@ -65,7 +65,7 @@ Public Class FileJobTests
                 Next
             End If
         Next
-        LB.上載荷重(16) = 1.5 : LB.上載荷重(32) = 2.5 : LB.上載荷重(64) = 3.5
+        LB.上載荷重(LEnum.enm荷重.ekj常時) = 1.5 : LB.上載荷重(LEnum.enm荷重.ekj地震時) = 2.5 : LB.上載荷重(LEnum.enm荷重.ekj引波時) = 3.5
         For i = 0 To 2
             LB.mvar荷重地盤反力(i).常時 = 10 + i : LB.mvar荷重地盤反力(i).地震時 = 20 + i : LB.mvar荷重地盤反力(i).引波時 = 30 + i
         Next
