@@ -56,9 +56,12 @@ Module IO
         ' Both extensions use the LB2 reader, and the comparison ignores case, so ".lb2" also
         ' matches.
         If String.Equals(Extension, ".LB2", StringComparison.OrdinalIgnoreCase) Or String.Equals(Extension, ".WLB", StringComparison.OrdinalIgnoreCase) Then
-            ' Read_DFile returns nonzero only when the file does not exist.
-            If Not Read_DFile(RFileName) = 0 Then
+            ' Read_DFile returns -1 when the file does not exist, before LB is touched, and 1 when it
+            ' cannot be read; LB then gets back the open document from its baseline.
+            iRet = Read_DFile(RFileName)
+            If Not iRet = 0 Then
                 '読み込みできない時の処理
+                If iRet = 1 Then Read_DFile(APPPATH & "/DataFileA.LB2")
                 iRet = 1
                 Return iRet
             End If
@@ -987,12 +990,16 @@ Module IO
             End With
             End Using
         Catch ex As Exception
+            ' A failed write returns -1, so a save takes no baseline from it and reports no success.
+            MsgBox(DataFileName & "に書き込めません。", MsgBoxStyle.Critical, "書き込みエラー")
+            Return -1
         End Try
 
     End Function
 
     ''' <summary>
-    ''' Returns -1 after the message when the file does not exist, and 0 otherwise.
+    ''' Returns -1 after the message when the file does not exist, 1 after the message when it
+    ''' cannot be read, and 0 otherwise.
     ''' </summary>
     Public Function Read_DFile(ByVal DataFileName As String, Optional ByVal WFlg As Integer = 0) As Object
         Dim TstFile As Integer
@@ -1934,6 +1941,9 @@ Module IO
             End Using
 
         Catch ex As Exception
+            ' A file that ends early or holds a bad value has reset LB part way, so it returns 1.
+            MsgBox(DataFileName & "を開けません。", MsgBoxStyle.Critical, "読み込みエラー")
+            Return 1
         End Try
 
         ' Runs once, after every field is in LB, for any file below version 300, including the
@@ -2270,6 +2280,11 @@ Module IO
 
 
         Catch ex As Exception
+            ' As in Read_DFile, a file it cannot read gives its message, and LB gets back the open
+            ' document from its baseline before "-1" is returned.
+            MsgBox(DataFileName & "を開けません。", MsgBoxStyle.Critical, "読み込みエラー")
+            Read_DFile(APPPATH & "/DataFileA.LB2")
+            Return "-1"
         End Try
 
         ' The returned name has ".LB2" appended to the full name, so "wall.KL2" gives
@@ -2302,8 +2317,8 @@ Module IO
             ' DATAPATH keeps its trailing backslash from GetFilePath, so plain concatenation gives
             ' the full path.
             RFileName = DATAPATH & RFileName
-            Call Write_DFile(RFileName)
             File_Save = -1
+            If Write_DFile(RFileName) = -1 Then Exit Function
             'ファイル名の編集
             Call GetFilePath(RFileName, DATAPATH, DATAFILE)
 
@@ -2386,7 +2401,8 @@ REP:
 
         If Not RFileName = "" Then
             frmMain.SetBlockInfo()
-            Call Write_DFile(RFileName)
+            SaveAs_DFile = -1
+            If Write_DFile(RFileName) = -1 Then Exit Function
             SaveAs_DFile = 0
             ' The recent list gets the full path as typed in the dialog.
             Call UpdateFileMenu(RFileName)

@@ -138,6 +138,15 @@ Public Class FileJobTests
             ' 補強筋の断面積も読んだ種別と本数から求まる（計算と帳票が補強筋を数える）: 1.267×4×100
             Assert.Equal(506.8, LB.Fu補強筋.Aw, 6)
             Assert.Equal(File.ReadAllText(x, SJIS), File.ReadAllText(Path.Combine(dir, "DataFileA.LB2"), SJIS))
+
+            ' 途中で切れたファイルは読めないと伝え、題名も値も開いていた 壁1 のまま
+            Dim 切れ = Path.Combine(dir, "切れ.LB2")
+            File.WriteAllLines(切れ, File.ReadAllLines(x, SJIS).Take(40), SJIS)
+            Dim ret = 0
+            Assert.Equal({"読み込みエラー"}, Dismissing(Sub() ret = Open_DFile(1, 切れ)))
+            Assert.Equal(1, ret)
+            Assert.EndsWith(" - 壁1", f.Text)
+            Assert.Equal(506.8, LB.Fu補強筋.Aw, 6)
         Finally
             f.Close()
         End Try
@@ -148,7 +157,8 @@ Public Class FileJobTests
         Dim dir = MakeAppPath()
         Dim f = ShowMain()
         Try
-            Dim x = Path.Combine(dir, "壁1.LB2")
+            Dim x = Path.Combine(dir, "壁", "壁1.LB2")
+            Directory.CreateDirectory(Path.GetDirectoryName(x))
             別々の値を入れる()
             LB.mvar寸法全高さ = 5.75 : LB.mvar寸法底版奥行 = 3.4 : LB.mvar形状標高(0) = 3.5
             Write_DFile(x)
@@ -159,6 +169,12 @@ Public Class FileJobTests
             Assert.Equal(-1, File_Save())
 
             Assert.Equal(元, File.ReadAllText(x, SJIS))
+            Assert.Equal(元, File.ReadAllText(Path.Combine(dir, "DataFileA.LB2"), SJIS))
+
+            ' 保存先のフォルダが無くなっていれば書けないと伝え、比較用ファイルは保存したときのまま
+            f.Txt業務名称.Text = "変えた"
+            Directory.Delete(Path.GetDirectoryName(x), True)
+            Assert.Equal({"書き込みエラー"}, Dismissing(Sub() File_Save()))
             Assert.Equal(元, File.ReadAllText(Path.Combine(dir, "DataFileA.LB2"), SJIS))
         Finally
             f.Close()
@@ -236,6 +252,15 @@ Public Class FileJobTests
 
             Assert.Equal(元, File.ReadAllBytes(k))
             Assert.Equal("岸壁の試験", File.ReadAllLines(k & ".LB2", SJIS)(2))
+
+            ' 途中で切れた KL2 は読めないと伝え、開いていたデータのまま
+            Dim 切れ = Path.Combine(dir, "切れ.KL2")
+            File.WriteAllLines(切れ, File.ReadAllLines(k, SJIS).Take(5), SJIS)
+            Dim ret = 0
+            Assert.Equal({"読み込みエラー"}, Dismissing(Sub() ret = Open_DFile(1, 切れ)))
+            Assert.Equal(1, ret)
+            Assert.Equal("岸壁.KL2.LB2", DATAFILE)
+            Assert.Equal(1.0, LB.mvarFhkA)
         Finally
             f.Close()
         End Try
