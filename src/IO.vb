@@ -1050,10 +1050,9 @@ Module IO
                     VerInt = 100
                 ElseIf WYoshiki < 4000 Then
                     LB.設計基準仕様 = WYoshiki Mod 10
-                    ' Dividing with / gives a Double, and storing it in the Integer rounds it
-                    ' rather than truncating it. 2013 gives version 201 with standard 3, but 2016
-                    ' gives version 202 with standard 6, and 2015 (201.5) rounds to the even 202.
-                    VerInt = WYoshiki / 10
+                    ' The integer division drops the standard digit: 2013 and 2016 both give
+                    ' version 201.
+                    VerInt = WYoshiki \ 10
                 End If
                 LB.業務名称 = LB.業務名称.Trim(""""c)
                 LB.検討パターン = TempAry(1)
