@@ -529,14 +529,15 @@ Partial Public Class frmMain
         ' for 6本 always, and for 4本 only when LB.NFhk = 0.
         Me.GroupBox吊筋状態.Enabled = True
         If LB.NFhk = 0 And sender.name = Me.Radio4本.Name Then
-            Me.GroupBox吊筋状態.Enabled = False
-            ' Checking Radio吊筋状態0 raises this handler again with that button as sender. The guard
-            ' skips this when it is already checked.
+            ' Checking Radio吊筋状態0 raises this handler again with that button as sender, which
+            ' enables the group, so the group is disabled after it. The guard skips this when it
+            ' is already checked.
             If Me.Radio吊筋状態0.Checked = False Then Me.Radio吊筋状態0.Checked = True
+            Me.GroupBox吊筋状態.Enabled = False
         End If
         If sender.name = Me.Radio6本.Name Then
-            Me.GroupBox吊筋状態.Enabled = False
             If Me.Radio吊筋状態0.Checked = False Then Me.Radio吊筋状態0.Checked = True
+            Me.GroupBox吊筋状態.Enabled = False
         End If
         ' Runs after the state buttons are settled, so it sees the final choice.
         Call Pic形状種類mangaSet()

@@ -379,6 +379,11 @@ Public Class ScreenJobTests
             f.Radio常時地震時.Checked = True
             Assert.False(f.GroupBox引き波時.Enabled)
             Assert.True(f.GroupBox動水圧.Enabled)
+            ' 吊筋の状態 1 のまま 6 本を選ぶと状態は 0 に戻り、状態の欄は選べなくなる
+            f.Radio吊筋状態1.Checked = True
+            f.Radio6本.Checked = True
+            Assert.True(f.Radio吊筋状態0.Checked)
+            Assert.False(f.GroupBox吊筋状態.Enabled)
 
             ' 鉄筋設計のタブを開いたまま設計法を切り替える
             擁壁を入力する(f)
