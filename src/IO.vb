@@ -2316,8 +2316,8 @@ Module IO
             ' DATAPATH keeps its trailing backslash from GetFilePath, so plain concatenation gives
             ' the full path.
             RFileName = DATAPATH & RFileName
+            If Write_DFile(RFileName) = -1 Then Return -1
             File_Save = -1
-            If Write_DFile(RFileName) = -1 Then Exit Function
             'ファイル名の編集
             Call GetFilePath(RFileName, DATAPATH, DATAFILE)
 
@@ -2400,8 +2400,7 @@ REP:
 
         If Not RFileName = "" Then
             frmMain.SetBlockInfo()
-            SaveAs_DFile = -1
-            If Write_DFile(RFileName) = -1 Then Exit Function
+            If Write_DFile(RFileName) = -1 Then Return -1
             SaveAs_DFile = 0
             ' The recent list gets the full path as typed in the dialog.
             Call UpdateFileMenu(RFileName)
